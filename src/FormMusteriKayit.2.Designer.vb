@@ -1,0 +1,53 @@
+Partial Class FormMusteriKayit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAdSoyad As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txtTelefon As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents txtEmail As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents btnMusteriKaydet As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnMusteriGuncelle As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents txtTcKimlik As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents btnMusteriSil As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents DgvMusteriler As Guna.UI2.WinForms.Guna2DataGridView
+    Friend WithEvents BtnTemizle As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents dgvAileUyeleri As Guna.UI2.WinForms.Guna2DataGridView
+    Friend WithEvents btnAileUyesiEkle As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnAileUyesiCikar As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Guna2GroupBox2 As Guna.UI2.WinForms.Guna2GroupBox
+    Friend WithEvents txtArama As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents lblBaslikArama As Label
+    Friend WithEvents TxtTelArama As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents TxtTcArama As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents lblMusteriGirisi As Label
+    Friend WithEvents pnlSol As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents EfektSol As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents EfektSol2 As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents pnlOrta As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents lblMusteriListesi As Label
+    Friend WithEvents swTumunuGoster As Guna.UI2.WinForms.Guna2ToggleSwitch
+    Friend WithEvents EfektOrta As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents PnlSag As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents EfektSag As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents lblAileUyeleriBaslik As Label
+    Friend WithEvents flwAraTextbox As FlowLayoutPanel
+    Friend WithEvents flwtextButon As FlowLayoutPanel
+    Friend WithEvents flwSag As FlowLayoutPanel
+    Friend WithEvents Guna2BorderlessForm1 As Guna.UI2.WinForms.Guna2BorderlessForm
+    Friend WithEvents Guna2PictureBox1 As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents lblFormEtiket As Label
+    Friend WithEvents Guna2DragControl1 As Guna.UI2.WinForms.Guna2DragControl
+    Friend WithEvents PnlTop As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents PnlSagUst As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents lblMusteriTel As Label
+    Friend WithEvents Guna2PictureBox2 As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents lblMusteriAdi As Label
+    Friend WithEvents lblToplamMusteri As Label
+    Friend WithEvents PnlArama As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents txtDogumTarihi As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents cmbCinsiyet As Guna.UI2.WinForms.Guna2ComboBox
+    Friend WithEvents chkTelefonYok As Guna.UI2.WinForms.Guna2CustomCheckBox
+    Friend WithEvents TlpTelefon As TableLayoutPanel
+    Friend WithEvents Guna2HtmlToolTip1 As Guna.UI2.WinForms.Guna2HtmlToolTip
+    Friend WithEvents txtPasaport As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents Guna2ControlBox1 As Guna.UI2.WinForms.Guna2ControlBox
+End Class

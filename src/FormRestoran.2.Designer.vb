@@ -1,0 +1,56 @@
+Partial Class FormRestoran
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlSalon As Panel
+    Friend WithEvents btnAdGuncelle As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnMasaSil As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnMasaEkle As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents txtMasaAdi As Guna.UI2.WinForms.Guna2TextBox
+    Friend WithEvents btnRezerveEt As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents lblRezervasyonSaatAraligi As Label
+    Friend WithEvents lblRezervasyonKisiSayisi As Label
+    Friend WithEvents lblRezervasyonTelefon As Label
+    Friend WithEvents lblRezervasyonAdSoyad As Label
+    Friend WithEvents Guna2ImageButton1 As Guna.UI2.WinForms.Guna2ImageButton
+    Friend WithEvents pnlSol As Panel
+    Friend WithEvents lblMasaKonumY As Label
+    Friend WithEvents lblMasakonumX As Label
+    Friend WithEvents lblMasaId As Label
+    Friend WithEvents lblMasaAdi As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents lblSalonKonum As Label
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents lblAdisyonToplam As Label
+    Friend WithEvents pbRezervasyonYok As Guna.UI2.WinForms.Guna2PictureBox
+    Friend WithEvents btnFisYazdir As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents lblTasarimModu As Label
+    Friend WithEvents tsTasarimModu As Guna.UI2.WinForms.Guna2ToggleSwitch
+    Friend WithEvents btnOtomatikDizilim As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents lblRezervasyonNotu As Label
+    Friend WithEvents cmsSiralamaSecenekleri As Guna.UI2.WinForms.Guna2ContextMenuStrip
+    Friend WithEvents tsmiAdaGoreSirala As ToolStripMenuItem
+    Friend WithEvents tsmiEklenmeSirasinaGoreSirala As ToolStripMenuItem
+    Friend WithEvents btnRaporlar As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents btnRezervasyonIptal As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents PnlTop As Guna.UI2.WinForms.Guna2Panel
+    Friend WithEvents Guna2ControlBox1 As Guna.UI2.WinForms.Guna2ControlBox
+    Friend WithEvents Guna2BorderlessForm1 As Guna.UI2.WinForms.Guna2BorderlessForm
+    Friend WithEvents Guna2DragControl1 As Guna.UI2.WinForms.Guna2DragControl
+    Friend WithEvents Guna2ResizeForm1 As Guna.UI2.WinForms.Guna2ResizeForm
+    Friend WithEvents Panel5 As Panel
+    Friend WithEvents Guna2ControlBox3 As Guna.UI2.WinForms.Guna2ControlBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents tsOtomatikSiralama As Guna.UI2.WinForms.Guna2ToggleSwitch
+    Friend WithEvents lblOtomatikSiralama As Label
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents btnEylemIptal As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents lblEylemDurumu As Label
+    Friend WithEvents btnGrubuOnayla As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents BtnHizliHesap As Guna.UI2.WinForms.Guna2Button
+    Friend WithEvents FlpHizliUrunler As FlowLayoutPanel
+End Class
