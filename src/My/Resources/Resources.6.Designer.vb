@@ -3,9 +3,8 @@ Option Explicit On
 
 Namespace My.Resources
 
-    Friend Module Resources
+    Partial Friend Module Resources
 
-        Private resourceCulture As Global.System.Globalization.CultureInfo
 
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.

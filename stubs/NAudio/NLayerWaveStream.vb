@@ -1,0 +1,93 @@
+' Stand-in helper for the MP3 decoding that NAudio's AudioFileReader and Mp3FileReader do with
+' Windows codecs (ACM / Media Foundation), which this machine does not have. It hands MP3 data to
+' the managed decoder NLayer (NLayer.MpegFile) and exposes it as an IEEE float WaveStream.
+Imports NAudio.Wave
+Imports NLayer
+
+Namespace NAudio.Wave
+
+    ''' <summary>
+    ''' MP3 data decoded by NLayer, as 32-bit IEEE float samples at the file's rate and channels.
+    ''' Position and Length count bytes of that float output.
+    ''' </summary>
+    Friend NotInheritable Class NLayerWaveStream
+        Inherits WaveStream
+
+        Private mpeg As MpegFile
+        Private ReadOnly format As WaveFormat
+        Private ReadOnly lockObject As New Object()
+
+        Public Sub New(fileName As String)
+            Me.New(New MpegFile(fileName))
+        End Sub
+
+        Public Sub New(source As Stream)
+            Me.New(New MpegFile(source))
+        End Sub
+
+        Private Sub New(decoder As MpegFile)
+            mpeg = decoder
+            If mpeg.SampleRate <= 0 OrElse mpeg.Channels <= 0 Then
+                mpeg.Dispose()
+                Throw New InvalidDataException("No MPEG audio frames found in the data.")
+            End If
+            format = WaveFormat.CreateIeeeFloatWaveFormat(mpeg.SampleRate, mpeg.Channels)
+        End Sub
+
+        Public Overrides ReadOnly Property WaveFormat As WaveFormat
+            Get
+                Return format
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property CanSeek As Boolean
+            Get
+                Return mpeg IsNot Nothing AndAlso mpeg.CanSeek
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property Length As Long
+            Get
+                Return If(mpeg Is Nothing, 0L, mpeg.Length)
+            End Get
+        End Property
+
+        Public Overrides Property Position As Long
+            Get
+                SyncLock lockObject
+                    Return If(mpeg Is Nothing, 0L, mpeg.Position)
+                End SyncLock
+            End Get
+            Set(value As Long)
+                SyncLock lockObject
+                    If mpeg Is Nothing Then Return
+                    If value < 0 Then value = 0
+                    value -= value Mod format.BlockAlign
+                    mpeg.Position = Math.Min(value, mpeg.Length)
+                End SyncLock
+            End Set
+        End Property
+
+        Public Overrides Function Read(buffer As Byte(), offset As Integer, count As Integer) As Integer
+            SyncLock lockObject
+                If mpeg Is Nothing Then Return 0
+                count -= count Mod format.BlockAlign
+                If count <= 0 Then Return 0
+                Return mpeg.ReadSamples(buffer, offset, count)
+            End SyncLock
+        End Function
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                SyncLock lockObject
+                    If mpeg IsNot Nothing Then
+                        mpeg.Dispose()
+                        mpeg = Nothing
+                    End If
+                End SyncLock
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+    End Class
+
+End Namespace
