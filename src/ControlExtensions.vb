@@ -1,6 +1,7 @@
 Public Module ControlExtensions
 
     ' Kontrol hâlâ yaşıyorsa işlemi UI iş parçacığında çalıştırır.
+    <System.Runtime.CompilerServices.Extension>
     Public Sub InvokeIfAlive(ctrl As Control, action As Action)
         If ctrl IsNot Nothing AndAlso Not ctrl.IsDisposed AndAlso Not ctrl.Disposing Then
             If ctrl.InvokeRequired Then
