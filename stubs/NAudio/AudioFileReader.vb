@@ -116,11 +116,11 @@ Namespace NAudio.Wave
         End Function
 
         Private Function SourceToDest(sourceBytes As Long) As Long
-            Return sourceBytes \ sourceBytesPerFrame * destBytesPerFrame
+            Return (sourceBytes \ sourceBytesPerFrame) * destBytesPerFrame
         End Function
 
         Private Function DestToSource(destBytes As Long) As Long
-            Return destBytes \ destBytesPerFrame * sourceBytesPerFrame
+            Return (destBytes \ destBytesPerFrame) * sourceBytesPerFrame
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)

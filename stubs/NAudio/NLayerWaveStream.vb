@@ -16,17 +16,28 @@ Namespace NAudio.Wave
         Private mpeg As MpegFile
         Private ReadOnly format As WaveFormat
         Private ReadOnly lockObject As New Object()
+        ' What is needed to open the data again (see the Position setter).
+        Private ReadOnly sourceFileName As String
+        Private ReadOnly sourceStream As Stream
+        Private ReadOnly sourceStreamStart As Long
 
         Public Sub New(fileName As String)
-            Me.New(New MpegFile(fileName))
+            Me.New(New MpegFile(fileName), fileName, Nothing, 0)
         End Sub
 
         Public Sub New(source As Stream)
-            Me.New(New MpegFile(source))
+            Me.New(source, If(source.CanSeek, source.Position, 0L))
         End Sub
 
-        Private Sub New(decoder As MpegFile)
+        Private Sub New(source As Stream, start As Long)
+            Me.New(New MpegFile(source), Nothing, source, start)
+        End Sub
+
+        Private Sub New(decoder As MpegFile, fileName As String, source As Stream, start As Long)
             mpeg = decoder
+            sourceFileName = fileName
+            sourceStream = source
+            sourceStreamStart = start
             If mpeg.SampleRate <= 0 OrElse mpeg.Channels <= 0 Then
                 mpeg.Dispose()
                 Throw New InvalidDataException("No MPEG audio frames found in the data.")
@@ -63,10 +74,33 @@ Namespace NAudio.Wave
                     If mpeg Is Nothing Then Return
                     If value < 0 Then value = 0
                     value -= value Mod format.BlockAlign
-                    mpeg.Position = Math.Min(value, mpeg.Length)
+                    value = Math.Min(value, mpeg.Length)
+                    Try
+                        mpeg.Position = value
+                    Catch ex As ArgumentException When CanReopen()
+                        ' NLayer 1.14.0 throws here when seeking back to the middle after the
+                        ' end was reached; a fresh decoder seeks there without trouble.
+                        Reopen()
+                        mpeg.Position = value
+                    End Try
                 End SyncLock
             End Set
         End Property
+
+        Private Function CanReopen() As Boolean
+            Return sourceFileName IsNot Nothing OrElse (sourceStream IsNot Nothing AndAlso sourceStream.CanSeek)
+        End Function
+
+        Private Sub Reopen()
+            mpeg.Dispose()
+            mpeg = Nothing
+            If sourceFileName IsNot Nothing Then
+                mpeg = New MpegFile(sourceFileName)
+            Else
+                sourceStream.Position = sourceStreamStart
+                mpeg = New MpegFile(sourceStream)
+            End If
+        End Sub
 
         Public Overrides Function Read(buffer As Byte(), offset As Integer, count As Integer) As Integer
             SyncLock lockObject
