@@ -22,8 +22,6 @@ Namespace Guna.UI2.WinForms
         Protected IsHovered As Boolean
         Protected IsPressed As Boolean
 
-        Public Event CheckedChanged As EventHandler
-
         Public Sub New()
             SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
                      ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
@@ -93,7 +91,6 @@ Namespace Guna.UI2.WinForms
                     Next
                 End If
                 Invalidate()
-                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -291,8 +288,6 @@ Namespace Guna.UI2.WinForms
         Private _hovered As Boolean
         Private _pressed As Boolean
 
-        Public Event CheckedChanged As EventHandler
-
         Public Sub New()
             SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
                      ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
@@ -315,7 +310,6 @@ Namespace Guna.UI2.WinForms
                 If _checked = value Then Return
                 _checked = value
                 Invalidate()
-                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
