@@ -17,7 +17,7 @@ Public Class NumericTextBoxHandler
     ' Yapıcı metot
     Public Sub New(targetControl As Control, errorProvider As ErrorProvider, Optional allowCurrencySymbol As Boolean = True)
         ' In the designer, no handlers are attached and Value stays 0.
-        If LicenseManager.UsageMode = LicenseUsageMode.Designtime Then Return
+        If System.ComponentModel.LicenseManager.UsageMode = LicenseUsageMode.Designtime Then Return
 
         Me.TargetControl = targetControl
         Me.ErrorProvider = errorProvider
@@ -170,7 +170,7 @@ Public Class OdaDurumAnalizcisi
             ' arriving guest's. Otherwise both guests are still involved and it is a changeover
             ' day. CikanRezId and the two names are set in both cases.
             If cikan.Durum = RezervasyonDurumu.TemizlikBekleniyor Then
-                sonuc.AnaDurum = If(giren.CheckInYapildi, Form1.OdaDurumu.Dolu, Form1.OdaDurumu.Rezerveli)
+                sonuc.AnaDurum = If(giren.CheckInYapildi, Form1.OdaDurumu.Dolu, Form1.OdaDurumu.GirisBekleniyor)
                 sonuc.MusteriAdi = giren.MusteriAdi
                 sonuc.GirisTarihi = giren.GirisTarihi
                 sonuc.CikisTarihi = giren.CikisTarihi
@@ -196,9 +196,9 @@ Public Class OdaDurumAnalizcisi
             sonuc.CikanMusteriAdi = cikan.MusteriAdi
             sonuc.GirenMusteriAdi = giren.MusteriAdi
         ElseIf cikan IsNot Nothing Then
-            ' Departing today: awaiting cleaning means AyrilisBekleniyor, still active means
+            ' Departing today: awaiting cleaning means CikisBekleniyor, still active means
             ' HesapKapanmamis.
-            sonuc.AnaDurum = If(cikan.Durum = RezervasyonDurumu.TemizlikBekleniyor, Form1.OdaDurumu.AyrilisBekleniyor, Form1.OdaDurumu.HesapKapanmamis)
+            sonuc.AnaDurum = If(cikan.Durum = RezervasyonDurumu.TemizlikBekleniyor, Form1.OdaDurumu.CikisBekleniyor, Form1.OdaDurumu.HesapKapanmamis)
             sonuc.MusteriAdi = cikan.MusteriAdi
             sonuc.GirisTarihi = cikan.GirisTarihi
             sonuc.CikisTarihi = cikan.CikisTarihi
@@ -218,7 +218,7 @@ Public Class OdaDurumAnalizcisi
             sonuc.CocukSayisi = temizleyecek.CocukSayisi
             sonuc.BebekSayisi = temizleyecek.BebekSayisi
         ElseIf giren IsNot Nothing Then
-            sonuc.AnaDurum = If(giren.CheckInYapildi, Form1.OdaDurumu.Dolu, Form1.OdaDurumu.Rezerveli)
+            sonuc.AnaDurum = If(giren.CheckInYapildi, Form1.OdaDurumu.Dolu, Form1.OdaDurumu.GirisBekleniyor)
             sonuc.MusteriAdi = giren.MusteriAdi
             sonuc.GirisTarihi = giren.GirisTarihi
             sonuc.CikisTarihi = giren.CikisTarihi

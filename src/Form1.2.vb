@@ -101,14 +101,15 @@ Partial Public Class Form1
         ' Eğer fare ile tutup sürükleme yapılıyorsa...
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
-            ' Fare yakalamasını serbest bırak.
-            ReleaseCapture()
-
-            ' API aracılığıyla formu taşıma işlemini başlat.
-            SendMessage(Me.Handle, &HA1, 2, 0)
+            ' Farenin forma göre konumunu sakla; taşıma TopBar_MouseMove'da yapılır.
+            suruklemeFarki = New Size(Cursor.Position.X - Me.Left, Cursor.Position.Y - Me.Top)
 
         End If
 
+    End Sub
+
+    Private Sub TopBar_MouseMove(sender As Object, e As MouseEventArgs) Handles PnlTop.MouseMove, Guna2PictureBox1.MouseMove, lblLisansDurumu.MouseMove, Label1.MouseMove
+        If e.Button = Windows.Forms.MouseButtons.Left Then Me.Location = Cursor.Position - suruklemeFarki
     End Sub
 
     Private Sub IpuclariniYapilandir()

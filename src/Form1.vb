@@ -59,11 +59,9 @@ Partial Public Class Form1
     ''' </summary>
     Private odaYuklemeSirasi As Queue(Of OdaDurumMeta)
     ''' <summary>
-    ''' A Declare with no Ansi, Unicode or Auto modifier marshals strings as Ansi.
+    ''' Üst çubuktan sürüklerken farenin formun sol üst köşesine uzaklığı.
     ''' </summary>
-    Public Declare Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-
-    Public Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
+    Private suruklemeFarki As Size
     ''' <summary>
     ''' Starts as Nothing, so code that reads it has to check for Nothing before use.
     ''' </summary>

@@ -165,8 +165,8 @@ Public Class FormGeriYukleme
         Me.btnYenile.Enabled = False
 
         Dim gecici_dosya_yolu As String = ""
-        ' The live database sits next to the executable, not in the backup folder.
-        Dim kritikDosyaYolu As String = Path.Combine(Application.StartupPath, DB_ADI)
+        ' The live database is the one the program opens (VeriTabani.VeritabaniYolu), not the backup folder.
+        Dim kritikDosyaYolu As String = VeriTabani.VeritabaniYolu
         Dim basarili As Boolean = False
 
         Try

@@ -395,7 +395,7 @@ Public Class FormGiderler
                 Dim baseFont As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(fontYolu, iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.NOT_EMBEDDED)
 
                 Dim fontBaslik As New iTextSharp.text.Font(baseFont, 16, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-                Dim fontAlt As New iTextSharp.text.Font(baseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.DARK_GRAY)
+                Dim fontAlt As New iTextSharp.text.Font(baseFont, 12, iTextSharp.text.Font.NORMAL, BaseColor.DarkGray)
                 Dim fontTabloBaslik As New iTextSharp.text.Font(baseFont, 10, iTextSharp.text.Font.BOLD, BaseColor.WHITE)
                 Dim fontHucre As New iTextSharp.text.Font(baseFont, 9, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
 

@@ -269,7 +269,7 @@ Partial Public Class FormGunlukTakvim
         Dim previewGiris As DateTime
         Dim previewCikis As DateTime
         ' A move shifts both dates by delta. A resize shifts only the check-out date.
-        If _dragMode = DragMode.Move Then
+        If _dragMode = DragMode.MoveAll Then
             previewGiris = _dragSrcGiris.AddDays(delta)
             previewCikis = _dragSrcCikis.AddDays(delta)
         Else

@@ -101,10 +101,10 @@ Partial Public Class FormGunlukTakvim
                                 cleaningRowsInCache.Add((odaId, rezId, musteri, giris, cikis, checkIn))
                             End If
 
-                            ' Only Gecmis and Kapatildi rows get entry, stay and exit cells and
+                            ' Only Aktif and Kapatildi rows get entry, stay and exit cells and
                             ' turnover data. Other statuses from this query only feed the cleaning
                             ' list above.
-                            If rezStatus = RezervasyonDurumu.Gecmis OrElse
+                            If rezStatus = RezervasyonDurumu.Aktif OrElse
                                rezStatus = RezervasyonDurumu.Kapatildi Then
                                 rezMeta(rezId) = (odaId, giris, cikis, musteri, checkIn)
 
@@ -277,7 +277,7 @@ Partial Public Class FormGunlukTakvim
         If cell.Tip <> CellType.Devir AndAlso cell.Tip <> CellType.Cikis Then
             If tip = CellType.Giris AndAlso cell.Tip = CellType.Konaklama Then
                 cell.Tip = CellType.Giris
-            ElseIf cell.Tip = CellType.None Then
+            ElseIf cell.Tip = CellType.Bos Then
                 cell.Tip = tip
             End If
             cell.RezId = rezId
@@ -347,7 +347,7 @@ Partial Public Class FormGunlukTakvim
         Dim hasCell As Boolean =
             _cache.ContainsKey(odaId) AndAlso
             _cache(odaId).ContainsKey(d) AndAlso
-            _cache(odaId)(d).Tip <> CellType.None
+            _cache(odaId)(d).Tip <> CellType.Bos
         _tt.Hide(pnlTakvim)
         If Not hasCell Then
             ' Resetting here lets the same cell be evaluated again once it gains content.
@@ -412,7 +412,7 @@ Partial Public Class FormGunlukTakvim
 
         ' Grabbing an exit cell extends the stay. Any other booked cell, including entry and
         ' Devir, moves the whole booking.
-        _dragMode = If(cell.Tip = CellType.Cikis, DragMode.ExtendOut, DragMode.Shift)
+        _dragMode = If(cell.Tip = CellType.Cikis, DragMode.ResizeEnd, DragMode.MoveAll)
 
         _dragCurOdaIdx = odaIdx
         _dragCurGunIdx = gunIdx

@@ -57,27 +57,28 @@ Partial Public Class FormGunlukTakvim
 
                 ' A departure-day cell gets the same menu as an empty cell, so a new booking can
                 ' start on the day another one ends.
-                If cell Is Nothing OrElse cell.Tip = CellType.None OrElse cell.Tip = CellType.Cikis Then
+                If cell Is Nothing OrElse cell.Tip = CellType.Bos OrElse cell.Tip = CellType.Cikis Then
                     ' BOŞ HÜCRE MENÜSÜ (Normal Ekleme)
-                    AddHandler _ctx.Items.Add("Rezervasyon Ekle").Click, Sub(s, ev) TakvimdenRezervasyonEkleme()
+                    AddHandler _ctx.Items.Add("Rezervasyon Ekle").Click, Sub(s, ev) AddReservationForCell(oidx, gidx)
                     _ctx.Items.Add(New ToolStripSeparator())
                     AddHandler _ctx.Items.Add("Takvim Renklerini Özelleştir...").Click, AddressOf RenkAyarlariniAc_Click
 
                 ElseIf cell.Tip = CellType.TemizlikBekleniyor Then
                     _ctxRezId = cell.RezId
+                    _ctxRezOdaId = odaId
                     ' These handlers capture the local cell and odaId, not the _ctx fields, so
                     ' each item acts on the booking that was under the cursor when this menu was
                     ' built, even if another right-click later overwrites the _ctx fields.
-                    AddHandler _ctx.Items.Add("Temizlik Yapıldı mı? (Odayı Aç)").Click, Sub(s, ev) TemizlikYapildiAta(cell.RezId, odaId)
+                    AddHandler _ctx.Items.Add("Temizlik Yapıldı mı? (Odayı Aç)").Click, Sub(s, ev) MarkRoomAsCleanedFromCalendar(cell.RezId, odaId)
 
                     ' ─────────────────────────────────────────────────────────────
                     '  YENİ: Temizlik Bekleyen Odada Geçmiş Detayı Gösterme
                     ' ─────────────────────────────────────────────────────────────
                     _ctx.Items.Add(New ToolStripSeparator())
-                    AddHandler _ctx.Items.Add("Geçmiş Rezervasyon Detayı").Click, Sub(s, ev) RezervasyonDetayiGoster(cell.RezId, odaId)
+                    AddHandler _ctx.Items.Add("Geçmiş Rezervasyon Detayı").Click, Sub(s, ev) OpenRezervasyonDetayForm(cell.RezId, odaId)
                     _ctx.Items.Add(New ToolStripSeparator())
-                    AddHandler _ctx.Items.Add("Tarihleri/Durumu Düzenle").Click, Sub(s, ev) RezervasyonDuzenle(cell.RezId, odaId)
-                    AddHandler _ctx.Items.Add("Kaydı Sil (Hatalı Giriş)").Click, Sub(s, ev) RezervasyonSil(cell.RezId, odaId)
+                    AddHandler _ctx.Items.Add("Tarihleri/Durumu Düzenle").Click, Sub(s, ev) OpenTakvimEditForm(cell.RezId, cell.Musteri)
+                    AddHandler _ctx.Items.Add("Kaydı Sil (Hatalı Giriş)").Click, Sub(s, ev) QuickDeleteReservation(cell.RezId, odaId)
 
                 ElseIf cell.Tip = CellType.Giris OrElse cell.Tip = CellType.Konaklama OrElse cell.Tip = CellType.Devir Then
 
@@ -90,8 +91,8 @@ Partial Public Class FormGunlukTakvim
                     _ctxRezCikis = cell.Cikis.Value
                     _ctxRezCheckIn = cell.CheckIn
 
-                    AddHandler _ctx.Items.Add("Düzenle").Click, Sub(s, ev) RezervasyonDuzenle(cell.RezId, odaId)
-                    AddHandler _ctx.Items.Add("Detay").Click, Sub(s, ev) RezervasyonDetayiGoster(cell.RezId, odaId)
+                    AddHandler _ctx.Items.Add("Düzenle").Click, Sub(s, ev) OpenTakvimEditForm(cell.RezId, cell.Musteri)
+                    AddHandler _ctx.Items.Add("Detay").Click, Sub(s, ev) OpenRezervasyonDetayForm(cell.RezId, odaId)
 
                     _ctx.Items.Add(New ToolStripSeparator())
 
@@ -108,20 +109,20 @@ Partial Public Class FormGunlukTakvim
                     AddHandler itemCheckIn.Click, Sub(s, ev)
                                                       ' The menu item is already disabled when
                                                       ' CheckInYapilabilirMi fails.
-                                                      If Not CheckInGerekli() Then Return
+                                                      If Not UpdateCheckIn(cell.RezId, odaId, True) Then Return
                                                   End Sub
 
                     Dim miCheckOut As ToolStripItem = _ctx.Items.Add("Check-out (Kapat)")
                     ' Check-out is enabled only after check-in has been done and the arrival day
                     ' has been reached.
                     miCheckOut.Enabled = (cell.CheckIn AndAlso cell.Giris.HasValue AndAlso Date.Today >= cell.Giris.Value.Date)
-                    AddHandler miCheckOut.Click, Sub(s, ev) CheckOutGerekli()
+                    AddHandler miCheckOut.Click, Sub(s, ev) UpdateCheckOut(cell.RezId, odaId)
 
-                    AddHandler _ctx.Items.Add("Rezervasyonu İptal Et").Click, Sub(s, ev) RezervasyonIptalEt(cell.RezId, odaId)
+                    AddHandler _ctx.Items.Add("Rezervasyonu İptal Et").Click, Sub(s, ev) UpdateCancel(cell.RezId, odaId)
 
                     _ctx.Items.Add(New ToolStripSeparator())
                     AddHandler _ctx.Items.Add("Sil (Hızlı)").Click, Sub(s, ev)
-                                                                        If RezervasyonSil(cell.RezId, odaId) Then
+                                                                        If QuickDeleteReservation(cell.RezId, odaId) Then
                                                                             pnlTakvim.Invalidate()
                                                                         End If
                                                                     End Sub
@@ -157,7 +158,7 @@ Partial Public Class FormGunlukTakvim
 
                 Dim newGiris As Date = _dragSrcGiris
                 Dim newCikis As Date = _dragSrcCikis
-                If _dragMode = DragMode.Move Then
+                If _dragMode = DragMode.MoveAll Then
                     newGiris = _dragSrcGiris.AddDays(gunDelta)
                     newCikis = _dragSrcCikis.AddDays(gunDelta)
                 ElseIf _dragMode = DragMode.ResizeEnd Then
@@ -313,7 +314,7 @@ Partial Public Class FormGunlukTakvim
                 Dim previewCikis As Date = _dragSrcCikis
                 Dim previewOdaId As Integer = _odaList(_dragCurOdaIdx).OdaId
 
-                If _dragMode = DragMode.Move Then
+                If _dragMode = DragMode.MoveAll Then
                     previewGiris = _dragSrcGiris.AddDays(gunDelta)
                     previewCikis = _dragSrcCikis.AddDays(gunDelta)
                 Else
@@ -516,6 +517,8 @@ Partial Public Class FormGunlukTakvim
                         ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                         MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
                         ' ------------------------------------
+                        PreloadWindow()
+                        pnlTakvim.Invalidate()
 
                         Return True
                     Else
@@ -549,6 +552,8 @@ Partial Public Class FormGunlukTakvim
                         ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                         MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
                         ' ------------------------------------
+                        PreloadWindow()
+                        pnlTakvim.Invalidate()
 
                         Return True
                     Else
@@ -628,6 +633,8 @@ Partial Public Class FormGunlukTakvim
         If basariliMi Then
             ' Listeners are notified only when one of the two close paths succeeded.
             MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
+            PreloadWindow()
+            pnlTakvim.Invalidate()
             Return True
         End If
 
@@ -651,6 +658,8 @@ Partial Public Class FormGunlukTakvim
                         ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                         MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
                         ' ------------------------------------
+                        PreloadWindow()
+                        pnlTakvim.Invalidate()
 
                         Return True
                     Else
@@ -672,7 +681,7 @@ Partial Public Class FormGunlukTakvim
     'TakvimEditForm tetikleme (benzersiz isim)
     Private Sub OpenTakvimEditForm(rezId As Integer, Optional musteriAdSoyad As String = "")
         ' This relies on _ctxOdaIdx and _ctxRezOdaId from the most recent right-click.
-        ' _ctxRezOdaId is set only for Giris, Konaklama and Devir cells.
+        ' _ctxRezOdaId is set for Giris, Konaklama, Devir and cleaning cells.
         If _ctxOdaIdx < 0 OrElse _ctxOdaIdx >= _odaList.Count Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Hata", "Düzenleme için geçerli oda bilgisi bulunamadı.")
             Return
@@ -707,6 +716,9 @@ Partial Public Class FormGunlukTakvim
                 frm.StartPosition = FormStartPosition.CenterParent
                 frm.ShowDialog(Me)
             End Using
+            ' The folio can check in, close or clean the booking, so the grid is reloaded after it.
+            PreloadWindow()
+            pnlTakvim.Invalidate()
         Catch ex As Exception
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Hata", "Detay formu açılamadı: " & ex.Message)
         End Try

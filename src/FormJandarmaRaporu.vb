@@ -1,11 +1,7 @@
-Imports System.Runtime.InteropServices
-
 Public Class FormJandarmaRaporu
 
-    <DllImport("user32.dll")> Public Shared Function ReleaseCapture() As Boolean
-    End Function
-    <DllImport("user32.dll")> Public Shared Function SendMessage(ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
-    End Function
+    ' Üst çubuktan sürüklerken farenin formun sol üst köşesine uzaklığı.
+    Private suruklemeFarki As Size
 
     Private Sub FormJandarmaRaporu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Tarihler
@@ -188,11 +184,13 @@ Public Class FormJandarmaRaporu
 
     Private Sub PnlTop_MouseDown(sender As Object, e As MouseEventArgs) Handles PnlTop.MouseDown
         If e.Button = MouseButtons.Left Then
-            ReleaseCapture()
-            ' WM_NCLBUTTONDOWN with HTCAPTION makes Windows run a native title-bar drag.
-            ' ReleaseCapture must come first so the panel gives up the mouse.
-            SendMessage(Handle, &HA1, 2, 0)
+            ' The form follows the mouse in PnlTop_MouseMove, keeping this offset.
+            suruklemeFarki = New Size(Cursor.Position.X - Left, Cursor.Position.Y - Top)
         End If
+    End Sub
+
+    Private Sub PnlTop_MouseMove(sender As Object, e As MouseEventArgs) Handles PnlTop.MouseMove
+        If e.Button = MouseButtons.Left Then Location = Cursor.Position - suruklemeFarki
     End Sub
 
 End Class

@@ -260,6 +260,7 @@ Partial Public Class FormMuzikCalar
         KareEko
         KareEko2
         DonenIsiklar
+        Yok
     End Enum
 
     Private Structure PlaylistLoadResult

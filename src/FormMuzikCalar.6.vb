@@ -916,12 +916,12 @@ Partial Public Class FormMuzikCalar
                 Dim Yukseklik = CSng(picGorsellestirici.Height) / KareSayisiY
 
                 ' barHeights burada kullanılmıyor; Kareler dizisini başlat
-                If fz Is Nothing OrElse fz.Length <> KareSayisiX Then ReDim fz(KareSayisiX - 1)
+                If kareEkoHeightsSol Is Nothing OrElse kareEkoHeightsSol.Length <> KareSayisiX Then ReDim kareEkoHeightsSol(KareSayisiX - 1)
 
                 ' FFT verisini X ekseni için grupla
                 For i As Integer = 0 To KareSayisiX - 1
-                    ' Column i reads bin 1 + CInt(i / 32 × 409.6), so column 31 reads bin 398. fz
-                    ' and ga keep their own per-column state, separate from barHeights.
+                    ' Column i reads bin 1 + CInt(i / 32 × 409.6), so column 31 reads bin 398. kareEkoHeightsSol
+                    ' and kareEkoHeightsSag keep their own per-column state, separate from barHeights.
                     Dim ValueIndex As Integer = 1 + CInt(i / CSng(KareSayisiX) * 409.6F)
 
                     ' Columns whose bin is past Result.Length draw nothing at all, not even dark
@@ -935,10 +935,10 @@ Partial Public Class FormMuzikCalar
                         Dim amplitude = Math.Min(1.0F, rawValue * 15) * KareSayisiY ' Sütun yüksekliği (kaç kareye denk geliyor)
 
                         ' Smooth transition için interpole et
-                        fz(i) += (amplitude - fz(i)) * 0.4F
+                        kareEkoHeightsSol(i) += (amplitude - kareEkoHeightsSol(i)) * 0.4F
 
                         ' CInt rounds half to even, so 2.5 lights 2 squares and 3.5 lights 4.
-                        Dim ActiveSquaresHeight As Integer = CInt(fz(i)) ' Yükseklik olarak kullanılacak kare sayısı
+                        Dim ActiveSquaresHeight As Integer = CInt(kareEkoHeightsSol(i)) ' Yükseklik olarak kullanılacak kare sayısı
 
                         ' Sütundaki kareleri çiz (Alttan üste)
                         For j As Integer = 0 To KareSayisiY - 1
@@ -982,7 +982,7 @@ Partial Public Class FormMuzikCalar
                 Dim Yukseklik = CSng(picGorsellestirici.Height) / KareSayisiY
 
                 'yine kullanılmıyor barheights
-                If ga Is Nothing OrElse ga.Length <> KareSayisiX Then ReDim ga(KareSayisiX - 1)
+                If kareEkoHeightsSag Is Nothing OrElse kareEkoHeightsSag.Length <> KareSayisiX Then ReDim kareEkoHeightsSag(KareSayisiX - 1)
 
                 For i As Integer = 0 To KareSayisiX - 1
                     Dim ValueIndex As Integer = 1 + CInt(i / CSng(KareSayisiX) * 409.6F)
@@ -994,9 +994,9 @@ Partial Public Class FormMuzikCalar
 
                         Dim amplitude = Math.Min(1.0F, rawValue * 15) * KareSayisiY
 
-                        ga(i) += (amplitude - ga(i)) * 0.4F
+                        kareEkoHeightsSag(i) += (amplitude - kareEkoHeightsSag(i)) * 0.4F
 
-                        Dim HeightOfILedData As Integer = CInt(ga(i))
+                        Dim HeightOfILedData As Integer = CInt(kareEkoHeightsSag(i))
 
                         For j As Integer = 0 To KareSayisiY - 1
                             Dim Kare As New RectangleF(i * Genislik, picGorsellestirici.Height - (j + 1) * Yukseklik, Genislik, Yukseklik)

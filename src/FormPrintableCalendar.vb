@@ -389,7 +389,7 @@ Public Class FormPrintableCalendar
             Dim fontGunAdlari As New iTextSharp.text.Font(sistemFonTasarrufu, 10, iTextSharp.text.Font.BOLD, BaseColor.WHITE)
             Dim fontTarihNo As New iTextSharp.text.Font(sistemFonTasarrufu, 9, iTextSharp.text.Font.BOLD, BaseColor.GRAY)
             Dim fontMusteriAdi As New iTextSharp.text.Font(sistemFonTasarrufu, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim fontNotlar As New iTextSharp.text.Font(sistemFonTasarrufu, 6, iTextSharp.text.Font.ITALIC, BaseColor.DARK_GRAY)
+            Dim fontNotlar As New iTextSharp.text.Font(sistemFonTasarrufu, 6, iTextSharp.text.Font.ITALIC, BaseColor.DarkGray)
 
             ' When doluMu is False this stays Nothing and every day cell shows only its number.
             Dim aylikRezervasyonlar As List(Of RezervasyonBilgisi) = Nothing
@@ -445,7 +445,7 @@ Public Class FormPrintableCalendar
                         Dim emptyCell As New PdfPCell(New Phrase(" "))
                         emptyCell.BackgroundColor = New BaseColor(240, 240, 240)
                         emptyCell.MinimumHeight = sayfaIciUygunYukseklik
-                        emptyCell.BorderColor = BaseColor.LIGHT_GRAY
+                        emptyCell.BorderColor = BaseColor.LightGray
                         table.AddCell(emptyCell)
                     Next
 
@@ -509,7 +509,7 @@ Public Class FormPrintableCalendar
                         Dim emptyCell As New PdfPCell(New Phrase(" "))
                         emptyCell.BackgroundColor = New BaseColor(240, 240, 240)
                         emptyCell.MinimumHeight = sayfaIciUygunYukseklik
-                        emptyCell.BorderColor = BaseColor.LIGHT_GRAY
+                        emptyCell.BorderColor = BaseColor.LightGray
                         table.AddCell(emptyCell)
                         toplamGosterilenHucre += 1
                     End While

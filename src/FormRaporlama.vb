@@ -883,7 +883,7 @@ Public Class FormRaporlama
             ' Tablo Başlıkları
             For Each kolon As DataGridViewColumn In dgvRapor.Columns
                 Dim cell As PdfPCell = New PdfPCell(New Phrase(kolon.HeaderText, basliklarFont)) With {
-                    .BackgroundColor = BaseColor.LIGHT_GRAY,
+                    .BackgroundColor = BaseColor.LightGray,
                     .HorizontalAlignment = Element.ALIGN_CENTER,
                     .VerticalAlignment = Element.ALIGN_MIDDLE,
                     .Padding = 5

@@ -235,7 +235,7 @@ Partial Public Class FormRestoran
     ''' Starts target selection for grouping. Only status 0 or 2 may be the main table, which the
     ''' messages call empty and reserved. An id of 0 or less does nothing.
     ''' </summary>
-    Private Sub BtnMasaGrupla_Click(sender As Object, e As EventArgs)
+    Private Sub BtnMasaGrupla_Click(sender As Object, e As EventArgs) Handles BtnMasaGrupla.Click
         If Me.selectedMasaIcon Is Nothing Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Lütfen grubu başlatmak için bir ANA MASA (Boş veya Rezerve) seçin.")
             Return

@@ -201,7 +201,7 @@ Partial Public Class FormRestoran
         Next
     End Sub
 
-    Private Sub dgvAdisyonDetaylari_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+    Private Sub dgvAdisyonDetaylari_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles dgvAdisyonDetaylari.CellFormatting
         If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
             ' This matches by DataPropertyName, so it centres any column bound to Adet.
             If dgvAdisyonDetaylari.Columns(e.ColumnIndex).DataPropertyName = "Adet" Then
@@ -357,7 +357,7 @@ Partial Public Class FormRestoran
 
     End Sub
 
-    Private Sub pnlBilgi_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub pnlBilgi_MouseMove(sender As Object, e As MouseEventArgs) Handles pnlBilgi.MouseMove
 
         If Not isDragging Then Me.Cursor = Cursors.Default
 
@@ -406,7 +406,7 @@ Partial Public Class FormRestoran
     ''' Quantity changes start from the value shown in the grid, so the new quantity is always the
     ''' displayed Adet ± 1.
     ''' </summary>
-    Private Sub dgvAdisyonDetaylari_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dgvAdisyonDetaylari_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAdisyonDetaylari.CellContentClick
         If e.RowIndex >= 0 Then
             Dim sutunAdi As String = dgvAdisyonDetaylari.Columns(e.ColumnIndex).Name
 
@@ -454,7 +454,7 @@ Partial Public Class FormRestoran
         End If
     End Sub
 
-    Private Sub BtnAdisyonEkle_Click(sender As Object, e As EventArgs)
+    Private Sub BtnAdisyonEkle_Click(sender As Object, e As EventArgs) Handles BtnAdisyonEkle.Click
         If selectedMasaIcon Is Nothing Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Lütfen adisyonunu açmak için önce bir masa seçin.")
             Return
@@ -478,7 +478,7 @@ Partial Public Class FormRestoran
     End Sub
 
 
-    Private Sub BtnHesapKapat_Click(sender As Object, e As EventArgs)
+    Private Sub BtnHesapKapat_Click(sender As Object, e As EventArgs) Handles BtnHesapKapat.Click
 
         If selectedMasaIcon Is Nothing Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Lütfen hesabını kapatmak için önce bir masa seçin.")
@@ -527,7 +527,7 @@ Partial Public Class FormRestoran
     End Sub
 
 
-    Private Sub BtnMasaTasi_Click(sender As Object, e As EventArgs)
+    Private Sub BtnMasaTasi_Click(sender As Object, e As EventArgs) Handles BtnMasaTasi.Click
         If selectedMasaIcon Is Nothing Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Lütfen taşımak için önce bir masa seçin.")
             Return
@@ -565,7 +565,7 @@ Partial Public Class FormRestoran
     End Sub
 
 
-    Private Sub BtnMasaBirlestir_Click(sender As Object, e As EventArgs)
+    Private Sub BtnMasaBirlestir_Click(sender As Object, e As EventArgs) Handles BtnMasaBirlestir.Click
         If selectedMasaIcon Is Nothing Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Lütfen birleştirmek için önce bir masa seçin.")
             Return

@@ -53,7 +53,7 @@ Partial Public Class FormRestoran
         ' 3. Veritabanını güncelle.
         Dim sonuc = yonetici.AdisyonKapat(aktifAdisyonId, "Nakit")
         ' On failure nothing is published and no message is shown from here.
-        If sonuc.Başarılı Then
+        If sonuc.Basarili Then
             Dim fisYazdirmak = GosterOnayMesaji("Hesap başarıyla kapatıldı. Fişi yazdırmak istiyor musunuz?", "Fiş Yazdır", MesajTipi.Soru)
             If fisYazdirmak = DialogResult.Yes Then
                 Dim fisYazdirici As New PdfFisYazdirici(aktifAdisyonId)
@@ -63,8 +63,8 @@ Partial Public Class FormRestoran
             ' 4. Olayı Event Hub üzerinden yayınla.
             MainEventHub.Instance.OnAdisyonDurumuDegisti(masaId)
             ' The result may carry no list of other tables.
-            If sonuc.EtkilenenDigerMasalar IsNot Nothing Then
-                For Each digerMasaId In sonuc.EtkilenenDigerMasalar
+            If sonuc.KapatilanMasalar IsNot Nothing Then
+                For Each digerMasaId In sonuc.KapatilanMasalar
                     MainEventHub.Instance.OnAdisyonDurumuDegisti(digerMasaId)
                 Next
             End If

@@ -5,7 +5,7 @@ Partial Public Class FormRestoran
     Inherits Form
 
 #Region "Bölüm 5: UI Yönetimi ve Hızlı Ürünler"
-    Private Sub tmrSidebar_Tick(sender As Object, e As EventArgs)
+    Private Sub tmrSidebar_Tick(sender As Object, e As EventArgs) Handles tmrSidebar.Tick
         If pnlSol IsNot Nothing AndAlso tmrSidebar IsNot Nothing Then
             If isSidebarExpanded Then
                 pnlSol.Width -= STEP_SIZE
@@ -55,7 +55,7 @@ Partial Public Class FormRestoran
         End If
     End Sub
 
-    Private Sub pnlSalon_Resize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub pnlSalon_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles pnlSalon.Resize
         ' With automatic arrangement on, tables are re-laid out by name on every resize.
         If tsOtomatikSiralama.Checked Then
             PanelleriYenidenDiz("Ad")
@@ -134,7 +134,7 @@ Partial Public Class FormRestoran
         End If
     End Sub
 
-    Private Sub PnlSalon_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub PnlSalon_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles pnlSalon.MouseUp
         If isDragging Then
             isDragging = False
             ' The position is stored only if the table actually moved. Unlike MasaIcon_MouseUp, no
@@ -149,11 +149,11 @@ Partial Public Class FormRestoran
         End If
     End Sub
 
-    Private Sub PnlSalon_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub PnlSalon_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles pnlSalon.MouseMove
         lblSalonKonum.Text = $"Fare Konumu: {e.X}, {e.Y}"
     End Sub
 
-    Private Sub FormRestoran_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub FormRestoran_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' The hub is a shared instance. Without removing these handlers it would keep raising
         ' events into this closed form.
         RemoveHandler MainEventHub.Instance.AdisyonDurumuDegisti, AddressOf HandleAdisyonDurumuDegisti
@@ -356,7 +356,7 @@ Partial Public Class FormRestoran
         End If
     End Sub
 
-    Private Sub BtnHizliUrunSec_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BtnHizliUrunSec_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnHizliUrunSec.Click
         Using secici = New FormHizliUrunSec()
             secici.ShowDialog(Me)
         End Using

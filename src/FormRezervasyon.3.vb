@@ -248,7 +248,7 @@ Partial Public Class FormRezervasyon
         Using satisForm As New FormUrunSatis(_musteriId, _rezId, _odaAdi)
             AddHandler satisForm.SatislarGuncellendi, AddressOf VerileriYukle
             satisForm.ShowDialog(Me)
-            RemoveHandler satisForm.SatislarGuncellendi, AddressOf GuncelleFinansalOzeti
+            RemoveHandler satisForm.SatislarGuncellendi, AddressOf VerileriYukle
         End Using
     End Sub
 
@@ -515,7 +515,7 @@ Partial Public Class FormRezervasyon
         End Try
     End Sub
 
-    Private Sub DgvSatislar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSatislar.CellContentClick
+    Private Sub DgvSatislar_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
         ' Header clicks carry row index -1.
         If e.RowIndex < 0 Then Return
 
@@ -553,7 +553,7 @@ Partial Public Class FormRezervasyon
 
     End Sub
 
-    Private Sub DgvSatislar_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSatislar.CellValueChanged
+    Private Sub DgvSatislar_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Return
 
         ' The column is matched by its bound field name, not by its column name.

@@ -204,7 +204,7 @@ Public Class FormYedekleme
 
     Public Async Function SadeceYerelYedekYap(hedefKlasor As String, showSuccessMessage As Boolean) As Task
         Try
-            Dim veritabaniYolu As String = Path.Combine(Application.StartupPath, DB_ADI)
+            Dim veritabaniYolu As String = VeriTabani.VeritabaniYolu
             If Not File.Exists(veritabaniYolu) Then Throw New FileNotFoundException("Veritabanı dosyası bulunamadı.")
             If Not Directory.Exists(hedefKlasor) Then Directory.CreateDirectory(hedefKlasor)
             ' Names have one-second resolution, so two backups in the same second to one folder
@@ -248,7 +248,7 @@ Public Class FormYedekleme
                 Exit Function
             End If
 
-            Dim veritabaniYolu As String = Path.Combine(Application.StartupPath, DB_ADI)
+            Dim veritabaniYolu As String = VeriTabani.VeritabaniYolu
             If Not File.Exists(veritabaniYolu) Then Throw New FileNotFoundException("Veritabanı dosyası bulunamadı.")
 
             Dim zaman = DateTime.Now.ToString("yyyy-MM-dd_HH-mm-ss")

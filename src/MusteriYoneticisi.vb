@@ -145,9 +145,11 @@ Public Class MusteriYoneticisi
             Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
                 Using komut As New SQLiteCommand(sql, baglanti)
                     ' Dates are passed as 'yyyy-MM-dd' text and compared as text. This only orders
-                    ' correctly if the stored dates begin with the same year-month-day form.
+                    ' correctly if the stored dates begin with the same year-month-day form. Stored
+                    ' dates carry a time, so the end day is sent as its last second to keep stays
+                    ' that check in on it.
                     komut.Parameters.AddWithValue("@baslangic", baslangic.ToString("yyyy-MM-dd"))
-                    komut.Parameters.AddWithValue("@bitis", bitis.ToString("yyyy-MM-dd"))
+                    komut.Parameters.AddWithValue("@bitis", bitis.ToString("yyyy-MM-dd") & " 23:59:59")
 
                     If musteriIdFiltresi > 0 Then
                         komut.Parameters.AddWithValue("@id", musteriIdFiltresi)

@@ -53,8 +53,8 @@ Public Module RezervasyonKurallari
 
         Dim odaDurumu As Integer = bilgiTuple.Item4
 
-        ' Only TemizlikBekliyor allows cleaning; every other status is refused.
-        If odaDurumu = RezervasyonDurumu.TemizlikBekliyor Then
+        ' Only TemizlikBekleniyor allows cleaning; every other status is refused.
+        If odaDurumu = RezervasyonDurumu.TemizlikBekleniyor Then
             hataMesaji = ""
             Return True
         Else

@@ -1,4 +1,5 @@
 Imports System.Data.SQLite
+Imports System.IO
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 
@@ -488,10 +489,10 @@ Public Class RezervasyonRaporuOlusturucu
 
     Private Sub PdfOlustur_GenelMusteri_Icerik(data As GenelMusteriRaporVerisi, document As Document, writer As PdfWriter)
         ' Identity-H encoding lets Unicode text, including Turkish letters such as ğ, ş and İ, be
-        ' written with this TrueType font. The font is loaded from the Windows fonts folder on
+        ' written with this TrueType font. The font is loaded from the user's fonts folder on
         ' every call. If that file is missing, CreateFont throws and the public caller returns the
         ' error text.
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
         Dim fontBaslik As New Font(bf, 16, Font.BOLD)
         Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
         Dim fontBaslik2 As New Font(bf, 12, Font.BOLD)
@@ -516,10 +517,10 @@ Public Class RezervasyonRaporuOlusturucu
             document.Add(New Paragraph("Konaklama Geçmişi", fontBaslik2) With {.SpacingBefore = 15, .SpacingAfter = 10})
             Dim odaTablosu As New PdfPTable(4) With {.WidthPercentage = 100}
             odaTablosu.SetWidths({25.0F, 25.0F, 35.0F, 15.0F})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Giriş Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Çıkış Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Oda", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_RIGHT})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Giriş Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Çıkış Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Oda", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_RIGHT})
             For Each k In data.KonaklamaGecmisi
                 ' ToShortDateString follows the machine's culture, unlike the fixed dd.MM.yyyy
                 ' used in the other tables.
@@ -566,7 +567,7 @@ Public Class RezervasyonRaporuOlusturucu
     End Sub
 
     Private Sub PdfOlustur_AktifRezervasyon_Icerik(data As AktifRezervasyonRaporVerisi, document As Document, writer As PdfWriter)
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
         Dim fontBaslik As New Font(bf, 16, Font.BOLD)
         Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
         Dim fontBaslik2 As New Font(bf, 12, Font.BOLD)
@@ -582,9 +583,9 @@ Public Class RezervasyonRaporuOlusturucu
         document.Add(New Paragraph("Konaklama Ücretleri", fontBaslik2) With {.SpacingAfter = 10})
         Dim odaTablosu As New PdfPTable(2) With {.WidthPercentage = 100}
         odaTablosu.SetWidths({85.0F, 15.0F})
-        odaTablosu.AddCell(New PdfPCell(New Phrase("Açıklama", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .Padding = 5})
+        odaTablosu.AddCell(New PdfPCell(New Phrase("Açıklama", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .Padding = 5})
         ' Alignment 2 is Element.ALIGN_RIGHT.
-        odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = 2, .Padding = 5})
+        odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2, .Padding = 5})
         Dim gecelikAciklama As String = $"Konaklama Süresi: {data.KonaklamaSuresi} Gece x {data.GecelikOdaFiyati:C2}"
         odaTablosu.AddCell(New PdfPCell(New Phrase(gecelikAciklama, fontTabloIcerik)) With {.Padding = 5})
         odaTablosu.AddCell(New PdfPCell(New Phrase(data.ToplamOdaUcreti.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = 2, .Padding = 5})
@@ -626,7 +627,7 @@ Public Class RezervasyonRaporuOlusturucu
     End Sub
 
     Private Sub PdfOlustur_MusteriSatis_Icerik(veriler As List(Of SatisRaporVerisi), raporBasligi As String, musteriAdi As String, odaNo As String, odaAdi As String, document As Document, writer As PdfWriter)
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
         Dim fontBaslik As New Font(bf, 16, Font.BOLD)
         Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
         Dim fontTabloBaslik As New Font(bf, 9, Font.BOLD)
@@ -643,7 +644,7 @@ Public Class RezervasyonRaporuOlusturucu
         tablo.SetWidths({25.0F, 40.0F, 15.0F, 15.0F, 15.0F})
         Dim basliklar = New String() {"Satış Tarihi", "Ürün Adı", "Adet", "Birim Fiyat", "Toplam Tutar"}
         For Each baslikText As String In basliklar
-            Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5}
+            Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5}
             tablo.AddCell(hucre)
         Next
         ' Summed from the unrounded Double amounts. Each row and the total are rounded to two
@@ -691,7 +692,7 @@ Public Class RezervasyonRaporuOlusturucu
 
 
     Private Sub PdfOlustur_KonaklayanListesi_Icerik(veriler As List(Of RaporVerisi), raporBasligi As String, document As Document, writer As PdfWriter)
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
         Dim fontBaslik As New Font(bf, 16, Font.BOLD)
         Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
         Dim fontTabloBaslik As New Font(bf, 9, Font.BOLD)
@@ -703,7 +704,7 @@ Public Class RezervasyonRaporuOlusturucu
         tabloKonaklayanlar.SetWidths({30.0F, 20.0F, 20.0F, 15.0F, 15.0F})
         Dim basliklar = New String() {"Ad Soyad", "Telefon", "T.C. Kimlik No", "Giriş Tarihi", "Çıkış Tarihi"}
         For Each baslikText As String In basliklar
-            Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5}
+            Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5}
             tabloKonaklayanlar.AddCell(hucre)
         Next
         For Each konaklayan In veriler
@@ -750,7 +751,7 @@ Public Class RezervasyonRaporuOlusturucu
             Dim writer As PdfWriter = PdfWriter.GetInstance(document, fs)
             document.Open()
 
-            Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
             Dim fontBaslik As New Font(bf, 16, Font.BOLD)
             Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
             Dim fontTabloBaslik As New Font(bf, 9, Font.BOLD)
@@ -766,7 +767,7 @@ Public Class RezervasyonRaporuOlusturucu
             Dim basliklar = New String() {"Ad Soyad", "Telefon", "T.C. Kimlik No", "Giriş Tarihi", "Çıkış Tarihi"}
             For Each baslikText As String In basliklar
                 Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {
-                    .BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5
+                    .BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5
                 }
                 tabloKonaklayanlar.AddCell(hucre)
             Next
@@ -794,7 +795,7 @@ Public Class RezervasyonRaporuOlusturucu
             Dim writer As PdfWriter = PdfWriter.GetInstance(document, fs)
             document.Open()
 
-            Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
             Dim fontBaslik As New Font(bf, 16, Font.BOLD)
             Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
             Dim fontTabloBaslik As New Font(bf, 9, Font.BOLD)
@@ -812,7 +813,7 @@ Public Class RezervasyonRaporuOlusturucu
 
             Dim basliklar = New String() {"Satış Tarihi", "Ürün Adı", "Adet", "Birim Fiyat", "Toplam Tutar"}
             For Each baslikText As String In basliklar
-                Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5}
+                Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5}
                 tablo.AddCell(hucre)
             Next
 
@@ -850,7 +851,7 @@ Public Class RezervasyonRaporuOlusturucu
             Dim writer As PdfWriter = PdfWriter.GetInstance(document, fs)
             document.Open()
 
-            Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
             Dim fontBaslik As New Font(bf, 16, Font.BOLD)
             Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
             Dim fontTabloBaslik As New Font(bf, 9, Font.BOLD)
@@ -869,7 +870,7 @@ Public Class RezervasyonRaporuOlusturucu
             Dim basliklar = New String() {"Satış Tarihi", "Ürün Adı", "Adet", "Birim Fiyat", "Toplam Tutar"}
             For Each baslikText As String In basliklar
                 Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {
-                    .BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5
+                    .BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_CENTER, .VerticalAlignment = Element.ALIGN_MIDDLE, .Padding = 5
                 }
                 tablo.AddCell(hucre)
             Next
@@ -903,7 +904,7 @@ Public Class RezervasyonRaporuOlusturucu
     ''' (10 and 9 pt).
     ''' </summary>
     Private Sub PdfOlustur_GunlukRapor_Icerik(veriler As List(Of RaporVerisi), raporBasligi As String, document As Document, writer As PdfWriter)
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
         Dim fontBaslik As New Font(bf, 16, Font.BOLD)
         Dim fontTabloBaslik As New Font(bf, 10, Font.BOLD)
         Dim fontTabloIcerik As New Font(bf, 9, Font.NORMAL)
@@ -918,7 +919,7 @@ Public Class RezervasyonRaporuOlusturucu
         Dim basliklar() As String = {"Oda", "Ad Soyad", "Telefon", "T.C. Kimlik No", "Giriş Tarihi", "Çıkış Tarihi"}
         For Each baslikText As String In basliklar
             Dim hucre As New PdfPCell(New Phrase(baslikText, fontTabloBaslik)) With {
-                .BackgroundColor = BaseColor.LIGHT_GRAY,
+                .BackgroundColor = BaseColor.LightGray,
                 .HorizontalAlignment = Element.ALIGN_CENTER,
                 .VerticalAlignment = Element.ALIGN_MIDDLE,
                 .Padding = 5
@@ -948,7 +949,7 @@ Public Class RezervasyonRaporuOlusturucu
         Using fs As New System.IO.FileStream(dosyaYolu, System.IO.FileMode.Create)
             Dim writer As PdfWriter = PdfWriter.GetInstance(document, fs)
             document.Open()
-            Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
             Dim fontBaslik As New Font(bf, 16, Font.BOLD)
             Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
             Dim fontBaslik2 As New Font(bf, 12, Font.BOLD)
@@ -964,8 +965,8 @@ Public Class RezervasyonRaporuOlusturucu
             document.Add(New Paragraph("Konaklama Ücretleri", fontBaslik2) With {.SpacingAfter = 10})
             Dim odaTablosu As New PdfPTable(2) With {.WidthPercentage = 100}
             odaTablosu.SetWidths({85.0F, 15.0F})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Açıklama", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .Padding = 5})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = 2, .Padding = 5})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Açıklama", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .Padding = 5})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2, .Padding = 5})
             Dim gecelikAciklama As String = $"Konaklama Süresi: {data.KonaklamaSuresi} Gece x {data.GecelikOdaFiyati:C2}"
             odaTablosu.AddCell(New PdfPCell(New Phrase(gecelikAciklama, fontTabloIcerik)) With {.Padding = 5})
             odaTablosu.AddCell(New PdfPCell(New Phrase(data.ToplamOdaUcreti.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = 2, .Padding = 5})
@@ -994,7 +995,7 @@ Public Class RezervasyonRaporuOlusturucu
             Dim writer As PdfWriter = PdfWriter.GetInstance(document, fs)
             document.Open()
 
-            Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
             Dim fontBaslik As New Font(bf, 16, Font.BOLD)
             Dim fontAltBaslik As New Font(bf, 10, Font.ITALIC)
             Dim fontBaslik2 As New Font(bf, 12, Font.BOLD)
@@ -1022,10 +1023,10 @@ Public Class RezervasyonRaporuOlusturucu
                 document.Add(New Paragraph("Konaklama Geçmişi", fontBaslik2) With {.SpacingBefore = 15, .SpacingAfter = 10})
                 Dim odaTablosu As New PdfPTable(4) With {.WidthPercentage = 100}
                 odaTablosu.SetWidths({25.0F, 25.0F, 35.0F, 15.0F})
-                odaTablosu.AddCell(New PdfPCell(New Phrase("Giriş Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-                odaTablosu.AddCell(New PdfPCell(New Phrase("Çıkış Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-                odaTablosu.AddCell(New PdfPCell(New Phrase("Oda", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-                odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = Element.ALIGN_RIGHT})
+                odaTablosu.AddCell(New PdfPCell(New Phrase("Giriş Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+                odaTablosu.AddCell(New PdfPCell(New Phrase("Çıkış Tarihi", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+                odaTablosu.AddCell(New PdfPCell(New Phrase("Oda", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+                odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_RIGHT})
 
                 For Each k In data.KonaklamaGecmisi
                     odaTablosu.AddCell(New Phrase(k.GirisTarihi.ToShortDateString(), fontTabloIcerik))
@@ -1052,18 +1053,18 @@ Public Class RezervasyonRaporuOlusturucu
     ''' from the caller but the rows. Dates print with a two-digit year.
     ''' </summary>
     Private Function PdfOlustur_GetSatisTablosu(veriler As List(Of SatisRaporVerisi)) As PdfPTable
-        Dim bf As BaseFont = BaseFont.CreateFont("C:\Windows\Fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
+        Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
         Dim fontTabloBaslik As New Font(bf, 9, Font.BOLD)
         Dim fontTabloIcerik As New Font(bf, 8, Font.NORMAL)
 
         Dim satisTablosu As New PdfPTable(5) With {.WidthPercentage = 100}
         satisTablosu.SetWidths({20.0F, 45.0F, 10.0F, 12.5F, 12.5F})
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Tarih", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Ürün Adı", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Tarih", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Ürün Adı", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
         ' Alignment 1 is Element.ALIGN_CENTER and 2 is Element.ALIGN_RIGHT.
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Adet", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = 1})
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Fiyat", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = 2})
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LIGHT_GRAY, .HorizontalAlignment = 2})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Adet", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 1})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Fiyat", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2})
         For Each satis In veriler
             satisTablosu.AddCell(New Phrase(satis.SatisTarihi.ToString("dd.MM.yy HH:mm"), fontTabloIcerik))
             satisTablosu.AddCell(New Phrase(satis.UrunAdi, fontTabloIcerik))

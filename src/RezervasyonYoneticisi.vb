@@ -298,13 +298,13 @@ Public Class RezervasyonYoneticisi
         ' An id <= 0 returns False without querying, while the error path returns True.
         If odaId <= 0 Then Return False
 
-        ' Any reservation of the room in Temizlikte status counts, whatever its dates.
+        ' Any reservation of the room in TemizlikBekleniyor status counts, whatever its dates.
         Dim sql = "SELECT 1 FROM Rezervasyonlar WHERE OdaId = @odaId AND Durum = @temizlikDurum LIMIT 1"
         Try
             Using con = VeriTabani.BaglantiAc()
                 Using cmd As New SQLiteCommand(sql, con)
                     cmd.Parameters.AddWithValue("@odaId", odaId)
-                    cmd.Parameters.AddWithValue("@temizlikDurum", CInt(RezervasyonDurumu.Temizlikte))
+                    cmd.Parameters.AddWithValue("@temizlikDurum", CInt(RezervasyonDurumu.TemizlikBekleniyor))
                     ' Eğer sonuç Nothing ise kayıt yoktur, değilse kayıt vardır.
                     Return cmd.ExecuteScalar() IsNot Nothing
                 End Using
@@ -361,10 +361,11 @@ Public Class RezervasyonYoneticisi
             Using con = VeriTabani.BaglantiAc()
                 Using cmd = New SQLiteCommand(sql, con)
                     cmd.Parameters.AddWithValue("@odaId", newOdaId)
-                    ' Dates are written as yyyy-MM-dd text, so any time part of newGiris and
-                    ' newCikis is dropped.
-                    cmd.Parameters.AddWithValue("@giris", newGiris.ToString("yyyy-MM-dd"))
-                    cmd.Parameters.AddWithValue("@cikis", newCikis.ToString("yyyy-MM-dd"))
+                    ' Dates are written at midnight in the same form as Ekle writes them, so any
+                    ' time part of newGiris and newCikis is dropped and CakismaVarMi still compares
+                    ' them with other bookings.
+                    cmd.Parameters.AddWithValue("@giris", newGiris.Date)
+                    cmd.Parameters.AddWithValue("@cikis", newCikis.Date)
                     cmd.Parameters.AddWithValue("@rezId", rezId)
                     If yeniFiyat.HasValue Then cmd.Parameters.AddWithValue("@yeniFiyat", yeniFiyat.Value)
 
@@ -681,11 +682,11 @@ WHERE RezId = @rezId"
                     Return False ' Rezervasyon detayı bulunamadıysa işlemi durdur.
                 End If
 
-                ' Closing sets Temizlikte, so IsOdaTemizlikteMi reports the room until
-                ' TemizlikTamamlandi moves the reservation to Kapandi.
+                ' Closing sets TemizlikBekleniyor, so IsOdaTemizlikteMi reports the room until
+                ' TemizlikTamamlandi moves the reservation to IslemTamamlandi.
                 Const sql As String = "UPDATE Rezervasyonlar SET Durum = @yeniDurum, TahsilEdilenTutar = @tutar WHERE RezId = @rezId"
                 Using cmd As New SQLiteCommand(sql, con)
-                    cmd.Parameters.AddWithValue("@yeniDurum", CInt(RezervasyonDurumu.Temizlikte))
+                    cmd.Parameters.AddWithValue("@yeniDurum", CInt(RezervasyonDurumu.TemizlikBekleniyor))
                     cmd.Parameters.AddWithValue("@tutar", tahsilEdilecekTutar)
                     cmd.Parameters.AddWithValue("@rezId", rezId)
                     Return cmd.ExecuteNonQuery() > 0
@@ -754,7 +755,7 @@ WHERE RezId = @rezId"
     ''' <param name="yeniCikisTarihi">Rezervasyonun yeni çıkış tarihi.</param>
     ''' <returns>İşlem başarılıysa true, değilse false döndürür.</returns>
     Public Function ErkenCikisYapVeKapat(rezId As Integer, yeniCikisTarihi As Date) As Boolean
-        ' Status goes to Temizlikte, not Kapandi, the same as in Kapat; TemizlikTamamlandi does
+        ' Status goes to TemizlikBekleniyor, not IslemTamamlandi, the same as in Kapat; TemizlikTamamlandi does
         ' the final step.
         Try
             ' Bu metodun işi, önce yeni tarihe göre ücreti yeniden hesaplamak, sonra kapatmaktır.
@@ -784,7 +785,7 @@ WHERE RezId = @rezId"
                 Const sql As String = "UPDATE Rezervasyonlar SET CikisTarihi = @cikis, Durum = @yeniDurum, TahsilEdilenTutar = @tutar WHERE RezId = @rezId"
                 Using cmd As New SQLiteCommand(sql, con)
                     cmd.Parameters.AddWithValue("@cikis", yeniCikisTarihi)
-                    cmd.Parameters.AddWithValue("@yeniDurum", CInt(RezervasyonDurumu.Temizlikte))
+                    cmd.Parameters.AddWithValue("@yeniDurum", CInt(RezervasyonDurumu.TemizlikBekleniyor))
                     cmd.Parameters.AddWithValue("@tutar", yeniToplamTutar)
                     cmd.Parameters.AddWithValue("@rezId", rezId)
                     Return cmd.ExecuteNonQuery() > 0
@@ -902,14 +903,14 @@ WHERE RezId = @rezId"
     Public Function TemizlikTamamlandi(rezId As Integer) As Boolean
         Try
             Using con = VeriTabani.BaglantiAc()
-                ' The Durum = Temizlikte condition makes this a one-way step. A reservation in any
+                ' The Durum = TemizlikBekleniyor condition makes this a one-way step. A reservation in any
                 ' other status, including one already moved on by an earlier call, is left
                 ' unchanged and False comes back.
                 Const sql = "UPDATE Rezervasyonlar SET Durum = @yeniDurum WHERE RezId = @rezId AND Durum = @eskiDurum"
                 Using cmd As New SQLiteCommand(sql, con)
-                    cmd.Parameters.AddWithValue("@yeniDurum", CInt(RezervasyonDurumu.Kapandi))
+                    cmd.Parameters.AddWithValue("@yeniDurum", CInt(RezervasyonDurumu.IslemTamamlandi))
                     cmd.Parameters.AddWithValue("@rezId", rezId)
-                    cmd.Parameters.AddWithValue("@eskiDurum", CInt(RezervasyonDurumu.Temizlikte))
+                    cmd.Parameters.AddWithValue("@eskiDurum", CInt(RezervasyonDurumu.TemizlikBekleniyor))
                     Return cmd.ExecuteNonQuery() > 0
                 End Using
             End Using

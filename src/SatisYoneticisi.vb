@@ -77,7 +77,7 @@ Public Class SatisYoneticisi
                         While reader.Read()
                             ' Every row without a picture refers to the same placeholder byte
                             ' array.
-                            Dim resimData As Byte() = If(reader.IsDBNull("Resim"), defaultByte, CType(reader("Resim"), Byte()))
+                            Dim resimData As Byte() = If(reader.IsDBNull(reader.GetOrdinal("Resim")), defaultByte, CType(reader("Resim"), Byte()))
 
                             ' DataTable'a yeni satır ekle
                             dt.Rows.Add(
@@ -87,7 +87,7 @@ Public Class SatisYoneticisi
                                 Convert.ToInt32(reader("Adet")),
                                 Convert.ToDouble(reader("ToplamTutar")),
                                 CDate(reader("SatisTarihi")),
-                                reader.GetInt32("SatisId") ' Gizli ID sütunu
+                                reader.GetInt32(reader.GetOrdinal("SatisId")) ' Gizli ID sütunu
                             )
                         End While
                     End Using

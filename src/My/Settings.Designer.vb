@@ -638,6 +638,18 @@ Namespace My
                 Me("CocukMaksYasi") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8085/drive/v3/")>  _
+        Public Property DriveSunucuAdresi() As String
+            Get
+                Return CType(Me("DriveSunucuAdresi"),String)
+            End Get
+            Set
+                Me("DriveSunucuAdresi") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

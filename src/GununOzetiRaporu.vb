@@ -1,0 +1,11 @@
+''' <summary>
+''' RaporRepository.GetirGununOzeti'nin doldurduğu günlük özet. Listeler nesneyle birlikte boş
+''' olarak oluşur, böylece hata durumunda dönen rapor da sessiz bir gün gibi okunur.
+''' </summary>
+Public Class GununOzetiRaporu
+    Public Property Girisler As New List(Of Form1.GunlukAksiyon)
+    Public Property Cikislar As New List(Of Form1.GunlukAksiyon)
+    Public Property TemizlikBekleyenler As New List(Of Form1.GunlukAksiyon)
+    ' (OdaNumarasi, OdaAdi)
+    Public Property BosOdaListesi As New List(Of (String, String))
+End Class

@@ -1,0 +1,150 @@
+' Issue 5: admin password helpers, local backup and restore, Drive backup against the
+' replacement server (stubs/DriveSunucusu, started in-process here).
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+Imports System.Threading.Tasks
+
+Public Class AyarlarYedeklemeTests
+
+    Private Shared ReadOnly Ayarlar As Global.Sollavio.My.MySettings = Global.Sollavio.My.MySettings.Default
+    Private Const YEDEK_ADI As String = "^OtelKiralama_\d{4}-\d{2}-\d{2}_\d{2}-\d{2}-\d{2}\.db$"
+
+    <Fact>
+    Public Sub SifreKurallari_HerKuralAyriNedenleReddeder()
+        Dim hata As String = Nothing
+        Assert.False(GuvenlikYardimcisi.SifreGecerliMi("Kisa1", hata))
+        Assert.Contains("8 karakter", hata)
+        Assert.False(GuvenlikYardimcisi.SifreGecerliMi("kucukharf1", hata))
+        Assert.Contains("büyük harf", hata)
+        Assert.False(GuvenlikYardimcisi.SifreGecerliMi("BUYUKHARF1", hata))
+        Assert.Contains("küçük harf", hata)
+        Assert.False(GuvenlikYardimcisi.SifreGecerliMi("Rakamsizsifre", hata))
+        Assert.Contains("rakam", hata)
+        Assert.True(GuvenlikYardimcisi.SifreGecerliMi("Gizli123", hata))
+    End Sub
+
+    <Fact>
+    Public Sub SifreHash_DogruSifreTutarYanlisTutmaz_TuzHerSeferindeFarkli()
+        Dim kayitli = GuvenlikYardimcisi.SifreyiHashleIleSalt("Gizli123")
+        Assert.True(GuvenlikYardimcisi.SifreDogrula("Gizli123", kayitli))
+        Assert.False(GuvenlikYardimcisi.SifreDogrula("gizli123", kayitli))
+        Assert.NotEqual(kayitli, GuvenlikYardimcisi.SifreyiHashleIleSalt("Gizli123"))
+        Assert.DoesNotContain("Gizli123", kayitli)
+        ' No password set yet (FormSifreDogrulama with an empty AdminSifreHash).
+        Assert.False(GuvenlikYardimcisi.SifreDogrula("Gizli123", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Sifrele_SifreCoz_GeriDonusturur_BosMetinBosKalir()
+        Dim soru = "İlk evcil hayvanınızın adı?"
+        Dim sifreli = GuvenlikYardimcisi.Sifrele(soru)
+        Assert.NotEqual(soru, sifreli)
+        Assert.Equal(soru, GuvenlikYardimcisi.SifreCoz(sifreli))
+        Assert.Equal("", GuvenlikYardimcisi.SifreCoz(""))
+    End Sub
+
+    ''' <summary>
+    ''' The local backup as Form1's timer takes it, then FormGeriYukleme lists it and restores it.
+    ''' Application.Restart cannot run inside the test runner's AppDomain (no entry assembly), so
+    ''' it throws there and the form's own Catch reports it; everything before it runs as written.
+    ''' </summary>
+    <Fact>
+    Public Sub YerelYedek_GeriYukleme_YedektenSonrakiVeriGider()
+        Dim klasor = TestOrtami.YeniVeritabani()
+        Ayarlar.YerelYedeklemeYolu = Path.Combine(klasor, "yedekler")
+        Using sunucu = SunucuBaslat(klasor)
+            Using yedekFormu As New FormYedekleme()
+                Bekle(yedekFormu.SadeceYerelYedekYap(AyarlarHelper.GetAktifYerelYedekYolu(), False))
+            End Using
+            Dim yedekler = Directory.GetFiles(Ayarlar.YerelYedeklemeYolu)
+            Assert.Single(yedekler)
+            Assert.Matches(YEDEK_ADI, Path.GetFileName(yedekler(0)))
+
+            Dim oncekiSayi = TestOrtami.Sayi("SELECT COUNT(*) FROM GiderKategorileri")
+            Using conn = VeriTabani.BaglantiAc()
+                Using cmd As New SQLiteCommand("INSERT INTO GiderKategorileri (KategoriAdi) VALUES (@ad)", conn)
+                    cmd.Parameters.AddWithValue("@ad", "Yedekten sonra")
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+
+            ' Restart would relaunch the runner if this ran in the entry AppDomain.
+            Assert.Null(Assembly.GetEntryAssembly())
+            Using mesajlar As New MesajYanitlayici(DialogResult.Yes), frm As New FormGeriYukleme()
+                frm.Show()
+                Bekle(Function() frm.lblDurum.Text.StartsWith("Toplam"))
+                Assert.Equal(1, frm.lvYedekler.Items.Count)
+                frm.lvYedekler.Items(0).Selected = True
+                frm.btnGeriYukle.PerformClick()
+                Assert.Contains(mesajlar.Mesajlar, Function(m) m.StartsWith("Geri yükleme başarıyla tamamlandı"))
+            End Using
+
+            Assert.Equal(oncekiSayi, TestOrtami.Sayi("SELECT COUNT(*) FROM GiderKategorileri"))
+            Assert.True(File.Exists(VeriTabani.VeritabaniYolu & ".onceki"))
+            Assert.True(File.Exists(yedekler(0)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The Drive backup as Form1's timer takes it, then list, download and delete through
+    ''' GoogleDriveHelper as FormGeriYukleme calls it.
+    ''' </summary>
+    <Fact>
+    Public Sub DriveYedek_ListeleIndirSil_SunucuyaKarsi()
+        Dim klasor = TestOrtami.YeniVeritabani()
+        Using sunucu = SunucuBaslat(klasor)
+            Using yedekFormu As New FormYedekleme()
+                Bekle(yedekFormu.SadeceDriveYedekYap(False))
+            End Using
+
+            Dim servis = Bekle(GoogleDriveHelper.ConnectToDrive())
+            Assert.NotNull(servis)
+            Dim liste = Bekle(GoogleDriveHelper.ListBackupFiles(servis))
+            Assert.Single(liste)
+            Assert.Matches(YEDEK_ADI, liste(0).Name)
+            Assert.Equal(New FileInfo(VeriTabani.VeritabaniYolu).Length, liste(0).Size)
+            Assert.True(liste(0).CreatedTimeDateTimeOffset.HasValue)
+
+            Dim indirilen = Path.Combine(klasor, "indirilen.db")
+            Assert.True(Bekle(GoogleDriveHelper.DownloadFile(servis, liste(0), indirilen)))
+            Assert.Equal(File.ReadAllBytes(VeriTabani.VeritabaniYolu), File.ReadAllBytes(indirilen))
+
+            Assert.True(Bekle(GoogleDriveHelper.DeleteFile(servis, liste(0).Id)))
+            Assert.Empty(Bekle(GoogleDriveHelper.ListBackupFiles(servis)))
+            Assert.False(Bekle(GoogleDriveHelper.DeleteFile(servis, liste(0).Id)))
+        End Using
+    End Sub
+
+    Private Shared Function SunucuBaslat(klasor As String) As DriveSunucusu.Sunucu
+        Dim dinleyici As New TcpListener(IPAddress.Loopback, 0)
+        dinleyici.Start()
+        Dim port = CType(dinleyici.LocalEndpoint, IPEndPoint).Port
+        dinleyici.Stop()
+        Dim sunucu As New DriveSunucusu.Sunucu(Path.Combine(klasor, "drive"), port)
+        sunucu.Baslat()
+        Ayarlar.DriveSunucuAdresi = sunucu.Adres
+        Return sunucu
+    End Function
+
+    ' Pumps the message loop while waiting, so the forms' Await continuations can run.
+    Private Shared Sub Bekle(kosul As Func(Of Boolean))
+        Dim bitis = DateTime.Now.AddSeconds(30)
+        While Not kosul()
+            If DateTime.Now > bitis Then Throw New TimeoutException()
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    Private Shared Sub Bekle(gorev As Task)
+        Bekle(Function() gorev.IsCompleted)
+        gorev.GetAwaiter().GetResult()
+    End Sub
+
+    Private Shared Function Bekle(Of T)(gorev As Task(Of T)) As T
+        Bekle(Function() gorev.IsCompleted)
+        Return gorev.GetAwaiter().GetResult()
+    End Function
+End Class

@@ -1,0 +1,121 @@
+Public Class MusteriOdaUrunTests
+    Private Shared Function MusteriEkle(ad As String, tel As String, tc As String) As Integer
+        Dim sonuc = MusteriYoneticisi.YeniAnaMusteriOlustur(ad, tel, tc, "", "", New Date(1980, 1, 1), "Erkek")
+        Assert.True(sonuc.Basarili, sonuc.Mesaj)
+        Return sonuc.SonucID
+    End Function
+
+    <Fact>
+    Public Sub Musteri_EkleAraGuncelleSil_BenzersizlikVeAileReisiKurali()
+        TestOrtami.YeniVeritabani()
+        Dim ali = MusteriEkle("Ali Veli", "5551112233", "12345678901")
+        Dim ayse = MusteriEkle("Ayşe Kaya", "5554445566", "10987654321")
+
+        Dim ikinci = MusteriYoneticisi.YeniAnaMusteriOlustur("Başka Biri", "5559990000", "12345678901", "", "", New Date(1990, 1, 1), "Kadın")
+        Assert.False(ikinci.Basarili)
+
+        Dim bulunan = MusteriYoneticisi.MusteriAra("ali", "555111", "123", False)
+        Assert.Equal(1, bulunan.Rows.Count)
+        Assert.Equal(ali, Convert.ToInt32(bulunan.Rows(0)("MusteriId")))
+
+        Dim guncelle = MusteriYoneticisi.Guncelle(ayse, "Ayşe Demir", "5554445566", "10987654321", "", "", New Date(1985, 5, 5), "Kadın")
+        Assert.True(guncelle.Basarili, guncelle.Mesaj)
+        Assert.Equal("Ayşe Demir", MusteriYoneticisi.GetirTekMusteriAlani(ayse, "AdSoyad").ToString())
+
+        Assert.True(MusteriYoneticisi.AileUyesiEkle(ali, "Zeynep Veli", "", "", "", "", New Date(2010, 2, 2), "Kadın", 3, "Kızı"))
+        Dim reddedilen = MusteriYoneticisi.Sil(ali)
+        Assert.False(reddedilen.Basarili)
+        Assert.NotNull(MusteriYoneticisi.GetirTekMusteriAlani(ali, "AdSoyad"))
+
+        Assert.True(MusteriYoneticisi.Sil(ayse).Basarili)
+        Assert.Equal(0, MusteriYoneticisi.MusteriAra("", "", "10987654321", False).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Aile_UyeEklemeYakinlikTekEsVeAiledenCikarma()
+        TestOrtami.YeniVeritabani()
+        Dim anne = MusteriEkle("Fatma Yıldız", "5551230000", "")
+        Assert.True(MusteriYoneticisi.AileUyesiEkle(anne, "Mehmet Yıldız", "", "", "", "", New Date(1978, 3, 3), "Erkek", 1, "Eşi"))
+        Assert.True(MusteriYoneticisi.AileUyesiEkle(anne, "Can Yıldız", "", "", "", "", New Date(2012, 4, 4), "Erkek", 2, "Oğlu"))
+        Dim uyeler = MusteriYoneticisi.GetAileUyeleri(anne)
+        Dim es = uyeler.First(Function(u) u.AdSoyad = "Mehmet Yıldız").MusteriId
+        Dim ogul = uyeler.First(Function(u) u.AdSoyad = "Can Yıldız").MusteriId
+
+        ' İkinci bir eş reddedilir, mevcut eşin yeniden doğrulanması geçer.
+        Assert.False(MusteriYoneticisi.IliskiGecerliMi(anne, ogul, 1).Basarili)
+        Assert.True(MusteriYoneticisi.IliskiGecerliMi(anne, es, 1).Basarili)
+
+        ' Annenin eşi, oğlun babasıdır: ilişki motoru bunu zincirden çıkarır.
+        Dim iliskiler = MusteriYoneticisi.AileUyeleriniGetir(ogul)
+        Dim yakinlik = iliskiler.Rows.Cast(Of DataRow)().ToDictionary(Function(r) CInt(r("MusteriId")), Function(r) r("Yakinlik").ToString())
+        Assert.Equal(2, yakinlik.Count)
+        Assert.NotEqual("Aile Üyesi", yakinlik(es))
+
+        Assert.False(MusteriYoneticisi.AiledenCikar(anne).Basarili)
+        Assert.True(MusteriYoneticisi.AiledenCikar(ogul).Basarili)
+        Assert.Equal(1, MusteriYoneticisi.AileUyeleriniGetir(anne).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub OdaVeOdaTipi_EkleSilKurallari()
+        TestOrtami.YeniVeritabani()
+        OdaTipiYoneticisi.Insert(New OdaTipiDto With {.TipAdi = "Aile", .TabanFiyat = 1500D, .Kapasite = 4, .StandartKisiSayisi = 2})
+        Dim tip = OdaTipiYoneticisi.GetAll().First(Function(t) t.TipAdi = "Aile")
+        Dim odaId = OdaYoneticisi.InsertReturningId("101", "Deniz", tip.TipId, "1")
+        Assert.True(OdaYoneticisi.ExistsNumara("101"))
+        Assert.False(OdaYoneticisi.ExistsNumara("101", odaId))
+        Assert.True(OdaTipiYoneticisi.IsTypeUsedByRoom(tip.TipId))
+
+        Dim musteri = MusteriEkle("Oda Misafiri", "5550000001", "")
+        Using conn = VeriTabani.BaglantiAc()
+            Using cmd As New SQLiteCommand("INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi) VALUES (@o, @m, @g, @c)", conn)
+                cmd.Parameters.AddWithValue("@o", odaId)
+                cmd.Parameters.AddWithValue("@m", musteri)
+                cmd.Parameters.AddWithValue("@g", Date.Today.ToString("yyyy-MM-dd"))
+                cmd.Parameters.AddWithValue("@c", Date.Today.AddDays(2).ToString("yyyy-MM-dd"))
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Assert.True(OdaTipiYoneticisi.IsTypeUsedInActiveReservation(tip.TipId))
+
+        ' FormOdaEkle'nin Sil düğmesi: rezervasyonlu oda silinmez, boş oda onayla silinir.
+        Dim bosOda = OdaYoneticisi.InsertReturningId("102", "Orman", tip.TipId, "1")
+        Using yanit As New MesajYanitlayici(DialogResult.Yes)
+            For Each id In {odaId, bosOda}
+                Using frm As New FormOdaEkle With {.OdaId = id}
+                    frm.Show()
+                    frm.btnSil.PerformClick()
+                End Using
+            Next
+            Assert.Contains(yanit.Mesajlar, Function(m) m.Contains("rezervasyon"))
+        End Using
+        Assert.NotNull(OdaYoneticisi.GetById(odaId))
+        Assert.False(OdaYoneticisi.ExistsNumara("102"))
+    End Sub
+
+    <Fact>
+    Public Sub Urun_EkleAyniAdSatilanUrunSilinmez()
+        TestOrtami.YeniVeritabani()
+        Dim yonetici As New UrunYoneticisi()
+        Dim kategori = Convert.ToInt32(yonetici.KategorileriGetir().Rows(0)("KategoriId"))
+        Dim cay = CInt(yonetici.UrunEkle("Çay", 20, kategori, Nothing))
+        Dim kola = CInt(yonetici.UrunEkle("Kola", 40, kategori, Nothing))
+        Assert.True(yonetici.UrunVarMi("Çay"))
+        Assert.False(yonetici.UrunVarMi("Çay", cay))
+
+        Dim musteri = MusteriEkle("Satış Müşterisi", "5550000002", "")
+        Dim rezId As Long
+        Using conn = VeriTabani.BaglantiAc()
+            Using cmd As New SQLiteCommand("INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi) VALUES (1, @m, @g, @g); SELECT last_insert_rowid();", conn)
+                cmd.Parameters.AddWithValue("@m", musteri)
+                cmd.Parameters.AddWithValue("@g", Date.Today.ToString("yyyy-MM-dd"))
+                rezId = Convert.ToInt64(cmd.ExecuteScalar())
+            End Using
+        End Using
+        yonetici.SatisEkleVeyaGuncelle(musteri, cay, 2, CInt(rezId))
+
+        Assert.NotEqual(String.Empty, yonetici.UrunSil(cay))
+        Assert.Equal(String.Empty, yonetici.UrunSil(kola))
+        Assert.Equal(1, yonetici.UrunleriGetir().Rows.Count)
+    End Sub
+End Class

@@ -1,0 +1,199 @@
+Imports System.Text.RegularExpressions
+Imports UglyToad.PdfPig.DocumentLayoutAnalysis.TextExtractor
+
+' Issue 8: the PDF report builders, as Form1, FormRezervasyon, FormPrintableCalendar and
+' FormJandarmaRaporu call them, on rooms, guests and stays made here.
+Public Class RaporPdfTests
+
+    <Fact>
+    Public Sub GunlukKonaklamaRaporu_CheckInYapilmisKonaklayanlar()
+        TestOrtami.YeniVeritabani()
+        Dim gun As New Date(2026, 3, 10)
+        Dim deniz = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "101", "Deniz")
+        Dim bahce = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "102", "Bahçe")
+        Dim ayse = Musteri("Ayşe Yılmaz"), mehmet = Musteri("Mehmet Öztürk"), zeynep = Musteri("Zeynep Kaya"), ali = Musteri("Ali Çelik")
+        Rezervasyon(deniz, gun.AddDays(-1), gun.AddDays(2), True, 0, 0, ayse, mehmet)
+        Rezervasyon(bahce, gun, gun.AddDays(1), True, 0, 0, zeynep)
+        Rezervasyon(bahce, gun.AddDays(-2), gun.AddDays(3), False, 0, 0, ali) ' check-in yok
+
+        Dim sonuc = New RezervasyonRaporuOlusturucu().GunlukKonaklamaRaporuOlustur_Hafiza(gun)
+        Assert.True(sonuc.Success, sonuc.Message)
+        Dim metin = PdfMetni(sonuc.PdfBytes, 1)
+        Assert.Contains("101 - Deniz", metin)
+        Assert.Contains("Ayşe Yılmaz", metin)
+        Assert.Contains("Mehmet Öztürk", metin)
+        Assert.Contains("Zeynep Kaya", metin)
+        Assert.DoesNotContain("Ali Çelik", metin)
+
+        ' Nobody stays the day before: no PDF, a message instead.
+        Dim bos = New RezervasyonRaporuOlusturucu().GunlukKonaklamaRaporuOlustur_Hafiza(gun.AddDays(-5))
+        Assert.False(bos.Success)
+        Assert.Null(bos.PdfBytes)
+    End Sub
+
+    <Fact>
+    Public Sub FolyoRaporlari_DordPdfTutarlarla()
+        TestOrtami.YeniVeritabani()
+        Dim deniz = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "101", "Deniz")
+        Dim ayse = Musteri("Ayşe Yılmaz"), mehmet = Musteri("Mehmet Öztürk")
+        ' 3 nights x 750,00 + 2 x 35,00 coffee = 2320,00, paid and closed (Durum 1).
+        Dim rezId = Rezervasyon(deniz, New Date(2026, 3, 9), New Date(2026, 3, 12), True, 1, 2320, ayse, mehmet)
+        Dim urun = Ekle("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES (@p0, @p1)", "Türk Kahvesi", 35.0)
+        Ekle("INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, 2, @p3)", rezId, ayse, urun, New Date(2026, 3, 10, 9, 30, 0))
+        Dim olusturucu As New RezervasyonRaporuOlusturucu()
+
+        Dim liste = olusturucu.KonaklayanListesiOlustur_Hafiza(rezId, "101", "Deniz")
+        Assert.True(liste.Success, liste.Message)
+        Dim metin = PdfMetni(liste.PdfBytes, 1)
+        Assert.Contains("Oda 101 (Deniz)", metin)
+        Assert.Contains("Mehmet Öztürk", metin)
+
+        Dim satis = olusturucu.MusteriSatisDokumuOlustur_Hafiza(rezId, "Ayşe Yılmaz", "101", "Deniz")
+        Assert.True(satis.Success, satis.Message)
+        metin = PdfMetni(satis.PdfBytes, 1)
+        Assert.Contains("Türk Kahvesi", metin)
+        Assert.Contains(70.0.ToString("C2"), metin)
+
+        Dim folyo = olusturucu.AktifKonaklamaDokumuOlustur_Hafiza(rezId, "101", "Deniz")
+        Assert.True(folyo.Success, folyo.Message)
+        metin = PdfMetni(folyo.PdfBytes, 1)
+        Assert.Contains("3 Gece", metin)
+        Assert.Contains(2320D.ToString("C2"), metin)
+
+        Dim genel = olusturucu.GenelMusteriRaporuOlustur_Hafiza(ayse)
+        Assert.True(genel.Success, genel.Message)
+        metin = PdfMetni(genel.PdfBytes, 1)
+        Assert.Contains("Toplam Konaklama Sayısı: 1 kez", metin)
+        Assert.Contains((2320D + 70D).ToString("C2"), metin)
+    End Sub
+
+    <Fact>
+    Public Sub YazdirilabilirTakvim_AyPlaniVeOdaAyi()
+        TestOrtami.YeniVeritabani()
+        ' 5 rooms come with the database; 20 rooms at 18 a page make two pages.
+        Dim ilkOda As Long = 0
+        For i = 1 To 15
+            Dim oda = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", (100 + i).ToString(), "Oda " & (100 + i))
+            If ilkOda = 0 Then ilkOda = oda
+        Next
+        Dim ayBasi As New Date(Date.Today.Year, Date.Today.Month, 1)
+        Rezervasyon(1, ayBasi.AddDays(2), ayBasi.AddDays(5), True, 0, 0, Musteri("Ayşe Yılmaz"))
+        Rezervasyon(ilkOda, ayBasi.AddDays(3), ayBasi.AddDays(4), False, 0, 0, Musteri("Zeynep Kaya"))
+
+        Dim metinler As List(Of String)
+        Using yanitlayici As New MesajYanitlayici(), frm As New FormPrintableCalendar()
+            frm.Show()
+            Application.DoEvents()
+            metinler = Onizlemeler(Sub()
+                                       frm.btnYazdir.PerformClick()
+                                       frm.btnOdaSablonuYazdir.PerformClick() ' the first room, "Oda 1"
+                                   End Sub)
+            Assert.Empty(yanitlayici.Mesajlar)
+        End Using
+
+        Assert.Equal(2, metinler.Count)
+        Assert.Contains("Sayfa sayısı: 2", metinler(0))
+        Assert.Contains("Yılma", metinler(0)) ' narrow day cells wrap "A. Yılmaz"
+        Assert.Contains("Kaya", metinler(0))
+        Assert.Contains("Sayfa sayısı: 1", metinler(1))
+        Assert.Contains("A. Yılmaz", metinler(1))
+        Assert.Contains("(Giriş)", metinler(1))
+        Assert.DoesNotContain("Z. Kaya", metinler(1))
+    End Sub
+
+    <Fact>
+    Public Sub JandarmaListesi_AraliktakiHerKonaklamaBirSatir()
+        TestOrtami.YeniVeritabani()
+        Dim deniz = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "101", "Deniz")
+        Dim bahce = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "102", "Bahçe")
+        Dim ayse = Musteri("Ayşe Yılmaz"), mehmet = Musteri("Mehmet Öztürk"), zeynep = Musteri("Zeynep Kaya")
+        Dim ali = Musteri("Ali Çelik"), can = Musteri("Can Demir")
+        Dim baslangic As New Date(2026, 3, 10), bitis As New Date(2026, 3, 15)
+        Rezervasyon(deniz, New Date(2026, 3, 8), New Date(2026, 3, 11), True, 0, 0, ayse, mehmet) ' içeri taşan
+        Rezervasyon(bahce, New Date(2026, 3, 12), New Date(2026, 3, 14), True, 0, 0, zeynep)
+        Rezervasyon(deniz, New Date(2026, 3, 15), New Date(2026, 3, 17), False, 0, 0, can) ' son gün giriş
+        Rezervasyon(bahce, New Date(2026, 3, 1), New Date(2026, 3, 5), True, 0, 0, ayse) ' önce
+        Rezervasyon(deniz, New Date(2026, 3, 20), New Date(2026, 3, 22), False, 0, 0, ali) ' sonra
+
+        ' As FormJandarmaRaporu: every guest, then one guest (whose reservation brings the roommate).
+        Dim dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis)
+        Dim metin = PdfMetni(PdfRaporlayici.JandarmaListesiPdfOlustur(dt, baslangic, bitis), 1)
+        Assert.Equal(4, dt.Rows.Count)
+        For Each ad In {"Ayşe Yılmaz", "Mehmet Öztürk", "Zeynep Kaya", "Can Demir"}
+            Assert.Equal(1, Regex.Matches(metin, ad).Count)
+        Next
+        Assert.DoesNotContain("Ali Çelik", metin)
+        Assert.Contains("Bahçe", metin)
+        Assert.Contains("12.03.2026", metin)
+
+        dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis, CInt(mehmet))
+        metin = PdfMetni(PdfRaporlayici.JandarmaListesiPdfOlustur(dt, baslangic, bitis), 1)
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Contains("Ayşe Yılmaz", metin)
+        Assert.DoesNotContain("Zeynep Kaya", metin)
+
+        ' A range with no stay gives no row, which the form reports instead of building a PDF.
+        Assert.Equal(0, MusteriYoneticisi.GetirJandarmaListesi(New Date(2026, 4, 1), New Date(2026, 4, 30)).Rows.Count)
+    End Sub
+
+    ' --- yardımcılar ---
+
+    ' Opens with the PDF package's reader, checks the page count and returns the pages' text.
+    Private Shared Function PdfMetni(pdf As Byte(), beklenenSayfa As Integer) As String
+        Assert.Equal(beklenenSayfa, New iTextSharp.text.pdf.PdfReader(pdf).NumberOfPages)
+        Using belge = UglyToad.PdfPig.PdfDocument.Open(pdf)
+            Return String.Join(vbLf, belge.GetPages().Select(Function(s) ContentOrderTextExtractor.GetText(s)))
+        End Using
+    End Function
+
+    ' Runs islem and returns the text of every FormPdfOnizleme it opens (closing each), answering
+    ' the room dialog of FormPrintableCalendar with OK.
+    Private Shared Function Onizlemeler(islem As Action) As List(Of String)
+        Dim metinler As New List(Of String)
+        Using zamanlayici As New Timer With {.Interval = 50}
+            AddHandler zamanlayici.Tick,
+                Sub()
+                    For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                        If Not f.Visible OrElse f.DialogResult <> DialogResult.None Then Continue For
+                        If TypeOf f Is FormPdfOnizleme Then
+                            metinler.Add(f.Controls.OfType(Of TextBox)().First().Text)
+                            f.DialogResult = DialogResult.Cancel
+                        ElseIf f.Text = "Oda Takvimi Yazdır" Then
+                            f.DialogResult = DialogResult.OK
+                        End If
+                    Next
+                End Sub
+            zamanlayici.Start()
+            islem()
+        End Using
+        Return metinler
+    End Function
+
+    Private Shared Function Ekle(sql As String, ParamArray degerler() As Object) As Long
+        Using conn = VeriTabani.BaglantiAc()
+            Using cmd As New SQLiteCommand(sql, conn)
+                For i = 0 To degerler.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, degerler(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+            Using cmd As New SQLiteCommand("SELECT last_insert_rowid()", conn)
+                Return Convert.ToInt64(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Musteri(adSoyad As String) As Long
+        Return Ekle("INSERT INTO Musteriler (AdSoyad, TcKimlik, Telefon) VALUES (@p0, @p1, '05321234567')", adSoyad, (10000000000L + adSoyad.Length).ToString())
+    End Function
+
+    ' A stay at 750,00 a night whose guests are the main guest and the others given.
+    Private Shared Function Rezervasyon(odaId As Long, giris As Date, cikis As Date, checkIn As Boolean, durum As Integer, tahsil As Double, anaMusteri As Long, ParamArray digerleri() As Long) As Long
+        Dim rezId = Ekle("INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi, OdaFiyati, CheckInYapildi, Durum, TahsilEdilenTutar) VALUES (@p0, @p1, @p2, @p3, 750, @p4, @p5, @p6)",
+                         odaId, anaMusteri, giris, cikis, If(checkIn, 1, 0), durum, tahsil)
+        For Each m In {anaMusteri}.Concat(digerleri)
+            Ekle("INSERT INTO Konaklayanlar (RezId, MusteriId) VALUES (@p0, @p1)", rezId, m)
+        Next
+        Return rezId
+    End Function
+End Class

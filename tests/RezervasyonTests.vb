@@ -1,0 +1,218 @@
+' Reservations: overlap, price with campaigns, check-in and cleaning rules, closing, drag updates
+' and the folio's sales grid, through the managers and forms the program uses.
+Public Class RezervasyonTests
+
+    Private Shared ReadOnly Bugun As Date = Date.Today
+
+    ''' <summary>
+    ''' A fresh database with one room type (base 1000 for 2, extra adult 200, capacity 3) on every
+    ''' room, and one customer. Returns the first two rooms and the customer.
+    ''' </summary>
+    Private Shared Function Kur() As (OdaA As Integer, OdaB As Integer, MusteriId As Integer)
+        TestOrtami.YeniVeritabani()
+        Calistir("INSERT INTO OdaTipleri (TipAdi, TabanFiyat, Kapasite, EkstraYetiskinUcreti, CocukUcreti, StandartKisiSayisi, MaxBebek) VALUES ('Aile', 1000, 3, 200, 100, 2, 1)")
+        Calistir("UPDATE Odalar SET TipId = (SELECT MAX(TipId) FROM OdaTipleri)")
+        Calistir("INSERT INTO Musteriler (AdSoyad, Telefon, IsAnaMusteri) VALUES ('Ali Veli', '5550000000', 1)")
+        Dim odaA = CInt(TestOrtami.Sayi("SELECT MIN(OdaId) FROM Odalar"))
+        Dim odaB = CInt(TestOrtami.Sayi($"SELECT MIN(OdaId) FROM Odalar WHERE OdaId > {odaA}"))
+        Return (odaA, odaB, CInt(TestOrtami.Sayi("SELECT MAX(MusteriId) FROM Musteriler")))
+    End Function
+
+    Private Shared Sub Calistir(sql As String)
+        Using conn = VeriTabani.BaglantiAc()
+            Using cmd As New SQLiteCommand(sql, conn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Deger(sql As String) As Object
+        Using conn = VeriTabani.BaglantiAc()
+            Using cmd As New SQLiteCommand(sql, conn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Rezervasyon(odaId As Integer, musteriId As Integer, giris As Date, cikis As Date, Optional fiyat As Decimal = 500D) As Integer
+        Return New RezervasyonYoneticisi().Ekle(odaId, musteriId, giris, cikis, 2, 0, 0, False, 0D, fiyat, New List(Of Integer) From {musteriId}, Nothing)
+    End Function
+
+    <Fact>
+    Public Sub CakismaVarMi_OrtakGeceCakisir_AyniGunDevirVeBaskaOdaSerbest()
+        Dim k = Kur()
+        Dim ry As New RezervasyonYoneticisi()
+        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(10), Bugun.AddDays(13))
+
+        Assert.True(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(12), Bugun.AddDays(14), -1))
+        Assert.True(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(8), Bugun.AddDays(11), -1))
+        ' Leaving on the day the other arrives, in either order, is a turnover, not a clash.
+        Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(13), Bugun.AddDays(15), -1))
+        Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(7), Bugun.AddDays(10), -1))
+        Assert.False(ry.CakismaVarMi(k.OdaB, Bugun.AddDays(11), Bugun.AddDays(12), -1))
+        Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(11), Bugun.AddDays(12), rez))
+        ' A cancelled stay no longer blocks the room.
+        Calistir($"UPDATE Rezervasyonlar SET Durum = {CInt(RezervasyonDurumu.IptalEdildi)} WHERE RezId = {rez}")
+        Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(12), Bugun.AddDays(14), -1))
+    End Sub
+
+    <Fact>
+    Public Sub RezervasyonFormu_GecelikFiyat_KampanyasizVeKampanyali()
+        Dim k = Kur()
+        Calistir("INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES ('Kış', 'Yuzde', 10, 0, 1)")
+        Calistir("INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES ('Eski', 'Tutar', 300, 0, 0)")
+
+        Using New MesajYanitlayici()
+            Using frm As New FormRezervasyonEkle With {.OdaId = k.OdaA, .BaslangicTarihi = Bugun}
+                frm.Show()
+                ' Three adults in a room priced for two: base 1000 plus one extra adult at 200.
+                frm.nudYetiskin.Value = 3
+                Assert.Equal(1200D, Decimal.Parse(frm.txtFiyat.Text))
+
+                ' Only the active campaign matches, so it is applied directly: 10% off.
+                frm.btnKampanyaBul.PerformClick()
+                Assert.Equal(1080D, Decimal.Parse(frm.txtFiyat.Text))
+
+                frm.btnKampanyaKaldir.PerformClick()
+                Assert.Equal(1200D, Decimal.Parse(frm.txtFiyat.Text))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckInVeTemizlikKurallari()
+        Dim k = Kur()
+        Dim ry As New RezervasyonYoneticisi()
+        Dim mesaj As String = ""
+        Dim gelecek = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(2), Bugun.AddDays(4))
+        Dim bugunku = Rezervasyon(k.OdaB, k.MusteriId, Bugun, Bugun.AddDays(2))
+        Dim sonraki = Rezervasyon(k.OdaB, k.MusteriId, Bugun, Bugun.AddDays(3))
+
+        Assert.False(RezervasyonKurallari.CheckInYapilabilirMi(gelecek, mesaj))
+        Assert.Contains("henüz gelmedi", mesaj)
+        Assert.False(RezervasyonKurallari.CheckInYapilabilirMi(-1, mesaj))
+
+        Assert.True(RezervasyonKurallari.CheckInYapilabilirMi(bugunku, mesaj))
+        Assert.True(ry.CheckInYap(bugunku).Item1)
+        Assert.False(ry.CheckInYap(bugunku).Item1)
+        Assert.False(RezervasyonKurallari.CheckInYapilabilirMi(sonraki, mesaj))
+        Assert.Contains("başka bir misafir", mesaj)
+
+        ' Only a closed stay waits for cleaning, and while it waits the room takes no check-in.
+        Assert.False(RezervasyonKurallari.TemizlenebilirMi(bugunku, mesaj))
+        Assert.True(ry.Kapat(bugunku))
+        Assert.True(RezervasyonKurallari.TemizlenebilirMi(bugunku, mesaj))
+        Assert.False(RezervasyonKurallari.CheckInYapilabilirMi(sonraki, mesaj))
+        Assert.Contains("temizliği", mesaj)
+        Assert.False(RezervasyonKurallari.IptalEdilebilirMi(bugunku, mesaj))
+        Assert.True(RezervasyonKurallari.IptalEdilebilirMi(gelecek, mesaj))
+    End Sub
+
+    <Fact>
+    Public Sub Kapat_OdaVeHizliSatisToplaminiTahsilEder_ErkenCikisKalanGeceleriDuser()
+        Dim k = Kur()
+        Dim ry As New RezervasyonYoneticisi()
+        Calistir("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES ('Su', 30)")
+        Dim urunId = CInt(TestOrtami.Sayi("SELECT MAX(UrunId) FROM Urunler"))
+
+        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-2), Bugun, 500D)
+        ' Two clicks on the quick-product tile make one sale of two units.
+        Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
+        Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
+        Assert.Equal(2L, TestOrtami.Sayi($"SELECT SUM(Adet) FROM Satislar WHERE RezId = {rez}"))
+        Assert.False(HizliSatisYoneticisi.UrunEkle(0, k.MusteriId, urunId).Item1)
+
+        Dim detay = New RaporlamaYoneticisi().GetirRezervasyonDetaylari(rez)
+        Assert.Equal(60.0, detay.ToplamUrunSatisi)
+        Assert.Equal(1060.0, detay.GenelBakiye)
+
+        Assert.True(ry.Kapat(rez))
+        Assert.Equal(1060.0, Convert.ToDouble(Deger($"SELECT TahsilEdilenTutar FROM Rezervasyonlar WHERE RezId = {rez}")))
+        Assert.Equal(CLng(RezervasyonDurumu.TemizlikBekleniyor), TestOrtami.Sayi($"SELECT Durum FROM Rezervasyonlar WHERE RezId = {rez}"))
+        Assert.False(ry.Kapat(987654))
+        Assert.Null(New RaporlamaYoneticisi().GetirRezervasyonDetaylari(987654))
+
+        ' Booked for 4 nights, leaving after 1: only that night is charged and the stay ends today.
+        Dim erken = Rezervasyon(k.OdaB, k.MusteriId, Bugun.AddDays(-1), Bugun.AddDays(3), 400D)
+        Assert.True(ry.ErkenCikisYapVeKapat(erken, Bugun))
+        Assert.Equal(400.0, Convert.ToDouble(Deger($"SELECT TahsilEdilenTutar FROM Rezervasyonlar WHERE RezId = {erken}")))
+        Assert.Equal(Bugun, New RaporlamaYoneticisi().GetirRezervasyonDetaylari(erken).CikisTarihi.Date)
+    End Sub
+
+    <Fact>
+    Public Sub TemizlikTamamlandi_KonaklamayiBitirirVeOdayiAcar()
+        Dim k = Kur()
+        Dim ry As New RezervasyonYoneticisi()
+        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-1), Bugun)
+
+        Assert.False(ry.TemizlikTamamlandi(rez))
+        Assert.True(ry.Kapat(rez))
+        Assert.True(RezervasyonYoneticisi.IsOdaTemizlikteMi(k.OdaA))
+
+        Assert.True(ry.TemizlikTamamlandi(rez))
+        Assert.Equal(CLng(RezervasyonDurumu.IslemTamamlandi), TestOrtami.Sayi($"SELECT Durum FROM Rezervasyonlar WHERE RezId = {rez}"))
+        Assert.False(RezervasyonYoneticisi.IsOdaTemizlikteMi(k.OdaA))
+        Assert.False(ry.TemizlikTamamlandi(rez))
+    End Sub
+
+    <Fact>
+    Public Sub ApplyDragUpdateDb_TasimaVeUzatmaKaydedilir()
+        Dim k = Kur()
+        Dim ry As New RezervasyonYoneticisi()
+        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(5), Bugun.AddDays(7), 500D)
+        Calistir($"UPDATE Rezervasyonlar SET CheckInYapildi = 1 WHERE RezId = {rez}")
+        Dim bildirilen As List(Of Integer) = Nothing
+        Dim dinleyici As MainEventHub.OdaDurumuDegistiEventHandler = Sub(odalar) bildirilen = odalar
+        AddHandler MainEventHub.Instance.OdaDurumuDegisti, dinleyici
+        Try
+            ' Move to the other room three days later, resetting check-in and taking its price.
+            Assert.True(ry.ApplyDragUpdateDb(rez, k.OdaB, Bugun.AddDays(8), Bugun.AddDays(10), True, 650D))
+            Dim d = New RaporlamaYoneticisi().GetirRezervasyonDetaylari(rez)
+            Assert.Equal(k.OdaB, d.OdaId)
+            Assert.Equal(Bugun.AddDays(8), d.GirisTarihi)
+            Assert.Equal(Bugun.AddDays(10), d.CikisTarihi)
+            Assert.False(d.CheckInYapildi)
+            Assert.Equal(650.0, d.OdaFiyati)
+            Assert.Equal(New List(Of Integer) From {k.OdaB, k.OdaA}, bildirilen)
+
+            ' Extend: only the departure moves; price and room stay.
+            Assert.True(ry.ApplyDragUpdateDb(rez, k.OdaB, Bugun.AddDays(8), Bugun.AddDays(12)))
+            d = New RaporlamaYoneticisi().GetirRezervasyonDetaylari(rez)
+            Assert.Equal(Bugun.AddDays(12), d.CikisTarihi)
+            Assert.Equal(4, d.KonaklamaSuresi)
+            Assert.Equal(650.0, d.OdaFiyati)
+            Assert.Equal(New List(Of Integer) From {k.OdaB}, bildirilen)
+
+            ' The stored dates still take part in the overlap check, turnover days included.
+            Assert.True(ry.CakismaVarMi(k.OdaB, Bugun.AddDays(11), Bugun.AddDays(13), -1))
+            Assert.False(ry.CakismaVarMi(k.OdaB, Bugun.AddDays(12), Bugun.AddDays(14), -1))
+            Assert.False(ry.CakismaVarMi(k.OdaB, Bugun.AddDays(6), Bugun.AddDays(8), -1))
+            Assert.False(ry.ApplyDragUpdateDb(987654, k.OdaA, Bugun, Bugun.AddDays(1)))
+        Finally
+            RemoveHandler MainEventHub.Instance.OdaDurumuDegisti, dinleyici
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Folyo_SatisGridiArtiBirAdetEkler()
+        Dim k = Kur()
+        Calistir("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES ('Çay', 15)")
+        Dim urunId = CInt(TestOrtami.Sayi("SELECT MAX(UrunId) FROM Urunler"))
+        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun, Bugun.AddDays(2))
+        Assert.True(New RezervasyonYoneticisi().CheckInYap(rez).Item1)
+        Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
+
+        Using y As New MesajYanitlayici()
+            Using frm As New FormRezervasyon(rez, k.OdaA)
+                frm.Show()
+                Dim grid = frm.dgvSatislar
+                Console.WriteLine("DBG rows=" & grid.Rows.Count & " cols=" & grid.Columns.Count & " msgs=" & String.Join(" || ", y.Mesajlar) & " ds=" & If(grid.DataSource Is Nothing, "null", CType(grid.DataSource, DataTable).Rows.Count.ToString()))
+                ' The "+" image cell raises CellContentClick once, as a user's click does.
+                Dim tikla = GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                tikla.Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.Columns("ArtirColumn").Index, 0)})
+                Assert.Equal(2L, TestOrtami.Sayi($"SELECT Adet FROM Satislar WHERE RezId = {rez}"))
+                Assert.Equal(30.0, New RaporlamaYoneticisi().GetirRezervasyonDetaylari(rez).ToplamUrunSatisi)
+            End Using
+        End Using
+    End Sub
+End Class
