@@ -22,6 +22,7 @@ Public Class FormPdfOnizleme
         Controls.Add(txtIcerik)
         Controls.Add(btnKaydet)
         txtIcerik.Text = SayfaMetinleri(pdfBytes)
+        ActiveControl = btnKaydet ' metin kutusu odakla tümünü seçili açılmasın
     End Sub
 
     ' Sayfa sayısı ve her sayfanın metni, okunma sırasıyla.

@@ -202,11 +202,10 @@ Public Class RezervasyonTests
         Assert.True(New RezervasyonYoneticisi().CheckInYap(rez).Item1)
         Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
 
-        Using y As New MesajYanitlayici()
+        Using New MesajYanitlayici()
             Using frm As New FormRezervasyon(rez, k.OdaA)
                 frm.Show()
                 Dim grid = frm.dgvSatislar
-                Console.WriteLine("DBG rows=" & grid.Rows.Count & " cols=" & grid.Columns.Count & " msgs=" & String.Join(" || ", y.Mesajlar) & " ds=" & If(grid.DataSource Is Nothing, "null", CType(grid.DataSource, DataTable).Rows.Count.ToString()))
                 ' The "+" image cell raises CellContentClick once, as a user's click does.
                 Dim tikla = GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 tikla.Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.Columns("ArtirColumn").Index, 0)})
