@@ -109,7 +109,7 @@ Public Class CustomDateTimePicker
         Dim metin As String = _value.ToString(_dateFormat)
         Dim alan As New Rectangle(solBosluk, 0, Math.Max(0, Width - solBosluk - okBoyu - 12), Height)
         TextRenderer.DrawText(g, metin, Font, alan, ForeColor,
-                              TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)
+                              TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.SingleLine Or TextFormatFlags.EndEllipsis)
     End Sub
 
     Protected Overrides Sub OnClick(e As EventArgs)

@@ -121,6 +121,8 @@ Public Class FormKampanyaYonetimi
                 }
                 .Columns.Add(chkCol)
             End If
+            ' The loop above also hides this column when the list is reloaded.
+            .Columns("colAktif").Visible = True
 
         End With
     End Sub
@@ -213,7 +215,7 @@ Public Class FormKampanyaYonetimi
                 cmbOdaTipi.SelectedValue = CInt(row.Cells("OdaTipiID").Value)
 
                 ' AktifMi is saved as 1 or 0, which CBool turns back into the toggle state.
-                chkAktif.Checked = CBool(row.Cells("AktifMi").Value)
+                chkAktif.Checked = CBool(row.Cells("colAktif").Value)
 
                 btnKaydet.Text = "Güncelle"
                 btnSil.Enabled = True

@@ -129,6 +129,11 @@ Partial Public Class FormMuzikCalar
             My.Settings.SonCalmaListesiSag.Clear()
         End If
         My.Settings.SonCalmaListesiSag.AddRange(orjinalMuzikYollariSag.ToArray())
+        ' The equalizer styles and light switches are read back in tmrArkaPlanYukleyici_Tick.
+        My.Settings.eqVisualTypeA = CInt(eqVisualTypeA).ToString()
+        My.Settings.eqVisualTypeB = CInt(eqVisualTypeB).ToString()
+        My.Settings.IsikEfektiAktifA = isIsikEfektiAktifA
+        My.Settings.IsikEfektiAktifB = isIsikEfektiAktifB
 
         My.Settings.Save()
 

@@ -29,6 +29,10 @@ Partial Public Class FormMuzikCalar
                 isRotatingA = True
                 isDeceleratingA = False
                 lastUpdateTimeA = DateTime.Now
+
+                sarkiBilgisiA = Path.GetFileNameWithoutExtension(muzikYollariSol(mevcutSarkiIndexSol))
+                lblSarkiBilgisiA.Text = sarkiBilgisiA
+                lblSarkiBilgisiA.Left = pnlSarkiBilgisiA.Width
                 ' Volume 0..1 maps to the 0..100 bar, so 0.75 becomes 75.
                 TrackBarVolumeA.Value = CInt(initialVolume * 100)
                 btnOynatDuraklat.Image = My.Resources.pause_button

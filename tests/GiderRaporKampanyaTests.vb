@@ -216,21 +216,10 @@ Public Class GiderRaporKampanyaTests
             Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM Kampanyalar"))
             Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM Kampanyalar WHERE KampanyaAdi = 'Yaz Sonu' AND FiyatlandirmaTipi = 'Tutar' AND AktifMi = 0"))
 
-            Dim rw = f.dgvKampanyalar.Rows(0)
-            For Each c As DataGridViewCell In rw.Cells
-                Console.WriteLine("DBG cell " & c.OwningColumn.Name & "=" & If(c.Value, "NULL").ToString() & " " & If(c.Value, "").GetType().Name)
-            Next
-            Try
-                Dim x = CInt(rw.Cells("OdaTipiID").Value) : f.cmbOdaTipi.SelectedValue = x
-                Console.WriteLine("DBG a ok")
-                f.chkAktif.Checked = CBool(rw.Cells("AktifMi").Value)
-                Console.WriteLine("DBG b ok")
-            Catch ex As Exception
-                Console.WriteLine("DBG ex " & ex.ToString())
-            End Try
+            ' After the list was reloaded, a click still loads the whole row (also the active flag) and allows Sil.
             tikla.Invoke(f, {f.dgvKampanyalar, New DataGridViewCellEventArgs(0, 0)})
+            Assert.False(f.chkAktif.Checked)
             f.btnSil.PerformClick()
-            Console.WriteLine("DBG " & String.Join(" | ", cevap.Mesajlar) & " sil=" & f.btnSil.Enabled & " ad=" & f.txtKampanyaAdi.Text & " rows=" & f.dgvKampanyalar.Rows.Count)
             Assert.Equal(0L, TestOrtami.Sayi("SELECT COUNT(*) FROM Kampanyalar"))
             Assert.Equal("Kampanya adı boş olamaz.", cevap.Mesajlar(0))
         End Using
