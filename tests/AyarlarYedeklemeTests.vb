@@ -1,9 +1,8 @@
 ' Issue 5: admin password helpers, local backup and restore, Drive backup against the
-' replacement server (stubs/DriveSunucusu, started in-process here).
+' replacement server (stubs/DriveSunucusu, started as its own process here).
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
-Imports System.Text.RegularExpressions
 Imports System.Threading.Tasks
 
 Public Class AyarlarYedeklemeTests
@@ -117,16 +116,39 @@ Public Class AyarlarYedeklemeTests
         End Using
     End Sub
 
-    Private Shared Function SunucuBaslat(klasor As String) As DriveSunucusu.Sunucu
+    ''' <summary>
+    ''' Runs the replacement Drive server as its own process, as for the program. (In this
+    ''' process Form1 registers CodePagesEncodingProvider, after which Mono's HttpListener fails
+    ''' on its first request.)
+    ''' </summary>
+    Private Shared Function SunucuBaslat(klasor As String) As SunucuSureci
         Dim dinleyici As New TcpListener(IPAddress.Loopback, 0)
         dinleyici.Start()
         Dim port = CType(dinleyici.LocalEndpoint, IPEndPoint).Port
         dinleyici.Stop()
-        Dim sunucu As New DriveSunucusu.Sunucu(Path.Combine(klasor, "drive"), port)
-        sunucu.Baslat()
-        Ayarlar.DriveSunucuAdresi = sunucu.Adres
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DriveSunucusu.exe")
+        Dim argumanlar = $"""{Path.Combine(klasor, "drive")}"" {port}"
+        Dim bilgi = If(Type.GetType("Mono.Runtime") IsNot Nothing,
+                       New ProcessStartInfo("mono", $"""{exe}"" {argumanlar}"),
+                       New ProcessStartInfo(exe, argumanlar))
+        bilgi.UseShellExecute = False
+        bilgi.RedirectStandardOutput = True
+        Dim sunucu As New SunucuSureci With {.Surec = Process.Start(bilgi)}
+        ' Ready once it prints its address line.
+        sunucu.Surec.StandardOutput.ReadLine()
+        Ayarlar.DriveSunucuAdresi = $"http://127.0.0.1:{port}/drive/v3/"
         Return sunucu
     End Function
+
+    Private Class SunucuSureci
+        Implements IDisposable
+        Public Surec As Process
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Surec.Kill()
+            Surec.WaitForExit()
+            Surec.Dispose()
+        End Sub
+    End Class
 
     ' Pumps the message loop while waiting, so the forms' Await continuations can run.
     Private Shared Sub Bekle(kosul As Func(Of Boolean))

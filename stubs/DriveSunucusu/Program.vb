@@ -3,6 +3,8 @@
 '   mono DriveSunucusu.exe [klasör] [port]
 ' Defaults: folder "DriveDosyalari" under the current folder, port 8085 (the program's
 ' My.Settings.DriveSunucuAdresi default is http://127.0.0.1:8085/drive/v3/).
+' Run it as its own process, not inside the program: once CodePagesEncodingProvider is
+' registered (Form1's constructor does it), Mono's HttpListener fails on its first request.
 Imports System.IO
 Imports System.Threading
 
