@@ -3,7 +3,6 @@
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
-Imports System.Threading.Tasks
 
 Public Class AyarlarYedeklemeTests
 
@@ -55,25 +54,20 @@ Public Class AyarlarYedeklemeTests
         Ayarlar.YerelYedeklemeYolu = Path.Combine(klasor, "yedekler")
         Using sunucu = SunucuBaslat(klasor)
             Using yedekFormu As New FormYedekleme()
-                Bekle(yedekFormu.SadeceYerelYedekYap(AyarlarHelper.GetAktifYerelYedekYolu(), False))
+                TestOrtami.Bekle(yedekFormu.SadeceYerelYedekYap(AyarlarHelper.GetAktifYerelYedekYolu(), False))
             End Using
             Dim yedekler = Directory.GetFiles(Ayarlar.YerelYedeklemeYolu)
             Assert.Single(yedekler)
             Assert.Matches(YEDEK_ADI, Path.GetFileName(yedekler(0)))
 
             Dim oncekiSayi = TestOrtami.Sayi("SELECT COUNT(*) FROM GiderKategorileri")
-            Using conn = VeriTabani.BaglantiAc()
-                Using cmd As New SQLiteCommand("INSERT INTO GiderKategorileri (KategoriAdi) VALUES (@ad)", conn)
-                    cmd.Parameters.AddWithValue("@ad", "Yedekten sonra")
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
+            GiderKategoriRepository.Insert("Yedekten sonra")
 
             ' Restart would relaunch the runner if this ran in the entry AppDomain.
             Assert.Null(Assembly.GetEntryAssembly())
             Using mesajlar As New MesajYanitlayici(DialogResult.Yes), frm As New FormGeriYukleme()
                 frm.Show()
-                Bekle(Function() frm.lblDurum.Text.StartsWith("Toplam"))
+                Assert.True(TestOrtami.Bekle(Function() frm.lblDurum.Text.StartsWith("Toplam")))
                 Assert.Equal(1, frm.lvYedekler.Items.Count)
                 frm.lvYedekler.Items(0).Selected = True
                 frm.btnGeriYukle.PerformClick()
@@ -95,24 +89,24 @@ Public Class AyarlarYedeklemeTests
         Dim klasor = TestOrtami.YeniVeritabani()
         Using sunucu = SunucuBaslat(klasor)
             Using yedekFormu As New FormYedekleme()
-                Bekle(yedekFormu.SadeceDriveYedekYap(False))
+                TestOrtami.Bekle(yedekFormu.SadeceDriveYedekYap(False))
             End Using
 
-            Dim servis = Bekle(GoogleDriveHelper.ConnectToDrive())
+            Dim servis = TestOrtami.Bekle(GoogleDriveHelper.ConnectToDrive())
             Assert.NotNull(servis)
-            Dim liste = Bekle(GoogleDriveHelper.ListBackupFiles(servis))
+            Dim liste = TestOrtami.Bekle(GoogleDriveHelper.ListBackupFiles(servis))
             Assert.Single(liste)
             Assert.Matches(YEDEK_ADI, liste(0).Name)
             Assert.Equal(New FileInfo(VeriTabani.VeritabaniYolu).Length, liste(0).Size)
             Assert.True(liste(0).CreatedTimeDateTimeOffset.HasValue)
 
             Dim indirilen = Path.Combine(klasor, "indirilen.db")
-            Assert.True(Bekle(GoogleDriveHelper.DownloadFile(servis, liste(0), indirilen)))
+            Assert.True(TestOrtami.Bekle(GoogleDriveHelper.DownloadFile(servis, liste(0), indirilen)))
             Assert.Equal(File.ReadAllBytes(VeriTabani.VeritabaniYolu), File.ReadAllBytes(indirilen))
 
-            Assert.True(Bekle(GoogleDriveHelper.DeleteFile(servis, liste(0).Id)))
-            Assert.Empty(Bekle(GoogleDriveHelper.ListBackupFiles(servis)))
-            Assert.False(Bekle(GoogleDriveHelper.DeleteFile(servis, liste(0).Id)))
+            Assert.True(TestOrtami.Bekle(GoogleDriveHelper.DeleteFile(servis, liste(0).Id)))
+            Assert.Empty(TestOrtami.Bekle(GoogleDriveHelper.ListBackupFiles(servis)))
+            Assert.False(TestOrtami.Bekle(GoogleDriveHelper.DeleteFile(servis, liste(0).Id)))
         End Using
     End Sub
 
@@ -149,24 +143,4 @@ Public Class AyarlarYedeklemeTests
             Surec.Dispose()
         End Sub
     End Class
-
-    ' Pumps the message loop while waiting, so the forms' Await continuations can run.
-    Private Shared Sub Bekle(kosul As Func(Of Boolean))
-        Dim bitis = DateTime.Now.AddSeconds(30)
-        While Not kosul()
-            If DateTime.Now > bitis Then Throw New TimeoutException()
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-    End Sub
-
-    Private Shared Sub Bekle(gorev As Task)
-        Bekle(Function() gorev.IsCompleted)
-        gorev.GetAwaiter().GetResult()
-    End Sub
-
-    Private Shared Function Bekle(Of T)(gorev As Task(Of T)) As T
-        Bekle(Function() gorev.IsCompleted)
-        Return gorev.GetAwaiter().GetResult()
-    End Function
 End Class

@@ -12,16 +12,8 @@ Public Class BaslangicTests
     Public Sub LisansDurumu_SunucuYokken_CevrimdisiTolerans(lisansliMi As Integer, kacGunOnce As Integer, beklenen As Integer)
         TestOrtami.YeniVeritabani()
         If kacGunOnce >= 0 Then
-            Using conn = VeriTabani.BaglantiAc()
-                Using cmd As New SQLiteCommand("ALTER TABLE Ayarlar ADD COLUMN SonKontrolTarihi TEXT", conn)
-                    cmd.ExecuteNonQuery()
-                End Using
-                Using cmd As New SQLiteCommand("UPDATE Ayarlar SET LisansliMi=@l, SonKontrolTarihi=@t WHERE Id=1", conn)
-                    cmd.Parameters.AddWithValue("@l", lisansliMi)
-                    cmd.Parameters.AddWithValue("@t", DateTime.Now.AddDays(-kacGunOnce).ToString("yyyy-MM-dd HH:mm:ss"))
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
+            TestOrtami.Calistir("ALTER TABLE Ayarlar ADD COLUMN SonKontrolTarihi TEXT")
+            TestOrtami.Calistir("UPDATE Ayarlar SET LisansliMi=@p0, SonKontrolTarihi=@p1 WHERE Id=1", lisansliMi, DateTime.Now.AddDays(-kacGunOnce).ToString("yyyy-MM-dd HH:mm:ss"))
         End If
 
         Assert.Equal(beklenen, FontModulu.GetFontStatusLevel())
@@ -82,19 +74,6 @@ Public Class BaslangicTests
     End Sub
 
     Private Shared Sub Rezervasyon(odaId As Integer, adSoyad As String, giris As Date, cikis As Date, durum As Integer, checkIn As Boolean)
-        Using conn = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand("INSERT INTO Musteriler (AdSoyad) VALUES (@ad); SELECT last_insert_rowid();", conn)
-                cmd.Parameters.AddWithValue("@ad", adSoyad)
-                Dim musteriId = Convert.ToInt32(cmd.ExecuteScalar())
-                cmd.CommandText = "INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi, YetiskinSayisi, Durum, CheckInYapildi) VALUES (@oda, @m, @g, @c, 2, @d, @ci)"
-                cmd.Parameters.AddWithValue("@oda", odaId)
-                cmd.Parameters.AddWithValue("@m", musteriId)
-                cmd.Parameters.AddWithValue("@g", giris)
-                cmd.Parameters.AddWithValue("@c", cikis)
-                cmd.Parameters.AddWithValue("@d", durum)
-                cmd.Parameters.AddWithValue("@ci", If(checkIn, 1, 0))
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, TestOrtami.Musteri(adSoyad), giris, cikis), checkIn, durum)
     End Sub
 End Class

@@ -1,33 +1,6 @@
 ' Issue 10: expenses (GiderYoneticisi, FormGiderler, FormGiderKategorileri), income reports
 ' (FormRaporlama) and campaigns (FormKampanyaYonetimi, KampanyaYoneticisi).
-Imports System.Reflection
-
 Public Class GiderRaporKampanyaTests
-
-    ''' <summary>Pumps the message loop until the condition holds (the forms work through async handlers and Invoke).</summary>
-    Private Shared Function Bekle(kosul As Func(Of Boolean), Optional saniye As Integer = 20) As Boolean
-        Dim son = DateTime.Now.AddSeconds(saniye)
-        While DateTime.Now < son
-            Application.DoEvents()
-            If kosul() Then Return True
-            Threading.Thread.Sleep(20)
-        End While
-        Return kosul()
-    End Function
-
-    Private Shared Function Calistir(sql As String, ParamArray degerler As Object()) As Long
-        Using conn = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand(sql, conn)
-                For i = 0 To degerler.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, degerler(i))
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-            Using cmd As New SQLiteCommand("SELECT last_insert_rowid()", conn)
-                Return Convert.ToInt64(cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Function
 
     <Fact>
     Public Sub Gider_EkleGuncelleSil_TarihVeKategoriFiltreleri()
@@ -113,30 +86,29 @@ Public Class GiderRaporKampanyaTests
     ''' form shows for that range are 500 (stay), 3 x 20 = 60 (sales) and 80 (closed bill).
     ''' </summary>
     Private Shared Sub GelirVerisiOlustur()
-        Dim odaId = TestOrtami.Sayi("SELECT MIN(OdaId) FROM Odalar")
-        Dim musteri = Calistir("INSERT INTO Musteriler (AdSoyad, Telefon) VALUES (@p0, '555')", "Ayşe Kaya")
-        Dim urun = Calistir("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES ('Su', 20)")
-        Dim masa = Calistir("INSERT INTO Masalar (MasaAdi) VALUES ('M1')")
-        Dim rezSql = "INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi, TahsilEdilenTutar) VALUES (@p0, @p1, @p2, @p3, @p4)"
-        Dim rez = Calistir(rezSql, odaId, musteri, New Date(2025, 6, 7), New Date(2025, 6, 10), 500D)  ' first day: counted
-        Calistir(rezSql, odaId, musteri, New Date(2025, 6, 18), New Date(2025, 6, 21), 900D)          ' after the range
-        Calistir(rezSql, odaId, musteri, New Date(2025, 6, 12), New Date(2025, 6, 14), 0D)            ' nothing collected
+        Dim odaId = CInt(TestOrtami.Sayi("SELECT MIN(OdaId) FROM Odalar"))
+        Dim musteri = TestOrtami.Musteri("Ayşe Kaya", "555")
+        Dim urun = TestOrtami.Urun("Su", 20)
+        Dim masa = New RestoranYoneticisi().MasaEkle("M1")
+        Dim rez = TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 7), New Date(2025, 6, 10)), False, 0, 500D) ' first day: counted
+        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 18), New Date(2025, 6, 21)), False, 0, 900D)          ' after the range
+        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 12), New Date(2025, 6, 14)), False, 0, 0D)            ' nothing collected
         Dim satisSql = "INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, @p3, @p4)"
-        Calistir(satisSql, rez, musteri, urun, 3, New Date(2025, 6, 20, 18, 0, 0))                   ' last day: counted
-        Calistir(satisSql, rez, musteri, urun, 5, New Date(2025, 6, 9, 23, 0, 0))                    ' before the range
+        TestOrtami.Calistir(satisSql, rez, musteri, urun, 3, New Date(2025, 6, 20, 18, 0, 0)) ' last day: counted
+        TestOrtami.Calistir(satisSql, rez, musteri, urun, 5, New Date(2025, 6, 9, 23, 0, 0))  ' before the range
         Dim adisyonSql = "INSERT INTO Adisyonlar (MasaID, AcilisTarihi, KapanisTarihi, ToplamTutar, Durum) VALUES (@p0, @p1, @p2, @p3, @p4)"
-        Calistir(adisyonSql, masa, "2025-06-20 21:00:00", "2025-06-20 23:30:00", 80D, "KAPALI")
-        Calistir(adisyonSql, masa, "2025-06-15 12:00:00", DBNull.Value, 70D, "ACIK")
-        Calistir(adisyonSql, masa, "2025-06-20 23:00:00", "2025-06-21 00:00:00", 60D, "KAPALI")
+        TestOrtami.Calistir(adisyonSql, masa, "2025-06-20 21:00:00", "2025-06-20 23:30:00", 80D, "KAPALI")
+        TestOrtami.Calistir(adisyonSql, masa, "2025-06-15 12:00:00", DBNull.Value, 70D, "ACIK")
+        TestOrtami.Calistir(adisyonSql, masa, "2025-06-20 23:00:00", "2025-06-21 00:00:00", 60D, "KAPALI")
     End Sub
 
     ''' <summary>Waits until the form's own opening work (yearly chart, first reports) has finished.</summary>
     Private Shared Sub RaporlamaAcilisiniBekle(f As FormRaporlama)
         Dim sakinSayac = 0
-        Assert.True(Bekle(Function()
-                              If f.ChartAylikGelir.Datasets.Count = 5 AndAlso f.BtnRaporla.Enabled Then sakinSayac += 1 Else sakinSayac = 0
-                              Return sakinSayac > 25
-                          End Function))
+        Assert.True(TestOrtami.Bekle(Function()
+                                         If f.ChartAylikGelir.Datasets.Count = 5 AndAlso f.BtnRaporla.Enabled Then sakinSayac += 1 Else sakinSayac = 0
+                                         Return sakinSayac > 25
+                                     End Function))
     End Sub
 
     <Fact>
@@ -150,7 +122,7 @@ Public Class GiderRaporKampanyaTests
             f.dtpBitis.Value = New Date(2025, 6, 20)
             f.BtnRaporla.PerformClick()
             Dim beklenen = String.Format("{0:C2}", 640D)
-            Bekle(Function() f.lblToplamGelir.Text = beklenen AndAlso f.BtnRaporla.Enabled AndAlso f.GunaChart.Datasets.Count = 4)
+            TestOrtami.Bekle(Function() f.lblToplamGelir.Text = beklenen AndAlso f.BtnRaporla.Enabled AndAlso f.GunaChart.Datasets.Count = 4)
             Assert.Equal(String.Format("{0:C2}", 500D), f.lblOdaGeliri.Text)
             Assert.Equal(String.Format("{0:C2}", 60D), f.lblSatisGeliri.Text)
             Assert.Equal(String.Format("{0:C2}", 80D), f.lblRestoranGeliri.Text)
@@ -173,7 +145,7 @@ Public Class GiderRaporKampanyaTests
             For i = 1 To 3
                 f.cmbRaporTuru.SelectedIndex = i
                 f.BtnRaporla.PerformClick()
-                Assert.True(Bekle(Function() f.BtnRaporla.Enabled AndAlso f.GunaChart.Datasets.Count > 0 AndAlso f.dgvRapor.Rows.Count > 0), f.cmbRaporTuru.Text)
+                Assert.True(TestOrtami.Bekle(Function() f.BtnRaporla.Enabled AndAlso f.GunaChart.Datasets.Count > 0 AndAlso f.dgvRapor.Rows.Count > 0), f.cmbRaporTuru.Text)
             Next
             Assert.Empty(cevap.Mesajlar)
 
@@ -181,10 +153,10 @@ Public Class GiderRaporKampanyaTests
             Dim yil = Date.Today.Year
             Assert.False(f.btnGrafikSonrakiYil.Enabled)
             f.btnGrafikOncekiYil.PerformClick()
-            Assert.True(Bekle(Function() f.lblGrafikYili.Text = (yil - 1).ToString() AndAlso f.btnGrafikSonrakiYil.Enabled AndAlso f.ChartAylikGelir.Title.Text.StartsWith((yil - 1).ToString())))
+            Assert.True(TestOrtami.Bekle(Function() f.lblGrafikYili.Text = (yil - 1).ToString() AndAlso f.btnGrafikSonrakiYil.Enabled AndAlso f.ChartAylikGelir.Title.Text.StartsWith((yil - 1).ToString())))
             RaporlamaAcilisiniBekle(f)
             f.btnGrafikSonrakiYil.PerformClick()
-            Assert.True(Bekle(Function() f.lblGrafikYili.Text = yil.ToString() AndAlso Not f.btnGrafikSonrakiYil.Enabled))
+            Assert.True(TestOrtami.Bekle(Function() f.lblGrafikYili.Text = yil.ToString() AndAlso Not f.btnGrafikSonrakiYil.Enabled))
             Assert.Equal(12, f.ChartAylikGelir.Datasets(0).DataPoints.Count)
         End Using
     End Sub
@@ -192,7 +164,7 @@ Public Class GiderRaporKampanyaTests
     <Fact>
     Public Sub KampanyaYonetimi_EkleGuncelleSil()
         TestOrtami.YeniVeritabani()
-        Dim tip = Calistir("INSERT INTO OdaTipleri (TipAdi) VALUES ('Suit')")
+        Dim tip = TestOrtami.OdaTipi(New OdaTipiDto With {.TipAdi = "Suit"})
         Using cevap As New MesajYanitlayici(DialogResult.Yes), f As New FormKampanyaYonetimi()
             f.Show()
             Assert.NotNull(f.Icon)
@@ -201,13 +173,12 @@ Public Class GiderRaporKampanyaTests
 
             f.txtKampanyaAdi.Text = "Yaz"
             f.txtTemelFiyat.Text = "15"
-            f.cmbOdaTipi.SelectedValue = CInt(tip)
+            f.cmbOdaTipi.SelectedValue = tip
             f.btnKaydet.PerformClick()
             Assert.Equal(1L, TestOrtami.Sayi($"SELECT COUNT(*) FROM Kampanyalar WHERE KampanyaAdi = 'Yaz' AND FiyatlandirmaTipi = 'Yuzde' AND TemelFiyat = 15 AND OdaTipiID = {tip} AND AktifMi = 1"))
 
             ' A grid row click loads the campaign; saving then updates it.
-            Dim tikla = GetType(FormKampanyaYonetimi).GetMethod("DgvKampanyalar_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic)
-            tikla.Invoke(f, {f.dgvKampanyalar, New DataGridViewCellEventArgs(0, 0)})
+            TestOrtami.Tetikle(f, "DgvKampanyalar_CellClick", f.dgvKampanyalar, New DataGridViewCellEventArgs(0, 0))
             Assert.Equal("Yaz", f.txtKampanyaAdi.Text)
             f.txtKampanyaAdi.Text = "Yaz Sonu"
             f.cmbPaketTuru.SelectedIndex = 1
@@ -217,7 +188,7 @@ Public Class GiderRaporKampanyaTests
             Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM Kampanyalar WHERE KampanyaAdi = 'Yaz Sonu' AND FiyatlandirmaTipi = 'Tutar' AND AktifMi = 0"))
 
             ' After the list was reloaded, a click still loads the whole row (also the active flag) and allows Sil.
-            tikla.Invoke(f, {f.dgvKampanyalar, New DataGridViewCellEventArgs(0, 0)})
+            TestOrtami.Tetikle(f, "DgvKampanyalar_CellClick", f.dgvKampanyalar, New DataGridViewCellEventArgs(0, 0))
             Assert.False(f.chkAktif.Checked)
             f.btnSil.PerformClick()
             Assert.Equal(0L, TestOrtami.Sayi("SELECT COUNT(*) FROM Kampanyalar"))
@@ -228,18 +199,18 @@ Public Class GiderRaporKampanyaTests
     <Fact>
     Public Sub KampanyaYoneticisi_UygunKampanyalar_AktifGenelVeOdaTipineUyanlar()
         TestOrtami.YeniVeritabani()
-        Dim suit = Calistir("INSERT INTO OdaTipleri (TipAdi) VALUES ('Suit')")
-        Dim standart = Calistir("INSERT INTO OdaTipleri (TipAdi) VALUES ('Standart')")
+        Dim suit = TestOrtami.OdaTipi(New OdaTipiDto With {.TipAdi = "Suit"})
+        Dim standart = TestOrtami.OdaTipi(New OdaTipiDto With {.TipAdi = "Standart"})
         Dim odaId = TestOrtami.Sayi("SELECT MIN(OdaId) FROM Odalar")
-        Calistir("UPDATE Odalar SET TipId = @p0 WHERE OdaId = @p1", suit, odaId)
+        TestOrtami.Calistir("UPDATE Odalar SET TipId = @p0 WHERE OdaId = @p1", suit, odaId)
         Dim kampanyaSql = "INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES (@p0, 'Yuzde', 10, @p1, @p2)"
-        Calistir(kampanyaSql, "Genel", 0, 1)
-        Calistir(kampanyaSql, "Suit Fırsatı", suit, 1)
-        Calistir(kampanyaSql, "Standart Fırsatı", standart, 1)
-        Dim pasif = Calistir(kampanyaSql, "Eski Suit", suit, 0)
+        TestOrtami.Calistir(kampanyaSql, "Genel", 0, 1)
+        TestOrtami.Calistir(kampanyaSql, "Suit Fırsatı", suit, 1)
+        TestOrtami.Calistir(kampanyaSql, "Standart Fırsatı", standart, 1)
+        Dim pasif = TestOrtami.Calistir(kampanyaSql, "Eski Suit", suit, 0)
 
         ' As FormRezervasyonEkle's campaign button asks for the chosen room.
-        Dim uygun = KampanyaYoneticisi.GetirUygunKampanyalar(CInt(odaId))
+        Dim uygun = KampanyaYoneticisi.GetirUygunKampanyalar(odaId)
         Assert.Equal({"Genel", "Suit Fırsatı"}, uygun.Select(Function(k) k.KampanyaAdi).ToArray())
         Assert.Equal({"Genel", "Suit"}, uygun.Select(Function(k) k.OdaTipiAdi).ToArray())
         ' As the booking form loads a saved booking's campaign.

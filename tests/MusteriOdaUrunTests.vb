@@ -1,15 +1,9 @@
 Public Class MusteriOdaUrunTests
-    Private Shared Function MusteriEkle(ad As String, tel As String, tc As String) As Integer
-        Dim sonuc = MusteriYoneticisi.YeniAnaMusteriOlustur(ad, tel, tc, "", "", New Date(1980, 1, 1), "Erkek")
-        Assert.True(sonuc.Basarili, sonuc.Mesaj)
-        Return sonuc.SonucID
-    End Function
-
     <Fact>
     Public Sub Musteri_EkleAraGuncelleSil_BenzersizlikVeAileReisiKurali()
         TestOrtami.YeniVeritabani()
-        Dim ali = MusteriEkle("Ali Veli", "5551112233", "12345678901")
-        Dim ayse = MusteriEkle("Ayşe Kaya", "5554445566", "10987654321")
+        Dim ali = TestOrtami.Musteri("Ali Veli", "5551112233", "12345678901")
+        Dim ayse = TestOrtami.Musteri("Ayşe Kaya", "5554445566", "10987654321")
 
         Dim ikinci = MusteriYoneticisi.YeniAnaMusteriOlustur("Başka Biri", "5559990000", "12345678901", "", "", New Date(1990, 1, 1), "Kadın")
         Assert.False(ikinci.Basarili)
@@ -34,7 +28,7 @@ Public Class MusteriOdaUrunTests
     <Fact>
     Public Sub Aile_UyeEklemeYakinlikTekEsVeAiledenCikarma()
         TestOrtami.YeniVeritabani()
-        Dim anne = MusteriEkle("Fatma Yıldız", "5551230000", "")
+        Dim anne = TestOrtami.Musteri("Fatma Yıldız", "5551230000")
         Assert.True(MusteriYoneticisi.AileUyesiEkle(anne, "Mehmet Yıldız", "", "", "", "", New Date(1978, 3, 3), "Erkek", 1, "Eşi"))
         Assert.True(MusteriYoneticisi.AileUyesiEkle(anne, "Can Yıldız", "", "", "", "", New Date(2012, 4, 4), "Erkek", 2, "Oğlu"))
         Dim uyeler = MusteriYoneticisi.GetAileUyeleri(anne)
@@ -59,27 +53,18 @@ Public Class MusteriOdaUrunTests
     <Fact>
     Public Sub OdaVeOdaTipi_EkleSilKurallari()
         TestOrtami.YeniVeritabani()
-        OdaTipiYoneticisi.Insert(New OdaTipiDto With {.TipAdi = "Aile", .TabanFiyat = 1500D, .Kapasite = 4, .StandartKisiSayisi = 2})
-        Dim tip = OdaTipiYoneticisi.GetAll().First(Function(t) t.TipAdi = "Aile")
-        Dim odaId = OdaYoneticisi.InsertReturningId("101", "Deniz", tip.TipId, "1")
+        Dim tip = TestOrtami.OdaTipi(New OdaTipiDto With {.TipAdi = "Aile", .TabanFiyat = 1500D, .Kapasite = 4, .StandartKisiSayisi = 2})
+        Dim odaId = OdaYoneticisi.InsertReturningId("101", "Deniz", tip, "1")
         Assert.True(OdaYoneticisi.ExistsNumara("101"))
         Assert.False(OdaYoneticisi.ExistsNumara("101", odaId))
-        Assert.True(OdaTipiYoneticisi.IsTypeUsedByRoom(tip.TipId))
+        Assert.True(OdaTipiYoneticisi.IsTypeUsedByRoom(tip))
 
-        Dim musteri = MusteriEkle("Oda Misafiri", "5550000001", "")
-        Using conn = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand("INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi) VALUES (@o, @m, @g, @c)", conn)
-                cmd.Parameters.AddWithValue("@o", odaId)
-                cmd.Parameters.AddWithValue("@m", musteri)
-                cmd.Parameters.AddWithValue("@g", Date.Today.ToString("yyyy-MM-dd"))
-                cmd.Parameters.AddWithValue("@c", Date.Today.AddDays(2).ToString("yyyy-MM-dd"))
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Assert.True(OdaTipiYoneticisi.IsTypeUsedInActiveReservation(tip.TipId))
+        Dim musteri = TestOrtami.Musteri("Oda Misafiri", "5550000001")
+        TestOrtami.Rezervasyon(odaId, musteri, Date.Today, Date.Today.AddDays(2))
+        Assert.True(OdaTipiYoneticisi.IsTypeUsedInActiveReservation(tip))
 
         ' FormOdaEkle'nin Sil düğmesi: rezervasyonlu oda silinmez, boş oda onayla silinir.
-        Dim bosOda = OdaYoneticisi.InsertReturningId("102", "Orman", tip.TipId, "1")
+        Dim bosOda = OdaYoneticisi.InsertReturningId("102", "Orman", tip, "1")
         Using yanit As New MesajYanitlayici(DialogResult.Yes)
             For Each id In {odaId, bosOda}
                 Using frm As New FormOdaEkle With {.OdaId = id}
@@ -103,16 +88,9 @@ Public Class MusteriOdaUrunTests
         Assert.True(yonetici.UrunVarMi("Çay"))
         Assert.False(yonetici.UrunVarMi("Çay", cay))
 
-        Dim musteri = MusteriEkle("Satış Müşterisi", "5550000002", "")
-        Dim rezId As Long
-        Using conn = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand("INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi) VALUES (1, @m, @g, @g); SELECT last_insert_rowid();", conn)
-                cmd.Parameters.AddWithValue("@m", musteri)
-                cmd.Parameters.AddWithValue("@g", Date.Today.ToString("yyyy-MM-dd"))
-                rezId = Convert.ToInt64(cmd.ExecuteScalar())
-            End Using
-        End Using
-        yonetici.SatisEkleVeyaGuncelle(musteri, cay, 2, CInt(rezId))
+        Dim musteri = TestOrtami.Musteri("Satış Müşterisi", "5550000002")
+        Dim rezId = TestOrtami.Rezervasyon(1, musteri, Date.Today, Date.Today)
+        yonetici.SatisEkleVeyaGuncelle(musteri, cay, 2, rezId)
 
         Assert.NotEqual(String.Empty, yonetici.UrunSil(cay))
         Assert.Equal(String.Empty, yonetici.UrunSil(kola))

@@ -16,28 +16,9 @@ Public Class MuzikCalarTests
         Return yol
     End Function
 
-    Private Shared Function YeniKlasor() As String
-        Dim klasor = Path.Combine(Path.GetTempPath(), "sollavio-muzik-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(klasor)
-        Return klasor
-    End Function
-
-    ''' <summary>
-    ''' Pumps messages until the condition holds or the time runs out: the player's stop event and
-    ''' the form's timers and background workers arrive through the message loop.
-    ''' </summary>
-    Private Shared Function Bekle(kosul As Func(Of Boolean), Optional saniye As Integer = 10) As Boolean
-        Dim son = DateTime.Now.AddSeconds(saniye)
-        While Not kosul() AndAlso DateTime.Now < son
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        Return kosul()
-    End Function
-
     <Fact>
     Public Sub Deck_WaviSonunaKadarCalar_SesVeDuraklatmaIle()
-        Dim wav = SinusWav(YeniKlasor(), "parca", 1.0)
+        Dim wav = SinusWav(TestOrtami.YeniKlasor(), "parca", 1.0)
         Dim deck As New MusicDeck()
         Dim durdu As Boolean = False
         Dim hata As Exception = Nothing
@@ -64,7 +45,7 @@ Public Class MuzikCalarTests
             Assert.False(durdu)
 
             deck.Play()
-            Assert.True(Bekle(Function() durdu), "PlaybackStopped gelmedi")
+            Assert.True(TestOrtami.Bekle(Function() durdu), "PlaybackStopped gelmedi")
             Assert.Null(hata)
             Assert.Equal(PlaybackState.Stopped, deck.PlaybackState)
             Assert.Equal(deck.TotalTime, deck.CurrentTime)
@@ -97,7 +78,7 @@ Public Class MuzikCalarTests
 
     <Fact>
     Public Sub KapanistaKaydedilenListeler_SonrakiAcilistaGeriGelir()
-        Dim klasor = YeniKlasor()
+        Dim klasor = TestOrtami.YeniKlasor()
         Dim Ayarlar = Sollavio.My.MySettings.Default
         Dim sol = {"a_bir", "a_iki", "a_uc", "a_dort", "a_bes"}.Select(Function(ad) SinusWav(klasor, ad, 0.2)).ToArray()
         Dim silinecek = SinusWav(klasor, "a_silinecek", 0.2)
@@ -127,7 +108,7 @@ Public Class MuzikCalarTests
             Dim ikinci As New FormMuzikCalar()
             Try
                 ikinci.Show()
-                Assert.True(Bekle(Function() ikinci.lstMuzikListesiSag.Items.Count > 0), "listeler yüklenmedi")
+                Assert.True(TestOrtami.Bekle(Function() ikinci.lstMuzikListesiSag.Items.Count > 0), "listeler yüklenmedi")
                 Assert.Equal({"a_bir", "a_iki", "a_uc", "a_dort", "a_bes"}, ikinci.lstMuzikListesi.Items.Cast(Of String)().ToArray())
                 Assert.Equal({"b_bir"}, ikinci.lstMuzikListesiSag.Items.Cast(Of String)().ToArray())
             Finally

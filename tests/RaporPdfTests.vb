@@ -9,9 +9,9 @@ Public Class RaporPdfTests
     Public Sub GunlukKonaklamaRaporu_CheckInYapilmisKonaklayanlar()
         TestOrtami.YeniVeritabani()
         Dim gun As New Date(2026, 3, 10)
-        Dim deniz = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "101", "Deniz")
-        Dim bahce = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "102", "Bahçe")
-        Dim ayse = Musteri("Ayşe Yılmaz"), mehmet = Musteri("Mehmet Öztürk"), zeynep = Musteri("Zeynep Kaya"), ali = Musteri("Ali Çelik")
+        Dim deniz = OdaYoneticisi.InsertReturningId("101", "Deniz", 0, "1")
+        Dim bahce = OdaYoneticisi.InsertReturningId("102", "Bahçe", 0, "1")
+        Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk"), zeynep = TestOrtami.Musteri("Zeynep Kaya"), ali = TestOrtami.Musteri("Ali Çelik")
         Rezervasyon(deniz, gun.AddDays(-1), gun.AddDays(2), True, 0, 0, ayse, mehmet)
         Rezervasyon(bahce, gun, gun.AddDays(1), True, 0, 0, zeynep)
         Rezervasyon(bahce, gun.AddDays(-2), gun.AddDays(3), False, 0, 0, ali) ' check-in yok
@@ -34,12 +34,12 @@ Public Class RaporPdfTests
     <Fact>
     Public Sub FolyoRaporlari_DordPdfTutarlarla()
         TestOrtami.YeniVeritabani()
-        Dim deniz = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "101", "Deniz")
-        Dim ayse = Musteri("Ayşe Yılmaz"), mehmet = Musteri("Mehmet Öztürk")
+        Dim deniz = OdaYoneticisi.InsertReturningId("101", "Deniz", 0, "1")
+        Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk")
         ' 3 nights x 750,00 + 2 x 35,00 coffee = 2320,00, paid and closed (Durum 1).
         Dim rezId = Rezervasyon(deniz, New Date(2026, 3, 9), New Date(2026, 3, 12), True, 1, 2320, ayse, mehmet)
-        Dim urun = Ekle("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES (@p0, @p1)", "Türk Kahvesi", 35.0)
-        Ekle("INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, 2, @p3)", rezId, ayse, urun, New Date(2026, 3, 10, 9, 30, 0))
+        Dim urun = TestOrtami.Urun("Türk Kahvesi", 35.0)
+        TestOrtami.Calistir("INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, 2, @p3)", rezId, ayse, urun, New Date(2026, 3, 10, 9, 30, 0))
         Dim olusturucu As New RezervasyonRaporuOlusturucu()
 
         Dim liste = olusturucu.KonaklayanListesiOlustur_Hafiza(rezId, "101", "Deniz")
@@ -71,14 +71,14 @@ Public Class RaporPdfTests
     Public Sub YazdirilabilirTakvim_AyPlaniVeOdaAyi()
         TestOrtami.YeniVeritabani()
         ' 5 rooms come with the database; 20 rooms at 18 a page make two pages.
-        Dim ilkOda As Long = 0
+        Dim ilkOda = 0
         For i = 1 To 15
-            Dim oda = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", (100 + i).ToString(), "Oda " & (100 + i))
+            Dim oda = OdaYoneticisi.InsertReturningId((100 + i).ToString(), "Oda " & (100 + i), 0, "1")
             If ilkOda = 0 Then ilkOda = oda
         Next
         Dim ayBasi As New Date(Date.Today.Year, Date.Today.Month, 1)
-        Rezervasyon(1, ayBasi.AddDays(2), ayBasi.AddDays(5), True, 0, 0, Musteri("Ayşe Yılmaz"))
-        Rezervasyon(ilkOda, ayBasi.AddDays(3), ayBasi.AddDays(4), False, 0, 0, Musteri("Zeynep Kaya"))
+        Rezervasyon(1, ayBasi.AddDays(2), ayBasi.AddDays(5), True, 0, 0, TestOrtami.Musteri("Ayşe Yılmaz"))
+        Rezervasyon(ilkOda, ayBasi.AddDays(3), ayBasi.AddDays(4), False, 0, 0, TestOrtami.Musteri("Zeynep Kaya"))
 
         Dim metinler As List(Of String)
         Using yanitlayici As New MesajYanitlayici(), frm As New FormPrintableCalendar()
@@ -104,10 +104,10 @@ Public Class RaporPdfTests
     <Fact>
     Public Sub JandarmaListesi_AraliktakiHerKonaklamaBirSatir()
         TestOrtami.YeniVeritabani()
-        Dim deniz = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "101", "Deniz")
-        Dim bahce = Ekle("INSERT INTO Odalar (OdaNumarasi, OdaAdi) VALUES (@p0, @p1)", "102", "Bahçe")
-        Dim ayse = Musteri("Ayşe Yılmaz"), mehmet = Musteri("Mehmet Öztürk"), zeynep = Musteri("Zeynep Kaya")
-        Dim ali = Musteri("Ali Çelik"), can = Musteri("Can Demir")
+        Dim deniz = OdaYoneticisi.InsertReturningId("101", "Deniz", 0, "1")
+        Dim bahce = OdaYoneticisi.InsertReturningId("102", "Bahçe", 0, "1")
+        Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk"), zeynep = TestOrtami.Musteri("Zeynep Kaya")
+        Dim ali = TestOrtami.Musteri("Ali Çelik"), can = TestOrtami.Musteri("Can Demir")
         Dim baslangic As New Date(2026, 3, 10), bitis As New Date(2026, 3, 15)
         Rezervasyon(deniz, New Date(2026, 3, 8), New Date(2026, 3, 11), True, 0, 0, ayse, mehmet) ' içeri taşan
         Rezervasyon(bahce, New Date(2026, 3, 12), New Date(2026, 3, 14), True, 0, 0, zeynep)
@@ -126,7 +126,7 @@ Public Class RaporPdfTests
         Assert.Contains("Bahçe", metin)
         Assert.Contains("12.03.2026", metin)
 
-        dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis, CInt(mehmet))
+        dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis, mehmet)
         metin = PdfMetni(PdfRaporlayici.JandarmaListesiPdfOlustur(dt, baslangic, bitis), 1)
         Assert.Equal(2, dt.Rows.Count)
         Assert.Contains("Ayşe Yılmaz", metin)
@@ -150,50 +150,22 @@ Public Class RaporPdfTests
     ' the room dialog of FormPrintableCalendar with OK.
     Private Shared Function Onizlemeler(islem As Action) As List(Of String)
         Dim metinler As New List(Of String)
-        Using zamanlayici As New Timer With {.Interval = 50}
-            AddHandler zamanlayici.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                        If Not f.Visible OrElse f.DialogResult <> DialogResult.None Then Continue For
-                        If TypeOf f Is FormPdfOnizleme Then
-                            metinler.Add(f.Controls.OfType(Of TextBox)().First().Text)
-                            f.DialogResult = DialogResult.Cancel
-                        ElseIf f.Text = "Oda Takvimi Yazdır" Then
-                            f.DialogResult = DialogResult.OK
-                        End If
-                    Next
-                End Sub
-            zamanlayici.Start()
+        Using TestOrtami.FormlariYanitla(
+            Sub(f)
+                If TypeOf f Is FormPdfOnizleme Then
+                    metinler.Add(f.Controls.OfType(Of TextBox)().First().Text)
+                    f.DialogResult = DialogResult.Cancel
+                ElseIf f.Text = "Oda Takvimi Yazdır" Then
+                    f.DialogResult = DialogResult.OK
+                End If
+            End Sub)
             islem()
         End Using
         Return metinler
     End Function
 
-    Private Shared Function Ekle(sql As String, ParamArray degerler() As Object) As Long
-        Using conn = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand(sql, conn)
-                For i = 0 To degerler.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, degerler(i))
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-            Using cmd As New SQLiteCommand("SELECT last_insert_rowid()", conn)
-                Return Convert.ToInt64(cmd.ExecuteScalar())
-            End Using
-        End Using
-    End Function
-
-    Private Shared Function Musteri(adSoyad As String) As Long
-        Return Ekle("INSERT INTO Musteriler (AdSoyad, TcKimlik, Telefon) VALUES (@p0, @p1, '05321234567')", adSoyad, (10000000000L + adSoyad.Length).ToString())
-    End Function
-
     ' A stay at 750,00 a night whose guests are the main guest and the others given.
-    Private Shared Function Rezervasyon(odaId As Long, giris As Date, cikis As Date, checkIn As Boolean, durum As Integer, tahsil As Double, anaMusteri As Long, ParamArray digerleri() As Long) As Long
-        Dim rezId = Ekle("INSERT INTO Rezervasyonlar (OdaId, MusteriId, GirisTarihi, CikisTarihi, OdaFiyati, CheckInYapildi, Durum, TahsilEdilenTutar) VALUES (@p0, @p1, @p2, @p3, 750, @p4, @p5, @p6)",
-                         odaId, anaMusteri, giris, cikis, If(checkIn, 1, 0), durum, tahsil)
-        For Each m In {anaMusteri}.Concat(digerleri)
-            Ekle("INSERT INTO Konaklayanlar (RezId, MusteriId) VALUES (@p0, @p1)", rezId, m)
-        Next
-        Return rezId
+    Private Shared Function Rezervasyon(odaId As Integer, giris As Date, cikis As Date, checkIn As Boolean, durum As Integer, tahsil As Decimal, anaMusteri As Integer, ParamArray digerleri() As Integer) As Integer
+        Return TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, anaMusteri, giris, cikis, 750D, digerleri), checkIn, durum, tahsil)
     End Function
 End Class

@@ -10,21 +10,12 @@ Public Class RezervasyonTests
     ''' </summary>
     Private Shared Function Kur() As (OdaA As Integer, OdaB As Integer, MusteriId As Integer)
         TestOrtami.YeniVeritabani()
-        Calistir("INSERT INTO OdaTipleri (TipAdi, TabanFiyat, Kapasite, EkstraYetiskinUcreti, CocukUcreti, StandartKisiSayisi, MaxBebek) VALUES ('Aile', 1000, 3, 200, 100, 2, 1)")
-        Calistir("UPDATE Odalar SET TipId = (SELECT MAX(TipId) FROM OdaTipleri)")
-        Calistir("INSERT INTO Musteriler (AdSoyad, Telefon, IsAnaMusteri) VALUES ('Ali Veli', '5550000000', 1)")
+        TestOrtami.OdaTipi(New OdaTipiDto With {.TipAdi = "Aile", .TabanFiyat = 1000D, .Kapasite = 3, .EkstraYetiskinUcreti = 200D, .CocukUcreti = 100D, .StandartKisiSayisi = 2, .MaxBebek = 1})
+        TestOrtami.Calistir("UPDATE Odalar SET TipId = (SELECT MAX(TipId) FROM OdaTipleri)")
         Dim odaA = CInt(TestOrtami.Sayi("SELECT MIN(OdaId) FROM Odalar"))
         Dim odaB = CInt(TestOrtami.Sayi($"SELECT MIN(OdaId) FROM Odalar WHERE OdaId > {odaA}"))
-        Return (odaA, odaB, CInt(TestOrtami.Sayi("SELECT MAX(MusteriId) FROM Musteriler")))
+        Return (odaA, odaB, TestOrtami.Musteri("Ali Veli", "5550000000"))
     End Function
-
-    Private Shared Sub Calistir(sql As String)
-        Using conn = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand(sql, conn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
 
     Private Shared Function Deger(sql As String) As Object
         Using conn = VeriTabani.BaglantiAc()
@@ -34,15 +25,11 @@ Public Class RezervasyonTests
         End Using
     End Function
 
-    Private Shared Function Rezervasyon(odaId As Integer, musteriId As Integer, giris As Date, cikis As Date, Optional fiyat As Decimal = 500D) As Integer
-        Return New RezervasyonYoneticisi().Ekle(odaId, musteriId, giris, cikis, 2, 0, 0, False, 0D, fiyat, New List(Of Integer) From {musteriId}, Nothing)
-    End Function
-
     <Fact>
     Public Sub CakismaVarMi_OrtakGeceCakisir_AyniGunDevirVeBaskaOdaSerbest()
         Dim k = Kur()
         Dim ry As New RezervasyonYoneticisi()
-        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(10), Bugun.AddDays(13))
+        Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(10), Bugun.AddDays(13))
 
         Assert.True(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(12), Bugun.AddDays(14), -1))
         Assert.True(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(8), Bugun.AddDays(11), -1))
@@ -52,15 +39,15 @@ Public Class RezervasyonTests
         Assert.False(ry.CakismaVarMi(k.OdaB, Bugun.AddDays(11), Bugun.AddDays(12), -1))
         Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(11), Bugun.AddDays(12), rez))
         ' A cancelled stay no longer blocks the room.
-        Calistir($"UPDATE Rezervasyonlar SET Durum = {CInt(RezervasyonDurumu.IptalEdildi)} WHERE RezId = {rez}")
+        TestOrtami.Calistir($"UPDATE Rezervasyonlar SET Durum = {CInt(RezervasyonDurumu.IptalEdildi)} WHERE RezId = {rez}")
         Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(12), Bugun.AddDays(14), -1))
     End Sub
 
     <Fact>
     Public Sub RezervasyonFormu_GecelikFiyat_KampanyasizVeKampanyali()
         Dim k = Kur()
-        Calistir("INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES ('Kış', 'Yuzde', 10, 0, 1)")
-        Calistir("INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES ('Eski', 'Tutar', 300, 0, 0)")
+        TestOrtami.Calistir("INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES ('Kış', 'Yuzde', 10, 0, 1)")
+        TestOrtami.Calistir("INSERT INTO Kampanyalar (KampanyaAdi, FiyatlandirmaTipi, TemelFiyat, OdaTipiID, AktifMi) VALUES ('Eski', 'Tutar', 300, 0, 0)")
 
         Using New MesajYanitlayici()
             Using frm As New FormRezervasyonEkle With {.OdaId = k.OdaA, .BaslangicTarihi = Bugun}
@@ -84,9 +71,9 @@ Public Class RezervasyonTests
         Dim k = Kur()
         Dim ry As New RezervasyonYoneticisi()
         Dim mesaj As String = ""
-        Dim gelecek = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(2), Bugun.AddDays(4))
-        Dim bugunku = Rezervasyon(k.OdaB, k.MusteriId, Bugun, Bugun.AddDays(2))
-        Dim sonraki = Rezervasyon(k.OdaB, k.MusteriId, Bugun, Bugun.AddDays(3))
+        Dim gelecek = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(2), Bugun.AddDays(4))
+        Dim bugunku = TestOrtami.Rezervasyon(k.OdaB, k.MusteriId, Bugun, Bugun.AddDays(2))
+        Dim sonraki = TestOrtami.Rezervasyon(k.OdaB, k.MusteriId, Bugun, Bugun.AddDays(3))
 
         Assert.False(RezervasyonKurallari.CheckInYapilabilirMi(gelecek, mesaj))
         Assert.Contains("henüz gelmedi", mesaj)
@@ -112,10 +99,9 @@ Public Class RezervasyonTests
     Public Sub Kapat_OdaVeHizliSatisToplaminiTahsilEder_ErkenCikisKalanGeceleriDuser()
         Dim k = Kur()
         Dim ry As New RezervasyonYoneticisi()
-        Calistir("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES ('Su', 30)")
-        Dim urunId = CInt(TestOrtami.Sayi("SELECT MAX(UrunId) FROM Urunler"))
+        Dim urunId = TestOrtami.Urun("Su", 30)
 
-        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-2), Bugun, 500D)
+        Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-2), Bugun, 500D)
         ' Two clicks on the quick-product tile make one sale of two units.
         Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
         Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
@@ -133,7 +119,7 @@ Public Class RezervasyonTests
         Assert.Null(New RaporlamaYoneticisi().GetirRezervasyonDetaylari(987654))
 
         ' Booked for 4 nights, leaving after 1: only that night is charged and the stay ends today.
-        Dim erken = Rezervasyon(k.OdaB, k.MusteriId, Bugun.AddDays(-1), Bugun.AddDays(3), 400D)
+        Dim erken = TestOrtami.Rezervasyon(k.OdaB, k.MusteriId, Bugun.AddDays(-1), Bugun.AddDays(3), 400D)
         Assert.True(ry.ErkenCikisYapVeKapat(erken, Bugun))
         Assert.Equal(400.0, Convert.ToDouble(Deger($"SELECT TahsilEdilenTutar FROM Rezervasyonlar WHERE RezId = {erken}")))
         Assert.Equal(Bugun, New RaporlamaYoneticisi().GetirRezervasyonDetaylari(erken).CikisTarihi.Date)
@@ -143,7 +129,7 @@ Public Class RezervasyonTests
     Public Sub TemizlikTamamlandi_KonaklamayiBitirirVeOdayiAcar()
         Dim k = Kur()
         Dim ry As New RezervasyonYoneticisi()
-        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-1), Bugun)
+        Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-1), Bugun)
 
         Assert.False(ry.TemizlikTamamlandi(rez))
         Assert.True(ry.Kapat(rez))
@@ -159,8 +145,8 @@ Public Class RezervasyonTests
     Public Sub ApplyDragUpdateDb_TasimaVeUzatmaKaydedilir()
         Dim k = Kur()
         Dim ry As New RezervasyonYoneticisi()
-        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(5), Bugun.AddDays(7), 500D)
-        Calistir($"UPDATE Rezervasyonlar SET CheckInYapildi = 1 WHERE RezId = {rez}")
+        Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(5), Bugun.AddDays(7), 500D)
+        TestOrtami.Calistir($"UPDATE Rezervasyonlar SET CheckInYapildi = 1 WHERE RezId = {rez}")
         Dim bildirilen As List(Of Integer) = Nothing
         Dim dinleyici As MainEventHub.OdaDurumuDegistiEventHandler = Sub(odalar) bildirilen = odalar
         AddHandler MainEventHub.Instance.OdaDurumuDegisti, dinleyici
@@ -196,9 +182,8 @@ Public Class RezervasyonTests
     <Fact>
     Public Sub Folyo_SatisGridiArtiBirAdetEkler()
         Dim k = Kur()
-        Calistir("INSERT INTO Urunler (UrunAdi, BirimFiyat) VALUES ('Çay', 15)")
-        Dim urunId = CInt(TestOrtami.Sayi("SELECT MAX(UrunId) FROM Urunler"))
-        Dim rez = Rezervasyon(k.OdaA, k.MusteriId, Bugun, Bugun.AddDays(2))
+        Dim urunId = TestOrtami.Urun("Çay", 15)
+        Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun, Bugun.AddDays(2))
         Assert.True(New RezervasyonYoneticisi().CheckInYap(rez).Item1)
         Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
 
@@ -207,8 +192,7 @@ Public Class RezervasyonTests
                 frm.Show()
                 Dim grid = frm.dgvSatislar
                 ' The "+" image cell raises CellContentClick once, as a user's click does.
-                Dim tikla = GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-                tikla.Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.Columns("ArtirColumn").Index, 0)})
+                TestOrtami.Tetikle(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("ArtirColumn").Index, 0))
                 Assert.Equal(2L, TestOrtami.Sayi($"SELECT Adet FROM Satislar WHERE RezId = {rez}"))
                 Assert.Equal(30.0, New RaporlamaYoneticisi().GetirRezervasyonDetaylari(rez).ToplamUrunSatisi)
             End Using
