@@ -1,4 +1,4 @@
-' Music player tests: a deck playing a WAV made here, and the playlists FormMuzikCalar saves on close.
+﻿' Music player tests: a deck playing a WAV made here, and the playlists FormMuzikCalar saves on close.
 Imports System.Reflection
 Imports System.Threading
 Imports NAudio.Wave
@@ -63,6 +63,9 @@ Public Class MuzikCalarTests
     ''' </summary>
     Private Shared Function DosyaSec(ofd As FileDialog, ParamArray yollar() As String) As System.Windows.Forms.Timer
         Const BF = BindingFlags.Instance Or BindingFlags.NonPublic
+        ' Mono's dialog remembers its last folder in ~/.mono/mwf_config and stops on a folder that a
+        ' previous run deleted, so it opens on the files' own folder.
+        ofd.InitialDirectory = Path.GetDirectoryName(yollar(0))
         Dim zamanlayici As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler zamanlayici.Tick, Sub()
                                          Dim form = CType(GetType(CommonDialog).GetField("form", BF).GetValue(ofd), Form)

@@ -162,19 +162,46 @@ Namespace Guna.Charts.WinForms
             End Using
         End Function
 
+        ''' <summary>
+        ''' What the category chart and the horizontal bars share: the category labels, the value
+        ''' range with its step and number format, and the fonts, pens and string formats of the axes.
+        ''' </summary>
+        Private NotInheritable Class AxisParts
+            Implements IDisposable
+
+            Public Labels As List(Of String)
+            Public Lo, Hi, Stp As Double
+            Public Fmt As String
+            Public YFont, XFont As Font
+            Public ReadOnly GridPen As New Pen(Color.FromArgb(225, 225, 225)), AxisPen As New Pen(Color.Gray)
+            Public ReadOnly SfRight As New StringFormat() With {.Alignment = StringAlignment.Far, .LineAlignment = StringAlignment.Center},
+                            SfTop As New StringFormat() With {.Alignment = StringAlignment.Center}
+
+            ''' <summary>The parts for the datasets, or Nothing when they have no categories.</summary>
+            Public Shared Function Create(chart As GunaChart, sets As List(Of ChartDataset)) As AxisParts
+                Dim labels = CategoryLabels(sets)
+                If labels.Count = 0 Then Return Nothing
+                Dim p As New AxisParts() With {.Labels = labels, .Fmt = sets(0).YFormat}
+                p.Stp = ValueRange(sets, p.Lo, p.Hi)
+                p.YFont = chart.YAxes.Ticks.Font.ToFont()
+                p.XFont = chart.XAxes.Ticks.Font.ToFont()
+                Return p
+            End Function
+
+            Public Sub Dispose() Implements IDisposable.Dispose
+                YFont.Dispose() : XFont.Dispose()
+                GridPen.Dispose() : AxisPen.Dispose()
+                SfRight.Dispose() : SfTop.Dispose()
+            End Sub
+        End Class
+
         ' Vertical bars side by side in each category, lines and splines over them.
         Private Sub DrawCategoryChart(g As Graphics, area As Rectangle, textBrush As Brush)
             Dim sets = Datasets.Where(Function(d) TypeOf d Is GunaBarDataset OrElse TypeOf d Is GunaLineDataset).ToList()
-            Dim labels = CategoryLabels(sets)
-            If labels.Count = 0 Then Return
-            Dim lo, hi As Double
-            Dim stp = ValueRange(sets, lo, hi)
-            Dim fmt = sets(0).YFormat
-
-            Using yFont = YAxes.Ticks.Font.ToFont(), xFont = XAxes.Ticks.Font.ToFont(),
-                  gridPen As New Pen(Color.FromArgb(225, 225, 225)), axisPen As New Pen(Color.Gray),
-                  sfRight As New StringFormat() With {.Alignment = StringAlignment.Far, .LineAlignment = StringAlignment.Center},
-                  sfTop As New StringFormat() With {.Alignment = StringAlignment.Center}
+            Using ax = AxisParts.Create(Me, sets)
+                If ax Is Nothing Then Return
+                Dim labels = ax.Labels, lo = ax.Lo, hi = ax.Hi, stp = ax.Stp, fmt = ax.Fmt
+                Dim yFont = ax.YFont, xFont = ax.XFont, gridPen = ax.GridPen, axisPen = ax.AxisPen, sfRight = ax.SfRight, sfTop = ax.SfTop
                 Dim leftW As Single = 0
                 For k = 0 To CInt(Math.Round((hi - lo) / stp))
                     leftW = Math.Max(leftW, g.MeasureString(FormatValue(fmt, lo + k * stp), yFont).Width)
@@ -249,16 +276,10 @@ Namespace Guna.Charts.WinForms
         ' Categories down the left side, values along the bottom.
         Private Sub DrawHorizontalBars(g As Graphics, area As Rectangle, textBrush As Brush)
             Dim sets = Datasets.OfType(Of GunaHorizontalBarDataset)().Cast(Of ChartDataset)().ToList()
-            Dim labels = CategoryLabels(sets)
-            If labels.Count = 0 Then Return
-            Dim lo, hi As Double
-            Dim stp = ValueRange(sets, lo, hi)
-            Dim fmt = sets(0).YFormat
-
-            Using yFont = YAxes.Ticks.Font.ToFont(), xFont = XAxes.Ticks.Font.ToFont(),
-                  gridPen As New Pen(Color.FromArgb(225, 225, 225)), axisPen As New Pen(Color.Gray),
-                  sfRight As New StringFormat() With {.Alignment = StringAlignment.Far, .LineAlignment = StringAlignment.Center},
-                  sfTop As New StringFormat() With {.Alignment = StringAlignment.Center}
+            Using ax = AxisParts.Create(Me, sets)
+                If ax Is Nothing Then Return
+                Dim labels = ax.Labels, lo = ax.Lo, hi = ax.Hi, stp = ax.Stp, fmt = ax.Fmt
+                Dim yFont = ax.YFont, xFont = ax.XFont, gridPen = ax.GridPen, axisPen = ax.AxisPen, sfRight = ax.SfRight, sfTop = ax.SfTop
                 Dim leftW = Math.Min(area.Width / 3.0F, labels.Max(Function(s) g.MeasureString(s, yFont).Width))
                 Dim lastW = g.MeasureString(FormatValue(fmt, hi), xFont).Width
                 Dim xH = g.MeasureString("Ag", xFont).Height

@@ -5,9 +5,45 @@ Imports Guna.UI2.WinForms.Suite
 
 Namespace Guna.UI2.WinForms
 
+    ''' <summary>
+    ''' What the rounded and image buttons share: painted by themselves on a transparent background,
+    ''' with the mouse hovering over or pressing them kept for the paint (not in the real library).
+    ''' </summary>
+    Public MustInherit Class HoverButtonBase
+        Inherits Button
+
+        Protected IsHovered As Boolean
+        Protected IsPressed As Boolean
+
+        Protected Sub New()
+            SetStyle(SelfPaintedStyles, True)
+            MyBase.BackColor = Color.Transparent
+        End Sub
+
+        Protected Overrides Sub OnMouseEnter(e As EventArgs)
+            IsHovered = True : Invalidate()
+            MyBase.OnMouseEnter(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            IsHovered = False : IsPressed = False : Invalidate()
+            MyBase.OnMouseLeave(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If e.Button = MouseButtons.Left Then IsPressed = True : Invalidate()
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            IsPressed = False : Invalidate()
+            MyBase.OnMouseUp(e)
+        End Sub
+    End Class
+
     ''' <summary>A Button that paints a rounded fill, an image and text; can act as a radio button.</summary>
     Public Class Guna2Button
-        Inherits Button
+        Inherits HoverButtonBase
 
         Private _fillColor As Color = Color.FromArgb(94, 148, 255)
         Private _borderColor As Color = Color.DarkGray
@@ -19,13 +55,8 @@ Namespace Guna.UI2.WinForms
         Private _imageSize As New Size(20, 20)
         Private _textAlign As HorizontalAlignment = HorizontalAlignment.Center
         Private _textOffset As Point
-        Protected IsHovered As Boolean
-        Protected IsPressed As Boolean
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
-            MyBase.BackColor = Color.Transparent
             ForeColor = Color.White
             Size = New Size(180, 45)
         End Sub
@@ -145,26 +176,6 @@ Namespace Guna.UI2.WinForms
             MyBase.OnClick(e)
         End Sub
 
-        Protected Overrides Sub OnMouseEnter(e As EventArgs)
-            IsHovered = True : Invalidate()
-            MyBase.OnMouseEnter(e)
-        End Sub
-
-        Protected Overrides Sub OnMouseLeave(e As EventArgs)
-            IsHovered = False : IsPressed = False : Invalidate()
-            MyBase.OnMouseLeave(e)
-        End Sub
-
-        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
-            If e.Button = MouseButtons.Left Then IsPressed = True : Invalidate()
-            MyBase.OnMouseDown(e)
-        End Sub
-
-        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
-            IsPressed = False : Invalidate()
-            MyBase.OnMouseUp(e)
-        End Sub
-
         Protected Overrides Sub OnEnabledChanged(e As EventArgs)
             Invalidate()
             MyBase.OnEnabledChanged(e)
@@ -199,19 +210,12 @@ Namespace Guna.UI2.WinForms
             Dim g = e.Graphics
             g.SmoothingMode = SmoothingMode.AntiAlias
             Dim t = BorderThickness
-            Dim r As New RectangleF(t / 2.0F, t / 2.0F, Width - t - 1, Height - t - 1)
+            Dim r = BorderRect(New Rectangle(0, 0, Width, Height), t)
             If r.Width > 0 AndAlso r.Height > 0 Then
-                Using path = CreateShape(r)
-                    Using b = CreateFillBrush(r)
-                        g.FillPath(b, path)
-                    End Using
-                    If t > 0 Then
-                        Dim bc = If(Not Enabled, Pick(DisabledState.BorderColor, BorderColor),
-                                 If(IsHovered, Pick(HoverState.BorderColor, BorderColor), BorderColor))
-                        Using pen As New Pen(bc, t)
-                            g.DrawPath(pen, path)
-                        End Using
-                    End If
+                Dim bc = If(Not Enabled, Pick(DisabledState.BorderColor, BorderColor),
+                         If(IsHovered, Pick(HoverState.BorderColor, BorderColor), BorderColor))
+                Using path = CreateShape(r), b = CreateFillBrush(r)
+                    FillAndOutline(g, path, b, bc, t)
                 End Using
             End If
 
@@ -282,17 +286,9 @@ Namespace Guna.UI2.WinForms
 
     ''' <summary>A Button showing only an image, with its own image and size for hover, pressed and checked.</summary>
     Public Class Guna2ImageButton
-        Inherits Button
+        Inherits HoverButtonBase
 
         Private _checked As Boolean
-        Private _hovered As Boolean
-        Private _pressed As Boolean
-
-        Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
-            MyBase.BackColor = Color.Transparent
-        End Sub
 
         Public ReadOnly Property CheckedState As New ImageButtonState()
         Public ReadOnly Property HoverState As New ImageButtonState()
@@ -313,34 +309,13 @@ Namespace Guna.UI2.WinForms
             End Set
         End Property
 
-
-        Protected Overrides Sub OnMouseEnter(e As EventArgs)
-            _hovered = True : Invalidate()
-            MyBase.OnMouseEnter(e)
-        End Sub
-
-        Protected Overrides Sub OnMouseLeave(e As EventArgs)
-            _hovered = False : _pressed = False : Invalidate()
-            MyBase.OnMouseLeave(e)
-        End Sub
-
-        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
-            If e.Button = MouseButtons.Left Then _pressed = True : Invalidate()
-            MyBase.OnMouseDown(e)
-        End Sub
-
-        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
-            _pressed = False : Invalidate()
-            MyBase.OnMouseUp(e)
-        End Sub
-
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim img = MyBase.Image
             Dim sz = ImageSize
             Dim st As ImageButtonState = Nothing
-            If _pressed Then
+            If IsPressed Then
                 st = PressedState
-            ElseIf _hovered Then
+            ElseIf IsHovered Then
                 st = HoverState
             ElseIf _checked Then
                 st = CheckedState
@@ -369,8 +344,7 @@ Namespace Guna.UI2.WinForms
         Private _hovered As Boolean
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            SetStyle(SelfPaintedStyles, True)
             SetStyle(ControlStyles.Selectable, False)
             Size = New Size(45, 29)
             Cursor = Cursors.Hand

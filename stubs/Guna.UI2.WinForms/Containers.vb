@@ -17,8 +17,7 @@ Namespace Guna.UI2.WinForms
         Private _borderThickness As Integer
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            SetStyle(SelfPaintedStyles, True)
         End Sub
 
         Public Property CustomizableEdges As New CustomizableEdges()
@@ -133,18 +132,20 @@ Namespace Guna.UI2.WinForms
         End Sub
     End Class
 
-    ''' <summary>A horizontal line across the middle of the control.</summary>
-    Public Class Guna2Separator
+    ''' <summary>
+    ''' What the horizontal and vertical separators share: a line in FillColor through the middle
+    ''' of the control, given by its two end points (not in the real library).
+    ''' </summary>
+    Public MustInherit Class SeparatorBase
         Inherits Control
 
         Private _fillColor As Color = Color.FromArgb(193, 200, 207)
 
-        Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+        Protected Sub New(size As Size)
+            SetStyle(SelfPaintedStyles, True)
             SetStyle(ControlStyles.Selectable, False)
             MyBase.BackColor = Color.Transparent
-            Size = New Size(200, 10)
+            Me.Size = size
         End Sub
 
         Public Property FillColor As Color
@@ -156,41 +157,41 @@ Namespace Guna.UI2.WinForms
             End Set
         End Property
 
+        ''' <summary>The two end points of the line.</summary>
+        Protected MustOverride Function LineEnds() As Point()
+
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            Dim ends = LineEnds()
             Using pen As New Pen(_fillColor)
-                e.Graphics.DrawLine(pen, 0, Height \ 2, Width, Height \ 2)
+                e.Graphics.DrawLine(pen, ends(0), ends(1))
             End Using
         End Sub
     End Class
 
-    ''' <summary>A vertical line down the middle of the control.</summary>
-    Public Class Guna2VSeparator
-        Inherits Control
-
-        Private _fillColor As Color = Color.FromArgb(193, 200, 207)
+    ''' <summary>A horizontal line across the middle of the control.</summary>
+    Public Class Guna2Separator
+        Inherits SeparatorBase
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
-            SetStyle(ControlStyles.Selectable, False)
-            MyBase.BackColor = Color.Transparent
-            Size = New Size(10, 200)
+            MyBase.New(New Size(200, 10))
         End Sub
 
-        Public Property FillColor As Color
-            Get
-                Return _fillColor
-            End Get
-            Set(value As Color)
-                _fillColor = value : Invalidate()
-            End Set
-        End Property
+        Protected Overrides Function LineEnds() As Point()
+            Return {New Point(0, Height \ 2), New Point(Width, Height \ 2)}
+        End Function
+    End Class
 
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            Using pen As New Pen(_fillColor)
-                e.Graphics.DrawLine(pen, Width \ 2, 0, Width \ 2, Height)
-            End Using
+    ''' <summary>A vertical line down the middle of the control.</summary>
+    Public Class Guna2VSeparator
+        Inherits SeparatorBase
+
+        Public Sub New()
+            MyBase.New(New Size(10, 200))
         End Sub
+
+        Protected Overrides Function LineEnds() As Point()
+            Return {New Point(Width \ 2, 0), New Point(Width \ 2, Height)}
+        End Function
     End Class
 
     ''' <summary>A ProgressBar drawn as a rounded track (FillColor) with a gradient bar and optional text.</summary>
@@ -364,8 +365,7 @@ Namespace Guna.UI2.WinForms
         Private _autoStart As Boolean
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            SetStyle(SelfPaintedStyles, True)
             SetStyle(ControlStyles.Selectable, False)
             AddHandler _timer.Tick, Sub(s, e)
                                         _step = (_step + 1) Mod 8

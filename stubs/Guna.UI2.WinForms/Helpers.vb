@@ -7,6 +7,10 @@ Namespace Guna.UI2.WinForms
 
     Friend Module Helpers
 
+        ''' <summary>The styles of a control that paints itself, double-buffered, on a possibly transparent background.</summary>
+        Friend Const SelfPaintedStyles As ControlStyles = ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
+            ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor
+
         ''' <summary>A rectangle with rounded corners; the bottom corners follow the edges' flags.</summary>
         Friend Function RoundedRect(r As RectangleF, radius As Integer, Optional edges As CustomizableEdges = Nothing) As GraphicsPath
             Dim p As New GraphicsPath()
@@ -29,21 +33,27 @@ Namespace Guna.UI2.WinForms
         Friend Sub PaintBox(g As Graphics, bounds As Rectangle, radius As Integer, edges As CustomizableEdges,
                             fill As Color, border As Color, thickness As Integer)
             g.SmoothingMode = SmoothingMode.AntiAlias
-            Dim half As Single = thickness / 2.0F
-            Dim r As New RectangleF(bounds.X + half, bounds.Y + half, bounds.Width - thickness - 1, bounds.Height - thickness - 1)
+            Dim r = BorderRect(bounds, thickness)
             If r.Width <= 0 OrElse r.Height <= 0 Then Return
-            Using path = RoundedRect(r, radius, edges)
-                If fill.A > 0 Then
-                    Using b As New SolidBrush(fill)
-                        g.FillPath(b, path)
-                    End Using
-                End If
-                If thickness > 0 AndAlso border.A > 0 Then
-                    Using pen As New Pen(border, thickness)
-                        g.DrawPath(pen, path)
-                    End Using
-                End If
+            Using path = RoundedRect(r, radius, edges), b = If(fill.A > 0, New SolidBrush(fill), Nothing)
+                FillAndOutline(g, path, b, border, thickness)
             End Using
+        End Sub
+
+        ''' <summary>The rectangle a border of the given thickness is drawn on, inside the bounds.</summary>
+        Friend Function BorderRect(bounds As Rectangle, thickness As Integer) As RectangleF
+            Dim half As Single = thickness / 2.0F
+            Return New RectangleF(bounds.X + half, bounds.Y + half, bounds.Width - thickness - 1, bounds.Height - thickness - 1)
+        End Function
+
+        ''' <summary>Fills a shape with the brush (if any) and outlines it in the border colour.</summary>
+        Friend Sub FillAndOutline(g As Graphics, path As GraphicsPath, fill As Brush, border As Color, thickness As Integer)
+            If fill IsNot Nothing Then g.FillPath(fill, path)
+            If thickness > 0 AndAlso border.A > 0 Then
+                Using pen As New Pen(border, thickness)
+                    g.DrawPath(pen, path)
+                End Using
+            End If
         End Sub
 
         ''' <summary>The first given colour that is set.</summary>

@@ -117,17 +117,19 @@ Namespace Guna.UI2.WinForms
         End Property
     End Class
 
-    ''' <summary>An on/off switch: a rounded track with a round knob.</summary>
-    Public Class Guna2ToggleSwitch
+    ''' <summary>
+    ''' What the toggle switch and the custom check box share: a Checked value flipped by a click or
+    ''' the space key, and the looks of the checked and unchecked states (not in the real library).
+    ''' </summary>
+    Public MustInherit Class CheckControlBase
         Inherits Control
 
         Private _checked As Boolean
 
         Public Event CheckedChanged As EventHandler
 
-        Private Sub InitCheck()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+        Protected Sub New()
+            SetStyle(SelfPaintedStyles, True)
             MyBase.BackColor = Color.Transparent
             Cursor = Cursors.Hand
         End Sub
@@ -164,9 +166,13 @@ Namespace Guna.UI2.WinForms
             If e.KeyCode = Keys.Space Then Checked = Not Checked
             MyBase.OnKeyUp(e)
         End Sub
+    End Class
+
+    ''' <summary>An on/off switch: a rounded track with a round knob.</summary>
+    Public Class Guna2ToggleSwitch
+        Inherits CheckControlBase
 
         Public Sub New()
-            InitCheck()
             CheckedState.FillColor = Color.FromArgb(94, 148, 255)
             UncheckedState.FillColor = Color.FromArgb(125, 137, 149)
             Size = New Size(35, 20)
@@ -193,54 +199,9 @@ Namespace Guna.UI2.WinForms
 
     ''' <summary>A check box drawn as a rounded square with a tick.</summary>
     Public Class Guna2CustomCheckBox
-        Inherits Control
-
-        Private _checked As Boolean
-
-        Public Event CheckedChanged As EventHandler
-
-        Private Sub InitCheck()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
-            MyBase.BackColor = Color.Transparent
-            Cursor = Cursors.Hand
-        End Sub
-
-        Public ReadOnly Property CheckedState As New CheckState()
-        Public ReadOnly Property UncheckedState As New CheckState()
-        Public Property CustomizableEdges As New CustomizableEdges()
-        Public ReadOnly Property ShadowDecoration As New ShadowDecoration()
-
-        Public Property Checked As Boolean
-            Get
-                Return _checked
-            End Get
-            Set(value As Boolean)
-                If _checked = value Then Return
-                _checked = value
-                Invalidate()
-                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
-            End Set
-        End Property
-
-        Protected ReadOnly Property CurrentState As CheckState
-            Get
-                Return If(_checked, CheckedState, UncheckedState)
-            End Get
-        End Property
-
-        Protected Overrides Sub OnClick(e As EventArgs)
-            Checked = Not Checked
-            MyBase.OnClick(e)
-        End Sub
-
-        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
-            If e.KeyCode = Keys.Space Then Checked = Not Checked
-            MyBase.OnKeyUp(e)
-        End Sub
+        Inherits CheckControlBase
 
         Public Sub New()
-            InitCheck()
             CheckedState.FillColor = Color.FromArgb(94, 148, 255)
             UncheckedState.BorderColor = Color.FromArgb(125, 137, 149)
             UncheckedState.BorderThickness = 2

@@ -26,8 +26,7 @@ Namespace Guna.UI2.WinForms
         Private _hovered As Boolean
 
         Public Sub New()
-            SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                     ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+            SetStyle(SelfPaintedStyles, True)
             SetStyle(ControlStyles.Selectable, False)
             _tb = New HintTextBox() With {.BorderStyle = BorderStyle.None, .BackColor = _fillColor, .HintColor = _placeholderForeColor}
             AddHandler _tb.TextChanged, Sub(s, e) OnTextChanged(e)

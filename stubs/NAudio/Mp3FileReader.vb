@@ -68,14 +68,7 @@ Namespace NAudio.Wave
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then
-                SyncLock lockObject
-                    If decoder IsNot Nothing Then
-                        decoder.Dispose()
-                        decoder = Nothing
-                    End If
-                End SyncLock
-            End If
+            If disposing Then DisposeUnderLock(lockObject, decoder)
             MyBase.Dispose(disposing)
         End Sub
     End Class

@@ -112,16 +112,24 @@ Namespace NAudio.Wave
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then
-                SyncLock lockObject
-                    If mpeg IsNot Nothing Then
-                        mpeg.Dispose()
-                        mpeg = Nothing
-                    End If
-                End SyncLock
-            End If
+            If disposing Then DisposeUnderLock(lockObject, mpeg)
             MyBase.Dispose(disposing)
         End Sub
     End Class
+
+    ''' <summary>Disposing shared by the MP3 readers.</summary>
+    Friend Module ReaderDisposal
+
+        ''' <summary>Under the lock, disposes the decoder if it is still open and forgets it, so later reads give nothing.</summary>
+        Friend Sub DisposeUnderLock(Of T As {Class, IDisposable})(lockObject As Object, ByRef decoder As T)
+            SyncLock lockObject
+                If decoder IsNot Nothing Then
+                    decoder.Dispose()
+                    decoder = Nothing
+                End If
+            End SyncLock
+        End Sub
+
+    End Module
 
 End Namespace
