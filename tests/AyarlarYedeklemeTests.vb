@@ -1,4 +1,4 @@
-' Issue 5: admin password helpers, local backup and restore, Drive backup against the
+﻿' Issue 5: admin password helpers, local backup and restore, Drive backup against the
 ' replacement server (stubs/DriveSunucusu, started as its own process here).
 Imports System.Net
 Imports System.Net.Sockets
@@ -48,6 +48,17 @@ Public Class AyarlarYedeklemeTests
     ''' Application.Restart cannot run inside the test runner's AppDomain (no entry assembly), so
     ''' it throws there and the form's own Catch reports it; everything before it runs as written.
     ''' </summary>
+    <Fact>
+    Public Sub Kaydet_BuCalismadaOkunmayanAyarlarinVarsayilaniniKorur()
+        Dim ayarlar = Sollavio.My.MySettings.Default
+        ayarlar.Reload()
+        ayarlar.FirmaAdi = "Deniz Otel"
+        GuvenlikYardimcisi.Kaydet()
+        ayarlar.Reload()
+        Assert.Equal("Deniz Otel", ayarlar.FirmaAdi)
+        Assert.Equal("https://example.com/", ayarlar.FirmaWeb)
+    End Sub
+
     <Fact>
     Public Sub YerelYedek_GeriYukleme_YedektenSonrakiVeriGider()
         Dim klasor = TestOrtami.YeniVeritabani()
