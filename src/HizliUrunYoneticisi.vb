@@ -37,29 +37,11 @@ Public Class HizliUrunYoneticisi
     ''' Quick products first, then every other product as a suggestion, each group by name.
     ''' </summary>
     Public Shared Function GetirHizliUrunListesi() As List(Of HizliUrunDto)
-        Dim liste As New List(Of HizliUrunDto)()
-        Using baglanti = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand(URUN_SORGUSU & "ORDER BY IsHizliUrun DESC, u.UrunAdi", baglanti)
-                Using rd = cmd.ExecuteReader()
-                    While rd.Read()
-                        liste.Add(DtoOku(rd))
-                    End While
-                End Using
-            End Using
-        End Using
-        Return liste
+        Return DbHelper.ExecuteReader(URUN_SORGUSU & "ORDER BY IsHizliUrun DESC, u.UrunAdi", New Dictionary(Of String, Object)(), AddressOf DtoOku)
     End Function
 
     Public Shared Function GetirHizliUrunDetay(urunId As Integer) As HizliUrunDto
-        Using baglanti = VeriTabani.BaglantiAc()
-            Using cmd As New SQLiteCommand(URUN_SORGUSU & "WHERE u.UrunId = @id", baglanti)
-                cmd.Parameters.AddWithValue("@id", urunId)
-                Using rd = cmd.ExecuteReader()
-                    If rd.Read() Then Return DtoOku(rd)
-                End Using
-            End Using
-        End Using
-        Return Nothing
+        Return DbHelper.ExecuteReader(URUN_SORGUSU & "WHERE u.UrunId = @id", New Dictionary(Of String, Object) From {{"@id", urunId}}, AddressOf DtoOku).FirstOrDefault()
     End Function
 
     ''' <summary>
