@@ -431,6 +431,7 @@ Partial Public Class Form1
             Dim meta As New OdaDurumMeta() With {.OdaId = odaId, .OdaNo = odaDetay.OdaNumarasi, .OdaAdi = odaDetay.OdaAdi, .TipAdi = odaDetay.TipAdi, .Durum = sonuc.AnaDurum, .MusteriAdi = sonuc.MusteriAdi, .CikisTarihi = sonuc.CikisTarihi, .GirisTarihi = sonuc.GirisTarihi, .CheckInYapildi = sonuc.CheckInYapildi, .RezId = sonuc.RezId, .YetiskinSayisi = sonuc.YetiskinSayisi, .CocukSayisi = sonuc.CocukSayisi, .BebekSayisi = sonuc.BebekSayisi}
 
             CreateOrUpdateRoomCard(meta)
+            GuncelleDurumPanelini() : BlinkDurumunuKontrolEtVeYonet()
 
         Catch ex As Exception
             Console.WriteLine($"OdaKartiniYenile Hatası (OdaId: {odaId}): {ex.Message}")

@@ -176,13 +176,14 @@ Partial Public Class FormGunlukTakvim
     End Sub
 
     ''' <summary>
-    ''' The headers are drawn from caches, so the caches must be rebuilt before invalidating.
-    ''' Invalidating alone would repaint the old colours.
+    ''' The headers are drawn from caches, so the caches (and the legend's colour boxes) must be
+    ''' rebuilt before invalidating. Invalidating alone would repaint the old colours.
     ''' </summary>
     Private Sub RenkAyarlariAnlikDegisti_Handler()
         ' Headers’ı yeniden boya
         RebuildHeaderCache()
         RebuildLeftCache()
+        BuildLegendIntoTlpLegend(tlpLegend)
 
         ' Takvim içini yeniden boya
         pnlTakvim.Invalidate()

@@ -700,10 +700,10 @@ Partial Public Class FormGunlukTakvim
                 frm.SecilenOdaNumarasi = od.OdaNumarasi
                 frm.SecilenOdaAdi = od.OdaAdi
 
-                If frm.ShowDialog(Me) = DialogResult.OK Then
-                    PreloadWindow()
-                    pnlTakvim.Invalidate()
-                End If
+                ' Saving ends with OK, deleting or closing the booking with Abort: the grid is reloaded after either.
+                frm.ShowDialog(Me)
+                PreloadWindow()
+                pnlTakvim.Invalidate()
             End Using
         Catch ex As Exception
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Hata", "Düzenleme formu açılamadı: " & ex.Message)

@@ -273,6 +273,11 @@ Partial Public Class FormRezervasyon
                     _initialOdaDurumu = Form1.OdaDurumu.GirisBekleniyor
 
                     ButonuDuzenlemeModunaGecir()
+                    ' The folio now has a booking: the buttons that InitializeFormState enables for one.
+                    BtnHizliUrunSec.Enabled = True
+                    btnMusteriSatisRaporu.Enabled = True
+                    btnAktifKonaklamaRaporu.Enabled = True
+                    btnGenelMusteriRaporu.Enabled = True
 
                     HizliUrunButonlariniYukle()
 

@@ -59,6 +59,21 @@ Public Class BaslangicTests
         Assert.Equal({"2", "5"}, rapor.BosOdaListesi.Select(Function(b) b.Item1).OrderBy(Function(s) s))
     End Sub
 
+    ''' <summary>Issue 14: Form1's counters and blinking follow the hub event that the folio's check-in raises.</summary>
+    <Fact>
+    Public Sub Form1_SayaclarHubOlayinaUyar()
+        TestOrtami.YeniVeritabani()
+        Dim rezId = TestOrtami.Rezervasyon(1, TestOrtami.Musteri("Ali Giren"), Date.Today, Date.Today.AddDays(2))
+        Using frm As New Form1()
+            frm.Show()
+            Assert.True(TestOrtami.Bekle(Function() frm.lblDoluOda.Text = "0" AndAlso frm.Timer1.Enabled))
+            Assert.True(New RezervasyonYoneticisi().CheckInYap(rezId).Item1)
+            MainEventHub.Instance.OnRezervasyonIslemiTamamlandi(rezId)
+            Assert.Equal("1", frm.lblDoluOda.Text)
+            Assert.False(frm.Timer1.Enabled)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Rooms 1-5 as seeded: 1 arrival today (not checked in), 2 left today (closed, awaiting
     ''' cleaning), 3 changeover, 4 in-house, 5 due out today with the stay still open.
