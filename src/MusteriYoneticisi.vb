@@ -111,7 +111,7 @@ Public Class MusteriYoneticisi
     End Function
 
     ''' <summary>
-    ''' Lists everyone recorded in Konaklayanlar for reservations that are not 'IPTAL' and overlap
+    ''' Lists everyone recorded in Konaklayanlar for reservations that are not cancelled (Durum 2) and overlap
     ''' the range. A stay matches when it starts on or before the end and ends on or after the
     ''' start. For example, a stay from day 8 to day 10 appears in a range starting on day 10.
     ''' </summary>
@@ -131,7 +131,7 @@ Public Class MusteriYoneticisi
                         "JOIN Rezervasyonlar R ON K.RezId = R.RezId " &
                         "JOIN Musteriler M ON K.MusteriId = M.MusteriId " &
                         "JOIN Odalar O ON R.OdaId = O.OdaId " &
-                        "WHERE R.Durum <> 'IPTAL' AND (R.GirisTarihi <= @bitis AND R.CikisTarihi >= @baslangic) "
+                        "WHERE R.Durum <> 2 AND (R.GirisTarihi <= @bitis AND R.CikisTarihi >= @baslangic) "
 
         ' With a customer id, whole reservations that the customer stayed in are kept, so
         ' roommates appear as well. Any value of 0 or less means no filter.

@@ -129,7 +129,7 @@ Public Class RezervasyonRaporuOlusturucu
         If musteriId <= 0 Then Return (False, "Geçerli bir müşteri gerekli.", Nothing)
         Try
             Dim data As GenelMusteriRaporVerisi = GetirGenelMusteriRaporVerisi(musteriId)
-            ' The report is refused when both totals are zero. A customer whose Durum = 1 stays
+            ' The report is refused when both totals are zero. A customer whose closed stays
             ' were all recorded with 0 and who has no sales gets the "no record" message, even
             ' though KonaklamaGecmisi has rows.
             If data Is Nothing OrElse (data.ToplamOdaGeliri = 0 AndAlso data.ToplamEkstraSatisGeliri = 0) Then
@@ -432,8 +432,9 @@ Public Class RezervasyonRaporuOlusturucu
             End Using
 
             ' 2. Konaklama Geçmişini Çek
-            Dim sqlOdalar = "SELECT r.GirisTarihi, r.CikisTarihi, o.OdaAdi, r.TahsilEdilenTutar FROM Rezervasyonlar r JOIN Odalar o ON r.OdaId = o.OdaId WHERE r.MusteriId = @id AND r.Durum = 1 ORDER BY r.GirisTarihi DESC"
-            ' Only reservations with Durum = 1 are listed and counted. Their amount is
+            Dim sqlOdalar = "SELECT r.GirisTarihi, r.CikisTarihi, o.OdaAdi, r.TahsilEdilenTutar FROM Rezervasyonlar r JOIN Odalar o ON r.OdaId = o.OdaId WHERE r.MusteriId = @id AND r.Durum IN (1, 3, 4) ORDER BY r.GirisTarihi DESC"
+            ' Only closed reservations (Durum 1 from old data, 3 cleaned, 4 awaiting cleaning) are
+            ' listed and counted. Their amount is
             ' TahsilEdilenTutar as stored, not nights × price as in the folio.
             Using cmd As New SQLiteCommand(sqlOdalar, conn)
                 cmd.Parameters.AddWithValue("@id", musteriId)

@@ -802,9 +802,10 @@ WHERE RezId = @rezId"
     ''' </summary>
     ''' <returns>Temizlenen kayıt sayısı.</returns>
     Public Function AyniGunKapananlariTemizle() As Integer
-        ' For each room and checkout day, only the highest RezId among rows with Durum = 1 is
-        ' kept. Example: room 5 has RezIds 7, 9 and 12 with Durum = 1 and the same checkout day; 7
-        ' and 9 are deleted and 12 stays. A single such row is never deleted.
+        ' For each room and checkout day, only the highest RezId among closed rows (Durum 1 from
+        ' old data, 3 cleaned, 4 awaiting cleaning) is kept. Example: room 5 has closed RezIds 7, 9
+        ' and 12 with the same checkout day; 7 and 9 are deleted and 12 stays. A single such row is
+        ' never deleted.
         Dim temizlenenKayitSayisi As Integer = 0
 
         Try
@@ -819,17 +820,17 @@ WHERE RezId = @rezId"
                 SELECT r1.RezId
                 FROM Rezervasyonlar r1
                 WHERE
-                    r1.Durum = 1
+                    r1.Durum IN (1, 3, 4)
                     AND (SELECT COUNT(*)
                          FROM Rezervasyonlar r2
                          WHERE r2.OdaId = r1.OdaId
                          AND DATE(r2.CikisTarihi) = DATE(r1.CikisTarihi)
-                           AND r2.Durum = 1) > 1
+                           AND r2.Durum IN (1, 3, 4)) > 1
                     AND r1.RezId < (SELECT MAX(r4.RezId)
                                      FROM Rezervasyonlar r4
                                      WHERE r4.OdaId = r1.OdaId
                                      AND DATE(r4.CikisTarihi) = DATE(r1.CikisTarihi)
-                                     AND r4.Durum = 1)
+                                     AND r4.Durum IN (1, 3, 4))
             )"
 
                 Using cmd As New SQLiteCommand(sql, con)

@@ -36,8 +36,8 @@ Public Class RaporPdfTests
         TestOrtami.YeniVeritabani()
         Dim deniz = OdaYoneticisi.InsertReturningId("101", "Deniz", 0, "1")
         Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk")
-        ' 3 nights x 750,00 + 2 x 35,00 coffee = 2320,00, paid and closed (Durum 1).
-        Dim rezId = Rezervasyon(deniz, New Date(2026, 3, 9), New Date(2026, 3, 12), True, 1, 2320, ayse, mehmet)
+        ' 3 nights x 750,00 + 2 x 35,00 coffee = 2320,00, checked in.
+        Dim rezId = Rezervasyon(deniz, New Date(2026, 3, 9), New Date(2026, 3, 12), True, 0, 0, ayse, mehmet)
         Dim urun = TestOrtami.Urun("Türk Kahvesi", 35.0)
         TestOrtami.Calistir("INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, 2, @p3)", rezId, ayse, urun, New Date(2026, 3, 10, 9, 30, 0))
         Dim olusturucu As New RezervasyonRaporuOlusturucu()
@@ -60,6 +60,8 @@ Public Class RaporPdfTests
         Assert.Contains("3 Gece", metin)
         Assert.Contains(2320D.ToString("C2"), metin)
 
+        ' Issue 15: check-out stores 2320,00 as collected and leaves Durum 4; the lifetime report counts that stay.
+        Assert.True(New RezervasyonYoneticisi().Kapat(rezId))
         Dim genel = olusturucu.GenelMusteriRaporuOlustur_Hafiza(ayse)
         Assert.True(genel.Success, genel.Message)
         metin = PdfMetni(genel.PdfBytes, 1)
@@ -114,6 +116,7 @@ Public Class RaporPdfTests
         Rezervasyon(deniz, New Date(2026, 3, 15), New Date(2026, 3, 17), False, 0, 0, can) ' son gün giriş
         Rezervasyon(bahce, New Date(2026, 3, 1), New Date(2026, 3, 5), True, 0, 0, ayse) ' önce
         Rezervasyon(deniz, New Date(2026, 3, 20), New Date(2026, 3, 22), False, 0, 0, ali) ' sonra
+        Rezervasyon(bahce, New Date(2026, 3, 10), New Date(2026, 3, 12), False, 2, 0, ali) ' iptal (issue 15)
 
         ' As FormJandarmaRaporu: every guest, then one guest (whose reservation brings the roommate).
         Dim dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis)

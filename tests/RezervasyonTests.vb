@@ -141,6 +141,23 @@ Public Class RezervasyonTests
         Assert.False(ry.TemizlikTamamlandi(rez))
     End Sub
 
+    ''' <summary>Issue 15: the maintenance clean-up reads the closed statuses that check-out and cleaning write.</summary>
+    <Fact>
+    Public Sub AyniGunKapananlariTemizle_EnYeniKapaliKalir()
+        Dim k = Kur()
+        Dim ry As New RezervasyonYoneticisi()
+        Dim eski = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-3), Bugun.AddDays(-1))
+        Dim yeni = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun.AddDays(-2), Bugun.AddDays(-1))
+        Dim tek = TestOrtami.Rezervasyon(k.OdaB, k.MusteriId, Bugun.AddDays(-2), Bugun.AddDays(-1))
+        For Each rez In {eski, yeni, tek}
+            Assert.True(ry.Kapat(rez) AndAlso ry.TemizlikTamamlandi(rez))
+        Next
+
+        Assert.Equal(1, ry.AyniGunKapananlariTemizle())
+        Assert.Equal(0L, TestOrtami.Sayi($"SELECT COUNT(*) FROM Rezervasyonlar WHERE RezId = {eski}"))
+        Assert.Equal(2L, TestOrtami.Sayi($"SELECT COUNT(*) FROM Rezervasyonlar WHERE RezId IN ({yeni}, {tek})"))
+    End Sub
+
     <Fact>
     Public Sub ApplyDragUpdateDb_TasimaVeUzatmaKaydedilir()
         Dim k = Kur()
