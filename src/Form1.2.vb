@@ -529,7 +529,9 @@ Partial Public Class Form1
 
         ' Boyutu ata
         If Me.Height <> newHeight Then
-            Me.Height = newHeight
+            ' Under Mono the setter runs Form1_Resize before it moves the window itself, which undoes
+            ' a placement made in that handler; the flag keeps the handler out, as in FinalizeLayout.
+            isAdjustingHeight = True : Me.Height = newHeight : isAdjustingHeight = False
         End If
 
         ' Boyut ne olursa olsun, formu görev çubuğunun hemen üstüne konumlandır.

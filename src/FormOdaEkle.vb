@@ -305,7 +305,7 @@ Public Class FormOdaEkle
 
             ' A null type clears the combo selection instead of choosing the placeholder.
             If row.Cells("TipId").Value IsNot Nothing AndAlso Not IsDBNull(row.Cells("TipId").Value) Then
-                cmbOdaTipi.SelectedValue = Convert.ToInt32(row.Cells("TipId").Value)
+                cmbOdaTipi.SelectedValue = Convert.ToInt64(row.Cells("TipId").Value) ' the list's ids are 64-bit; Mono matches no Integer
             Else
                 cmbOdaTipi.SelectedIndex = -1
             End If
@@ -360,7 +360,7 @@ Public Class FormOdaEkle
         SelectedOdaId = oda.OdaId
         txtOdaNumarasi.Text = oda.OdaNumarasi
         txtOdaAdi.Text = oda.OdaAdi
-        cmbOdaTipi.SelectedValue = oda.TipId
+        cmbOdaTipi.SelectedValue = CLng(oda.TipId)
         txtKat.Text = oda.Kat
 
         ' Only the exact text "Zemin Kat" turns the switch off. Any other floor value, including

@@ -18,7 +18,7 @@ Public Class FormPdfOnizleme
         _pdfBytes = pdfBytes
         Text = "PDF Önizleme"
         Size = New Size(900, 700)
-        StartPosition = FormStartPosition.CenterParent
+        StartPosition = FormStartPosition.CenterScreen ' Mono centres a modeless form on its owner, off the screen below Form1
         Controls.Add(txtIcerik)
         Controls.Add(btnKaydet)
         txtIcerik.Text = SayfaMetinleri(pdfBytes)

@@ -69,6 +69,10 @@ Public Class MusteriOdaUrunTests
             For Each id In {odaId, bosOda}
                 Using frm As New FormOdaEkle With {.OdaId = id}
                     frm.Show()
+                    ' A click on the room's row shows its type for editing.
+                    Dim satir = frm.dgvOdalar.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("OdaId").Value) = id).Index
+                    TestOrtami.Tetikle(frm, "DgvOdalar_CellClick", frm.dgvOdalar, New DataGridViewCellEventArgs(0, satir))
+                    Assert.Equal(CLng(tip), frm.cmbOdaTipi.SelectedValue)
                     frm.btnSil.PerformClick()
                 End Using
             Next
