@@ -76,11 +76,15 @@ Public Class AnalogSaat
 
         Dim saatAcisi = ((_secilenZaman.Hour Mod 12) + _secilenZaman.Minute / 60.0) * 30 * Math.PI / 180
         Dim dakikaAcisi = _secilenZaman.Minute * 6 * Math.PI / 180
-        Using kalem As New Pen(RenkIbre, 4) With {.StartCap = Drawing2D.LineCap.Round, .EndCap = Drawing2D.LineCap.Round}
-            g.DrawLine(kalem, merkez, New PointF(merkez.X + CSng(Math.Sin(saatAcisi) * r * 0.5), merkez.Y - CSng(Math.Cos(saatAcisi) * r * 0.5)))
-            kalem.Width = 2
-            g.DrawLine(kalem, merkez, New PointF(merkez.X + CSng(Math.Sin(dakikaAcisi) * r * 0.72), merkez.Y - CSng(Math.Cos(dakikaAcisi) * r * 0.72)))
-        End Using
+        ' Each hand is drawn over a stroke 4 px wider in the frame colour, so the hands show on a face
+        ' of their own colour (FormMasaRezervasyon gives both RenkIbre and RenkKadran Black).
+        For Each cizim In {(Renk:=RenkCerceve, Ek:=4), (Renk:=RenkIbre, Ek:=0)}
+            Using kalem As New Pen(cizim.Renk, 4 + cizim.Ek) With {.StartCap = Drawing2D.LineCap.Round, .EndCap = Drawing2D.LineCap.Round}
+                g.DrawLine(kalem, merkez, New PointF(merkez.X + CSng(Math.Sin(saatAcisi) * r * 0.5), merkez.Y - CSng(Math.Cos(saatAcisi) * r * 0.5)))
+                kalem.Width = 2 + cizim.Ek
+                g.DrawLine(kalem, merkez, New PointF(merkez.X + CSng(Math.Sin(dakikaAcisi) * r * 0.72), merkez.Y - CSng(Math.Cos(dakikaAcisi) * r * 0.72)))
+            End Using
+        Next
         Using firca As New SolidBrush(RenkMerkez)
             g.FillEllipse(firca, merkez.X - 5, merkez.Y - 5, 10, 10)
         End Using

@@ -325,6 +325,7 @@ Partial Class FormAdisyon
         Me.dgvUrunler.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle18
         Me.dgvUrunler.ColumnHeadersHeight = 35
         Me.dgvUrunler.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        Me.dgvUrunler.ContextMenuStrip = Me.cmsAdisyonKalem
         DataGridViewCellStyle19.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle19.BackColor = System.Drawing.Color.FromArgb(CType(CType(6, Byte), Integer), CType(CType(17, Byte), Integer), CType(CType(39, Byte), Integer))
         DataGridViewCellStyle19.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))

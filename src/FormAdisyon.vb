@@ -123,7 +123,7 @@ Public Class FormAdisyon
             If odemeFormu.ShowDialog(Me) = DialogResult.OK AndAlso odemeFormu.KapatmaBasarili Then
 
                 ' Adisyonu kapat ve hangi masaların kapatıldığını öğren
-                Dim sonuc As (Basarili As Boolean, KapatilanMasaIdleri As List(Of Integer)) = yonetici.AdisyonKapat(_adisyonId, odemeFormu.OdemeListesi)
+                Dim sonuc As (Basarili As Boolean, KapatilanMasaIdleri As List(Of Integer)) = yonetici.AdisyonKapat(_adisyonId, odemeFormu.OdemeListesi, odemeFormu.UygulananIndirim)
 
                 If sonuc.Basarili Then
                     ' --- PDF OLUŞTURMA BLOĞU ---
@@ -318,8 +318,8 @@ Public Class FormAdisyon
     End Sub
 
     ''' <summary>
-    ''' A valid quantity typed into the cell is written straight to the database, without reloading
-    ''' the grid.
+    ''' A valid quantity typed into the cell is written straight to the database; the grid is then
+    ''' reloaded, so the line's amount and the total show the saved quantity.
     ''' </summary>
     Private Sub dgvUrunler_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvUrunler.CellEndEdit
         If dgvUrunler.Columns(e.ColumnIndex).Name = "Adet" Then
@@ -353,7 +353,9 @@ Public Class FormAdisyon
                 Else
                     MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Lütfen geçerli bir adet girin (Sıfırdan büyük bir sayı).")
                 End If
-                ' Veri girişi doğrudan sütuna yapıldığı için AdisyonuYenile'yi çağırmaya gerek yok.
+                ' Tutar ve toplam kayıtlı adetten yeniden okunur; grid düzenleme olayının içinde
+                ' yeniden bağlanmasın diye BeginInvoke ile ertelenir.
+                Me.BeginInvoke(New Action(AddressOf AdisyonuYenile))
             Catch ex As Exception
                 ' Herhangi bir beklenmedik hata olursa yakala ve göster
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Adet güncellenirken beklenmedik bir hata oluştu: " & ex.Message)

@@ -74,7 +74,7 @@ Public Class FormHizliUrunSec
 
     Private Sub ListeyiFiltreleVeYenile()
         ' Detached while rebuilding, because adding pre-checked items raises ItemCheck, which
-        ' would re-add IDs, fire hub events and run the limit check.
+        ' would re-add IDs and run the limit check.
         RemoveHandler clbUrunler.ItemCheck, AddressOf clbUrunler_ItemCheck
         Dim filtre = TxtUrunAra.Text.Trim().ToLower()
         ' Matching is case-insensitive substring; an empty filter shows the full list.
@@ -114,11 +114,8 @@ Public Class FormHizliUrunSec
             If bulunanUrun.Id <> 0 Then
                 If e.NewValue = CheckState.Checked Then
                     _seciliUrunIdleri.Add(bulunanUrun.Id)
-                    ' Hub events fire on every tick, before and regardless of saving.
-                    MainEventHub.Instance.OnHizliUrunEklendi(bulunanUrun.Id)
                 Else
                     _seciliUrunIdleri.Remove(bulunanUrun.Id)
-                    MainEventHub.Instance.OnHizliUrunKaldirildi(bulunanUrun.Id)
                 End If
             End If
         End If
@@ -150,6 +147,10 @@ Public Class FormHizliUrunSec
                 transaction.Commit()
             End Using
         End Using
+
+        ' The strips hear of the change only once it is saved, so İptal leaves them as saved.
+        _silinecekUrunIdler.ForEach(AddressOf MainEventHub.Instance.OnHizliUrunKaldirildi)
+        _eklenecekUrunIdler.ForEach(AddressOf MainEventHub.Instance.OnHizliUrunEklendi)
 
         Me.DialogResult = DialogResult.OK
         Me.Close()

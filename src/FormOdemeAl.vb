@@ -3,7 +3,8 @@ Public Class FormOdemeAl
 #Region "Üyeler ve Özellikler"
     Private ReadOnly _anaToplamTutar As Decimal
     Private _kalanTutar As Decimal
-    Private _uygulananIndirim As Decimal
+    ' The discount taken off the total; the bill is closed with it (RestoranYoneticisi.AdisyonKapat).
+    Public ReadOnly Property UygulananIndirim As Decimal
     Private _secilenOdemeTipi As String = ""
     Private _yapilanOdemeler As New DataTable()
 

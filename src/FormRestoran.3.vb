@@ -501,7 +501,7 @@ Partial Public Class FormRestoran
                 ' Both the dialog result and KapatmaBasarili must confirm before the bill is
                 ' closed in the database.
                 If frm.ShowDialog(Me) = DialogResult.OK AndAlso frm.KapatmaBasarili Then
-                    Dim sonuc = yonetici.AdisyonKapat(adisyonId, frm.OdemeListesi)
+                    Dim sonuc = yonetici.AdisyonKapat(adisyonId, frm.OdemeListesi, frm.UygulananIndirim)
                     If sonuc.Item1 Then
                         'İşlemler Başarıyla Tamamlandı
                         If MesajModulu.GosterOnayMesaji("Hesap başarıyla kapatıldı. Fişi yazdırmak istiyor musunuz?", "Fiş Yazdır", MesajModulu.MesajTipi.Soru) = DialogResult.Yes Then

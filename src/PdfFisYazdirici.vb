@@ -4,8 +4,9 @@ Imports iTextSharp.text.pdf
 
 ''' <summary>
 ''' The bill's receipt as a PDF on an 80 mm roll, shown in FormPdfOnizleme. The layout follows
-''' FisYazdirici: cancelled lines are left out, comped lines are marked "(İkram)", and the total is
-''' summed from the printed lines.
+''' FisYazdirici: cancelled lines are left out, comped lines are marked "(İkram)", and the total of a
+''' closed bill is the one stored at closing (what was charged, after any discount); that of an open
+''' bill is summed from the printed lines.
 ''' </summary>
 Public Class PdfFisYazdirici
     Private ReadOnly _adisyonId As Integer
@@ -66,7 +67,7 @@ Public Class PdfFisYazdirici
             Dim toplamTablo As New PdfPTable(2) With {.WidthPercentage = 100}
             toplamTablo.DefaultCell.Border = Rectangle.NO_BORDER
             toplamTablo.AddCell(New Phrase("TOPLAM:", fontToplam))
-            toplamTablo.AddCell(New PdfPCell(New Phrase(toplam.ToString("C2"), fontToplam)) With {.Border = Rectangle.NO_BORDER, .HorizontalAlignment = Element.ALIGN_RIGHT})
+            toplamTablo.AddCell(New PdfPCell(New Phrase(If(adisyonRow("Durum").ToString() = "KAPALI", CDec(adisyonRow("ToplamTutar")), toplam).ToString("C2"), fontToplam)) With {.Border = Rectangle.NO_BORDER, .HorizontalAlignment = Element.ALIGN_RIGHT})
             document.Add(toplamTablo)
             document.Add(New Paragraph("Bizi tercih ettiğiniz için teşekkürler.", fontKalem) With {.SpacingBefore = 10})
             document.Close()

@@ -343,7 +343,7 @@ Public Class RestoranYoneticisi
         ' 4) Boş
         Return 0
     End Function
-    Public Function AdisyonKapat(adisyonId As Integer, yapilanOdemeler As DataTable) As (Basarili As Boolean, KapatilanMasalar As List(Of Integer))
+    Public Function AdisyonKapat(adisyonId As Integer, yapilanOdemeler As DataTable, Optional indirim As Decimal = 0) As (Basarili As Boolean, KapatilanMasalar As List(Of Integer))
         Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
             Using transaction As SQLiteTransaction = baglanti.BeginTransaction()
                 Try
@@ -397,7 +397,8 @@ Public Class RestoranYoneticisi
                     Dim sqlAdisyonGuncelle As String = "UPDATE Adisyonlar SET KapanisTarihi = @KapanisTarihi, ToplamTutar = @ToplamTutar, Durum = 'KAPALI', OdemeYontemi = @OdemeYontemi WHERE AdisyonID = @AdisyonID;"
                     Using komutAdisyon As New SQLiteCommand(sqlAdisyonGuncelle, baglanti, transaction)
                         komutAdisyon.Parameters.AddWithValue("@KapanisTarihi", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"))
-                        komutAdisyon.Parameters.AddWithValue("@ToplamTutar", toplamTutar)
+                        ' The discount given at payment is taken off, so the stored total is what was charged.
+                        komutAdisyon.Parameters.AddWithValue("@ToplamTutar", toplamTutar - indirim)
                         ' Parametreye artık sadece özet metin değeri veriliyor.
                         komutAdisyon.Parameters.AddWithValue("@OdemeYontemi", odemeYontemiOzeti)
                         komutAdisyon.Parameters.AddWithValue("@AdisyonID", adisyonId)

@@ -90,6 +90,55 @@ Public Class RestoranTests
     End Sub
 
     <Fact>
+    Public Sub AdisyonKapat_Indirimle_AlinanTutarSaklanirRaporlanirYazdirilir()
+        TestOrtami.YeniVeritabani()
+        Dim y As New RestoranYoneticisi()
+        Dim adisyonId = AdisyonAc(y, y.MasaEkle("Masa 1"), (Urun("Kebap", 150), 150D), (Urun("Meze", 165), 165D))
+
+        ' 315 at %10 off in FormOdemeAl: 31,50 off and 283,50 paid, as the forms hand it on.
+        Assert.True(y.AdisyonKapat(adisyonId, Odemeler((283.5D, "Nakit")), 31.5D).Basarili)
+        Assert.Equal(283.5D, CDec(y.GetCiroRaporu(Date.Today, Date.Today).Rows(0)("ToplamCiro")))
+        Assert.Equal(283.5D, CDec(y.GetGecmisAdisyonlar(Date.Today, Date.Today).Rows(0)("ToplamTutar")))
+
+        ' The receipt offered after closing prints the charged total.
+        Dim fis As String = Nothing
+        Using TestOrtami.FormlariYanitla(Sub(f)
+                                             If TypeOf f Is FormPdfOnizleme Then fis = f.Controls.OfType(Of TextBox)().First().Text : f.DialogResult = DialogResult.Cancel
+                                         End Sub)
+            Call New PdfFisYazdirici(adisyonId).OlusturVeGoster()
+        End Using
+        Assert.Contains(283.5D.ToString("C2"), fis)
+    End Sub
+
+    <Fact>
+    Public Sub FormAdisyon_SatirMenusuVeYazilanAdet_ToplamiGunceller()
+        TestOrtami.YeniVeritabani()
+        Dim y As New RestoranYoneticisi()
+        Dim masa = y.MasaEkle("Masa 1")
+        AdisyonAc(y, masa, (Urun("Kebap", 150), 150D), (Urun("Meze", 165), 165D))
+        Using frm As New FormAdisyon(masa)
+            frm.Show()
+            Application.DoEvents()
+            Dim grid = CType(frm.Controls.Find("dgvUrunler", True).Single(), DataGridView)
+            Dim toplam = frm.Controls.Find("lblToplamTutar", True).Single()
+
+            ' A right click on Meze's line selects it for the line menu; İkram takes it off the total.
+            Dim r = grid.GetCellDisplayRectangle(grid.Columns("Adet").Index, 1, False)
+            TestOrtami.Tetikle(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0))
+            grid.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "İkram Et").PerformClick()
+            Assert.Equal(150D.ToString("C2"), toplam.Text)
+
+            ' A quantity typed into Kebap's Adet cell shows the new amount and total.
+            grid.CurrentCell = grid.Rows(0).Cells("Adet")
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "3"
+            grid.EndEdit()
+            Assert.True(TestOrtami.Bekle(Function() toplam.Text = 450D.ToString("C2")), toplam.Text)
+            Assert.Equal(450D, CDec(grid.Rows(0).Cells("Tutar").Value))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MasaTasiVeBirlestir_KalemlerHedefeGecer_KaynakBosalir()
         TestOrtami.YeniVeritabani()
         Dim y As New RestoranYoneticisi()
@@ -175,6 +224,17 @@ Public Class RestoranTests
             Dim serit = frm.Controls.Find("FlpHizliUrunler", True).Single()
             ' One quick product and one suggestion.
             Assert.Equal(2, serit.Controls.Count)
+
+            ' Unticking Kahve in FormHizliUrunSec: İptal leaves its tile a quick product (hand
+            ' cursor), Kaydet turns it into a suggestion (help cursor).
+            For Each dugme In {"btnIptal_Click", "btnKaydet_Click"}
+                Using secici As New FormHizliUrunSec()
+                    secici.Show()
+                    CType(secici.Controls.Find("clbUrunler", True).Single(), CheckedListBox).SetItemChecked(0, False)
+                    TestOrtami.Tetikle(secici, dugme, secici, EventArgs.Empty)
+                End Using
+                Assert.Equal(If(dugme = "btnIptal_Click", Cursors.Hand, Cursors.Help), serit.Controls(0).Controls(0).Cursor)
+            Next
         End Using
     End Sub
 End Class
