@@ -51,6 +51,10 @@ Partial Public Class FormMuzikCalar
                 If My.Settings.SecilenEfektListesi Is Nothing Then My.Settings.SecilenEfektListesi = New System.Collections.Specialized.StringCollection()
                 My.Settings.SecilenEfektListesi.Clear()
                 My.Settings.SecilenEfektListesi.AddRange(Me.secilenEfektler.ToArray())
+                ' The custom effects are cached as "name|path", the form OnbellektenEfektleriYukle
+                ' reads at the next start.
+                My.Settings.OnbelleklenmisOzelEfektler = New System.Collections.Specialized.StringCollection()
+                My.Settings.OnbelleklenmisOzelEfektler.AddRange(Me.ozelEfektSozlugu.Select(Function(k) k.Key & "|" & k.Value).ToArray())
                 My.Settings.Save()
             End If
         End Using

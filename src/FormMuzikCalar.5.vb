@@ -205,8 +205,7 @@ Partial Public Class FormMuzikCalar
         End If
         UpdateDeckA_PowerLight()
         UpdateDeckB_PowerLight()
-        ' Position updates skip while tbKonum has focus, so a user drag is not overwritten.
-        If aktifDeck IsNot Nothing AndAlso aktifDeck.PlaybackState = PlaybackState.Playing AndAlso Not tbKonum.Focused Then
+        If aktifDeck IsNot Nothing AndAlso aktifDeck.PlaybackState = PlaybackState.Playing Then
             ' Maximum is written only when it changes. CInt rounds, so 215.6 s gives 216.
             If tbKonum.Maximum <> CInt(aktifDeck.TotalTime.TotalSeconds) Then
                 tbKonum.Maximum = CInt(aktifDeck.TotalTime.TotalSeconds)
@@ -214,8 +213,8 @@ Partial Public Class FormMuzikCalar
 
             Dim currentPosition = CInt(aktifDeck.CurrentTime.TotalSeconds)
             ' Value is kept inside Minimum..Maximum; a rounded position can briefly run past a
-            ' rounded total.
-            If currentPosition >= tbKonum.Minimum AndAlso currentPosition <= tbKonum.Maximum Then
+            ' rounded total. While the mouse holds the bar (a user drag) its value is left alone.
+            If currentPosition >= tbKonum.Minimum AndAlso currentPosition <= tbKonum.Maximum AndAlso Not tbKonum.Capture Then
                 tbKonum.Value = currentPosition
             End If
 

@@ -1,4 +1,4 @@
-﻿' Music player tests: a deck playing a WAV made here, and the playlists FormMuzikCalar saves on close.
+﻿' Music player tests: a deck playing a WAV made here, and FormMuzikCalar's saved playlists, search, position bar and effects.
 Imports System.Reflection
 Imports System.Threading
 Imports NAudio.Wave
@@ -14,6 +14,16 @@ Public Class MuzikCalarTests
             Next
         End Using
         Return yol
+    End Function
+
+    ''' <summary>Opens the player with its left list loaded from the given files, as a saved list comes back.</summary>
+    Private Shared Function CalarAc(ParamArray yollar() As String) As FormMuzikCalar
+        Sollavio.My.MySettings.Default.SonCalmaListesiSol = New System.Collections.Specialized.StringCollection()
+        Sollavio.My.MySettings.Default.SonCalmaListesiSol.AddRange(yollar)
+        Dim form As New FormMuzikCalar()
+        form.Show()
+        Assert.True(TestOrtami.Bekle(Function() form.lstMuzikListesi.Items.Count = yollar.Length), "liste yüklenmedi")
+        Return form
     End Function
 
     <Fact>
@@ -119,6 +129,76 @@ Public Class MuzikCalarTests
                 ikinci.Dispose()
             End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AramaTemizlenince_CalaninArdindakiParcaCalar()
+        Dim klasor = TestOrtami.YeniKlasor()
+        Dim form = CalarAc({"c_bir", "c_iki", "c_uc"}.Select(Function(ad) SinusWav(klasor, ad, 0.5)).ToArray())
+        Try
+            ' Played from the narrowed list, then the search is cleared (the list loses its selection).
+            form.txtMuzikAraSol.Text = "iki"
+            form.lstMuzikListesi.SelectedIndex = 0
+            TestOrtami.Tetikle(form, "lstMuzikListesi_DoubleClick", form.lstMuzikListesi, EventArgs.Empty)
+            form.txtMuzikAraSol.Text = ""
+            Assert.True(TestOrtami.Bekle(Function() form.lstMuzikListesi.SelectedIndex >= 0), "sonraki parça başlamadı")
+            Assert.Equal("c_uc", form.lstMuzikListesi.SelectedItem)
+        Finally
+            form.Close()
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub KonumCubugu_Odaktayken_SureIlerler_TutulanCubuguEzmez()
+        Dim form = CalarAc(SinusWav(TestOrtami.YeniKlasor(), "uzun", 4.0))
+        Try
+            form.lstMuzikListesi.SelectedIndex = 0
+            TestOrtami.Tetikle(form, "lstMuzikListesi_DoubleClick", form.lstMuzikListesi, EventArgs.Empty)
+            ' A seek from the bar leaves the focus on it.
+            Assert.True(form.tbKonum.Focus())
+            form.tbKonum.Value = 2
+            TestOrtami.Tetikle(form, "tbKonum_Scroll", form.tbKonum, EventArgs.Empty)
+            Assert.True(TestOrtami.Bekle(Function() form.lblMevcutSure.Text = "00:02"), "süre ilerlemedi")
+            ' A mouse held on the bar has the capture: the timer leaves its value to the user.
+            form.tbKonum.Capture = True
+            form.tbKonum.Value = 0
+            Assert.True(TestOrtami.Bekle(Function() form.lblMevcutSure.Text = "00:03"), "süre ilerlemedi")
+            Assert.Equal(0, form.tbKonum.Value)
+            form.tbKonum.Capture = False
+        Finally
+            form.Close()
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub KaydedilenOzelEfekt_AcilistaHemenDogruGorunur()
+        Dim Ayarlar = Sollavio.My.MySettings.Default
+        Ayarlar.OzelEfektYollari = New System.Collections.Specialized.StringCollection From {SinusWav(TestOrtami.YeniKlasor(), "ozel_efekt", 0.2)}
+        Ayarlar.SecilenEfektListesi = New System.Collections.Specialized.StringCollection From {"ozel_efekt"}
+        Ayarlar.OnbelleklenmisOzelEfektler = Nothing
+        Dim ilk As New FormMuzikCalar()
+        ilk.Show()
+        Assert.True(TestOrtami.Bekle(Function() ilk.pnlSecilenEfektler.Controls.Count = 1 AndAlso ilk.pnlSecilenEfektler.Controls(0).Text = "ozel_efekt"), "efekt yüklenmedi")
+        ' The effects dialog is confirmed as it stands, which saves the choice.
+        Using TestOrtami.FormlariYanitla(Sub(f) If TypeOf f Is FormEfektSecimi Then CType(f, FormEfektSecimi).btnTamam.PerformClick())
+            ilk.btnEfektleriYonet.PerformClick()
+        End Using
+        ilk.Close()
+        ilk.Dispose()
+
+        ' At the next start the button is right before the background check has answered.
+        Ayarlar.Reload()
+        Dim ikinci As New FormMuzikCalar()
+        Try
+            ikinci.Show()
+            TestOrtami.Tetikle(ikinci, "tmrArkaPlanYukleyici_Tick", ikinci, EventArgs.Empty)
+            Assert.Equal("ozel_efekt", ikinci.pnlSecilenEfektler.Controls(0).Text)
+        Finally
+            ikinci.Close()
+            ikinci.Dispose()
+        End Try
     End Sub
 
 End Class

@@ -41,6 +41,8 @@ Namespace Guna.UI2.WinForms
             AddHandler _tb.LostFocus, Sub(s, e) Invalidate()
             Controls.Add(_tb)
             MyBase.BackColor = Color.Transparent
+            ' A text colour of its own, so the typed text does not take the parent form's colour.
+            ForeColor = Color.FromArgb(64, 64, 64)
             Cursor = Cursors.IBeam
             Size = New Size(200, 36)
             LayoutInner()
