@@ -71,6 +71,7 @@ Public Class BaslangicTests
             MainEventHub.Instance.OnRezervasyonIslemiTamamlandi(rezId)
             Assert.Equal("1", frm.lblDoluOda.Text)
             Assert.False(frm.Timer1.Enabled)
+            frm.Close() ' leaves the hub, so later tests' events don't reach a disposed form
         End Using
     End Sub
 
