@@ -334,11 +334,8 @@ Partial Public Class Form1
         ' Pending layout is applied first so the panel's preferred size reflects every loaded card
         ' before the height is measured.
         Me.ResumeLayout(True)
-        ' The flag is raised around this call because changing Height fires Form1_Resize. Without
-        ' it, that handler would run UpdateFormHeight a second time, nested inside this one.
-        Me.isAdjustingHeight = True
+        ' UpdateFormHeight keeps Form1_Resize out while it changes Height itself.
         UpdateFormHeight()
-        Me.isAdjustingHeight = False
         Me.Cursor = Cursors.Default
         BlinkDurumunuKontrolEtVeYonet() ' Son olarak kartlara görsel efektleri Uygula.
         ' This runs last, after the cards and the form height are final.
@@ -529,8 +526,9 @@ Partial Public Class Form1
 
         ' Boyutu ata
         If Me.Height <> newHeight Then
-            ' Under Mono the setter runs Form1_Resize before it moves the window itself, which undoes
-            ' a placement made in that handler; the flag keeps the handler out, as in FinalizeLayout.
+            ' Changing Height fires Form1_Resize, which would run this method again nested in the
+            ' setter; under Mono the setter then moves the window back, undoing that nested
+            ' placement. The flag keeps the handler out.
             isAdjustingHeight = True : Me.Height = newHeight : isAdjustingHeight = False
         End If
 

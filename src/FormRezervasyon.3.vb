@@ -271,40 +271,12 @@ Partial Public Class FormRezervasyon
 
                 If yeniRezervasyonOluşturuldu AndAlso _rezId > 0 Then
                     _initialOdaDurumu = Form1.OdaDurumu.GirisBekleniyor
-
-                    ButonuDuzenlemeModunaGecir()
-                    ' The folio now has a booking: the buttons that InitializeFormState enables for one.
-                    BtnHizliUrunSec.Enabled = True
-                    btnMusteriSatisRaporu.Enabled = True
-                    btnAktifKonaklamaRaporu.Enabled = True
-                    btnGenelMusteriRaporu.Enabled = True
-
-                    HizliUrunButonlariniYukle()
-
-
-                    ' The discount list is filled only when a new reservation was created here.
-                    CmbIndirim.Items.Clear()
-                    CmbIndirim.Items.Add("0%")
-                    CmbIndirim.Items.Add("1%")
-                    CmbIndirim.Items.Add("2%")
-                    CmbIndirim.Items.Add("3%")
-                    CmbIndirim.Items.Add("4%")
-                    CmbIndirim.Items.Add("5%")
-                    CmbIndirim.Items.Add("6%")
-                    CmbIndirim.Items.Add("7%")
-                    CmbIndirim.Items.Add("8%")
-                    CmbIndirim.Items.Add("9%")
-                    CmbIndirim.Items.Add("10%")
-                    CmbIndirim.Items.Add("15%")
-                    CmbIndirim.Items.Add("20%")
-                    CmbIndirim.Items.Add("25%")
-                    CmbIndirim.Items.Add("50%")
-                    ' Selecting "0%" raises SelectedIndexChanged, which computes the summary with
-                    ' no discount.
-                    CmbIndirim.SelectedIndex = 0
+                    ' The folio now has a booking, so it is set up as one opened on a booking: edit
+                    ' mode, its buttons, the discount rates (0% selected), its data and quick products.
+                    InitializeFormState()
+                Else
+                    VerileriYukle()
                 End If
-
-                VerileriYukle()
 
             ElseIf sonuc = DialogResult.Abort Then
                 Me.Close()
