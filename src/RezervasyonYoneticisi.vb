@@ -663,7 +663,7 @@ WHERE RezId = @rezId"
     End Function
 
     ''' <summary>
-    ''' Belirtilen ID'deki rezervasyonun çıkışını yapar (temizlik durumuna alır), toplam tutarı tahsil edilen tutar olarak işaretler.
+    ''' Belirtilen ID'deki rezervasyonun çıkışını yapar (temizlik durumuna alır), oda toplamını (satışlar hariç) tahsil edilen tutar olarak işaretler.
     ''' </summary>
     ''' <returns>İşlem başarılıysa true, değilse false döndürür.</returns>
     Public Function Kapat(rezId As Integer) As Boolean
@@ -675,9 +675,9 @@ WHERE RezId = @rezId"
                 Dim detay = raporlamaYoneticisi.GetirRezervasyonDetaylari(rezId)
 
                 If detay IsNot Nothing Then
-                    ' The amount to collect is the room total plus product sales, both from
-                    ' RaporlamaYoneticisi, and it is stored in TahsilEdilenTutar.
-                    tahsilEdilecekTutar = detay.ToplamOdaUcreti + detay.ToplamUrunSatisi
+                    ' TahsilEdilenTutar holds the room total only; the reports add the sales
+                    ' from Satislar themselves.
+                    tahsilEdilecekTutar = detay.ToplamOdaUcreti
                 Else
                     Return False ' Rezervasyon detayı bulunamadıysa işlemi durdur.
                 End If
@@ -777,8 +777,8 @@ WHERE RezId = @rezId"
             ' Günlük oda ücretini bul.
             Dim gunlukOdaUcreti As Double = detay.ToplamOdaUcreti / eskiGunSayisi
 
-            ' Yeni toplam tutarı hesapla.
-            Dim yeniToplamTutar As Double = (gunSayisi * gunlukOdaUcreti) + detay.ToplamUrunSatisi
+            ' Yeni oda tutarını hesapla; satışlar, Kapat'taki gibi, tutara katılmaz.
+            Dim yeniToplamTutar As Double = gunSayisi * gunlukOdaUcreti
 
             Using con = VeriTabani.BaglantiAc()
                 ' Şimdi yeni tarihi, durumu ve tutarı tek bir sorguda güncelle.

@@ -60,13 +60,15 @@ Public Class RaporPdfTests
         Assert.Contains("3 Gece", metin)
         Assert.Contains(2320D.ToString("C2"), metin)
 
-        ' Issue 15: check-out stores 2320,00 as collected and leaves Durum 4; the lifetime report counts that stay.
+        ' Check-out stores the room total 2250,00 as collected and leaves Durum 4; the lifetime
+        ' report counts that stay and adds its 70,00 of sales once.
         Assert.True(New RezervasyonYoneticisi().Kapat(rezId))
         Dim genel = olusturucu.GenelMusteriRaporuOlustur_Hafiza(ayse)
         Assert.True(genel.Success, genel.Message)
         metin = PdfMetni(genel.PdfBytes, 1)
         Assert.Contains("Toplam Konaklama Sayısı: 1 kez", metin)
-        Assert.Contains((2320D + 70D).ToString("C2"), metin)
+        Assert.Contains("Toplam Konaklama Harcaması: " & 2250D.ToString("C2"), metin)
+        Assert.Contains("Genel Toplam Harcama: " & 2320D.ToString("C2"), metin)
     End Sub
 
     <Fact>

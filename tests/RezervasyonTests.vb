@@ -96,7 +96,7 @@ Public Class RezervasyonTests
     End Sub
 
     <Fact>
-    Public Sub Kapat_OdaVeHizliSatisToplaminiTahsilEder_ErkenCikisKalanGeceleriDuser()
+    Public Sub Kapat_SatislarHaricOdaToplaminiTahsilEder_ErkenCikisKalanGeceleriDuser()
         Dim k = Kur()
         Dim ry As New RezervasyonYoneticisi()
         Dim urunId = TestOrtami.Urun("Su", 30)
@@ -113,13 +113,14 @@ Public Class RezervasyonTests
         Assert.Equal(1060.0, detay.GenelBakiye)
 
         Assert.True(ry.Kapat(rez))
-        Assert.Equal(1060.0, Convert.ToDouble(Deger($"SELECT TahsilEdilenTutar FROM Rezervasyonlar WHERE RezId = {rez}")))
+        Assert.Equal(1000.0, Convert.ToDouble(Deger($"SELECT TahsilEdilenTutar FROM Rezervasyonlar WHERE RezId = {rez}")))
         Assert.Equal(CLng(RezervasyonDurumu.TemizlikBekleniyor), TestOrtami.Sayi($"SELECT Durum FROM Rezervasyonlar WHERE RezId = {rez}"))
         Assert.False(ry.Kapat(987654))
         Assert.Null(New RaporlamaYoneticisi().GetirRezervasyonDetaylari(987654))
 
         ' Booked for 4 nights, leaving after 1: only that night is charged and the stay ends today.
         Dim erken = TestOrtami.Rezervasyon(k.OdaB, k.MusteriId, Bugun.AddDays(-1), Bugun.AddDays(3), 400D)
+        Assert.True(HizliSatisYoneticisi.UrunEkle(erken, k.MusteriId, urunId).Item1)
         Assert.True(ry.ErkenCikisYapVeKapat(erken, Bugun))
         Assert.Equal(400.0, Convert.ToDouble(Deger($"SELECT TahsilEdilenTutar FROM Rezervasyonlar WHERE RezId = {erken}")))
         Assert.Equal(Bugun, New RaporlamaYoneticisi().GetirRezervasyonDetaylari(erken).CikisTarihi.Date)
