@@ -29,6 +29,9 @@ Partial Public Class FormMuzikCalar
     ''' </summary>
     Private mevcutSarkiIndexSol As Integer = -1
     Private mevcutSarkiIndexSag As Integer = -1
+    ' The path each deck last loaded, so a search rebuild can find the playing track again.
+    Private calanYolSol As String
+    Private calanYolSag As String
     Private _isDraggingFader As Boolean = False
     Private nabizRadius As Single = 0.0F
     ''' <summary>

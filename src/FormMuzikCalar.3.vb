@@ -213,6 +213,7 @@ Partial Public Class FormMuzikCalar
             orjinalMuzikYollariSol.Clear()
             ' -1 means no current track. Previous then wraps from -2 to the last track.
             mevcutSarkiIndexSol = -1
+            calanYolSol = Nothing
             sarkiBilgisiA = "(Sol Deck İçin Şarkı Seçin)"
             lblSarkiBilgisiA.Text = sarkiBilgisiA
             ' Centres the label. For example, a 300 px panel and a 120 px label give Left = 90.
@@ -235,6 +236,7 @@ Partial Public Class FormMuzikCalar
             muzikYollariSag.Clear()
             orjinalMuzikYollariSag.Clear()
             mevcutSarkiIndexSag = -1
+            calanYolSag = Nothing
             sarkiBilgisiB = "(Sağ Deck İçin Şarkı Seçin)"
             lblSarkiBilgisiB.Text = sarkiBilgisiB
             lblSarkiBilgisiB.Left = CInt((pnlSarkiBilgisiB.Width - lblSarkiBilgisiB.Width) / 2)

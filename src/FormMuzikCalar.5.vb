@@ -20,6 +20,7 @@ Partial Public Class FormMuzikCalar
             Try
                 mevcutSarkiIndexSol = index
                 deckA.Load(muzikYollariSol(mevcutSarkiIndexSol))
+                calanYolSol = muzikYollariSol(mevcutSarkiIndexSol)
                 deckA.Volume = initialVolume
                 deckA.Play()
 
@@ -53,6 +54,7 @@ Partial Public Class FormMuzikCalar
             Try
                 mevcutSarkiIndexSag = index
                 deckB.Load(muzikYollariSag(mevcutSarkiIndexSag))
+                calanYolSag = muzikYollariSag(mevcutSarkiIndexSag)
                 deckB.Volume = initialVolume
                 deckB.Play()
 

@@ -478,11 +478,10 @@ Partial Public Class FormMuzikCalar
         PicCrossFader.GetType().InvokeMember("DoubleBuffered", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.SetProperty, Nothing, PicCrossFader, New Object() {True})
     End Sub
 
-    Private Sub FiltreleMuzikListesi(listBox As ListBox, orjinalYollar As List(Of String), ByRef guncelYollar As List(Of String), aramaMetni As String, ByRef mevcutIndex As Integer)
+    Private Sub FiltreleMuzikListesi(listBox As ListBox, orjinalYollar As List(Of String), ByRef guncelYollar As List(Of String), aramaMetni As String, ByRef mevcutIndex As Integer, calanYol As String)
 
         ' Both lists are rebuilt together in the same order, so list box row i always matches
         ' guncelYollar(i). Any new filter branch must add to both or to neither.
-        Dim calanYol = If(mevcutIndex >= 0, guncelYollar(mevcutIndex), Nothing)
         guncelYollar.Clear()
         listBox.Items.Clear()
 
@@ -505,21 +504,21 @@ Partial Public Class FormMuzikCalar
                 End If
             Next
         End If
-        ' The deck's index follows the playing track to its row in the new list, or is -1 when the
-        ' search hides it.
+        ' The deck's index follows the playing track to its row in the new list, or is -1 while the
+        ' search hides it; clearing the search finds it again by its path.
         mevcutIndex = guncelYollar.IndexOf(calanYol)
     End Sub
 
     Private Sub txtMuzikAra_TextChanged(sender As Object, e As EventArgs) Handles txtMuzikAraSol.TextChanged
         Dim arama As String = txtMuzikAraSol.Text.ToLower().Trim()
 
-        FiltreleMuzikListesi(lstMuzikListesi, orjinalMuzikYollariSol, muzikYollariSol, arama, mevcutSarkiIndexSol)
+        FiltreleMuzikListesi(lstMuzikListesi, orjinalMuzikYollariSol, muzikYollariSol, arama, mevcutSarkiIndexSol, calanYolSol)
     End Sub
 
     Private Sub txtMuzikAraSag_TextChanged(sender As Object, e As EventArgs) Handles txtMuzikAraSag.TextChanged
         Dim arama As String = txtMuzikAraSag.Text.ToLower().Trim()
 
-        FiltreleMuzikListesi(lstMuzikListesiSag, orjinalMuzikYollariSag, muzikYollariSag, arama, mevcutSarkiIndexSag)
+        FiltreleMuzikListesi(lstMuzikListesiSag, orjinalMuzikYollariSag, muzikYollariSag, arama, mevcutSarkiIndexSag, calanYolSag)
     End Sub
 
     Private Sub txtMuzikAra_KeyDown(sender As Object, e As KeyEventArgs) Handles txtMuzikAraSol.KeyDown, txtMuzikAraSag.KeyDown

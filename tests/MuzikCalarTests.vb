@@ -150,6 +150,28 @@ Public Class MuzikCalarTests
     End Sub
 
     <Fact>
+    Public Sub AramaGizledigiParca_Temizlenince_KomsulariCalar()
+        Dim klasor = TestOrtami.YeniKlasor()
+        Dim form = CalarAc({"d_bir", "d_iki", "d_uc"}.Select(Function(ad) SinusWav(klasor, ad, 3)).ToArray())
+        Try
+            form.lstMuzikListesi.SelectedIndex = 1
+            TestOrtami.Tetikle(form, "lstMuzikListesi_DoubleClick", form.lstMuzikListesi, EventArgs.Empty)
+            ' A search that hides the playing d_iki, then cleared: its neighbours play, not the list's ends.
+            form.txtMuzikAraSol.Text = "uc"
+            form.txtMuzikAraSol.Text = ""
+            form.btnSonraki.PerformClick()
+            Assert.Equal("d_uc", form.lstMuzikListesi.SelectedItem)
+            form.txtMuzikAraSol.Text = "bir"
+            form.txtMuzikAraSol.Text = ""
+            form.btnOnceki.PerformClick()
+            Assert.Equal("d_iki", form.lstMuzikListesi.SelectedItem)
+        Finally
+            form.Close()
+            form.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub KonumCubugu_Odaktayken_SureIlerler_TutulanCubuguEzmez()
         Dim form = CalarAc(SinusWav(TestOrtami.YeniKlasor(), "uzun", 4.0))
         Try
