@@ -417,6 +417,7 @@ Partial Class FormRaporlama
         '
         'dgvRapor
         '
+        Me.dgvRapor.AllowUserToAddRows = False
         DataGridViewCellStyle7.BackColor = System.Drawing.Color.White
         Me.dgvRapor.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle7
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
