@@ -202,9 +202,12 @@ Partial Public Class FormMuzikCalar
 
             If deckA IsNot Nothing Then
                 ' The deck is replaced rather than stopped. The new instance needs its handlers,
-                ' because the old subscriptions went with the disposed deck.
+                ' because the old subscriptions went with the disposed deck, and the active-deck
+                ' pointer when it named the old one.
+                Dim aktifti As Boolean = aktifDeck Is deckA
                 deckA.Dispose()
                 deckA = New MusicDeck()
+                If aktifti Then aktifDeck = deckA
                 AddHandler deckA.FftCalculated, AddressOf OnFftCalculatedA
                 AddHandler deckA.PlaybackStopped, AddressOf deckA_PlaybackStopped
             End If
@@ -227,8 +230,10 @@ Partial Public Class FormMuzikCalar
         If GosterOnayMesaji("Sağ çalma listesini tamamen temizlemek istediğinizden emin misiniz?", "Listeyi Temizle", MesajTipi.Onay) = DialogResult.Yes Then
 
             If deckB IsNot Nothing Then
+                Dim aktifti As Boolean = aktifDeck Is deckB
                 deckB.Dispose()
                 deckB = New MusicDeck()
+                If aktifti Then aktifDeck = deckB
                 AddHandler deckB.FftCalculated, AddressOf OnFftCalculatedB
                 AddHandler deckB.PlaybackStopped, AddressOf deckB_PlaybackStopped
             End If

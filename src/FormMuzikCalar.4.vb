@@ -20,17 +20,14 @@ Partial Public Class FormMuzikCalar
         ofdMuzikSec.Filter = "MP3 Dosyaları (*.mp3)|*.mp3|Tüm Dosyalar (*.*)|*.*"
         If ofdMuzikSec.ShowDialog() = DialogResult.OK Then
             For Each dosya As String In ofdMuzikSec.FileNames
-                ' Duplicate paths are skipped, so each file appears once per deck. The path list
-                ' and the list box grow together, so list index i always names muzikYollariSol(i),
-                ' which the double-click handler relies on.
-                If Not muzikYollariSol.Contains(dosya) Then
-                    muzikYollariSol.Add(dosya)
-                    lstMuzikListesi.Items.Add(Path.GetFileNameWithoutExtension(dosya))
+                ' Duplicate paths are skipped, so each file appears once per deck. New paths join
+                ' the deck's full list, and the shown list is rebuilt from it with the current
+                ' search, so list index i still names muzikYollariSol(i).
+                If Not orjinalMuzikYollariSol.Contains(dosya) Then
+                    orjinalMuzikYollariSol.Add(dosya)
                 End If
             Next
-            ' A fresh copy is taken after every add, so later changes to muzikYollariSol do not
-            ' change this snapshot of the current order.
-            orjinalMuzikYollariSol = New List(Of String)(muzikYollariSol)
+            txtMuzikAra_TextChanged(txtMuzikAraSol, EventArgs.Empty)
         End If
     End Sub
 
@@ -40,14 +37,12 @@ Partial Public Class FormMuzikCalar
         ofdMuzikSec.Filter = "MP3 Dosyaları (*.mp3)|*.mp3|Tüm Dosyalar (*.*)|*.*"
         If ofdMuzikSec.ShowDialog() = DialogResult.OK Then
             For Each dosya As String In ofdMuzikSec.FileNames
-                ' Same duplicate rule as the left deck: the path list and lstMuzikListesiSag stay
-                ' index-aligned.
-                If Not muzikYollariSag.Contains(dosya) Then
-                    muzikYollariSag.Add(dosya)
-                    lstMuzikListesiSag.Items.Add(Path.GetFileNameWithoutExtension(dosya))
+                ' Same duplicate rule as the left deck, on the right deck's full list.
+                If Not orjinalMuzikYollariSag.Contains(dosya) Then
+                    orjinalMuzikYollariSag.Add(dosya)
                 End If
             Next
-            orjinalMuzikYollariSag = New List(Of String)(muzikYollariSag)
+            txtMuzikAraSag_TextChanged(txtMuzikAraSag, EventArgs.Empty)
         End If
     End Sub
 
