@@ -366,6 +366,11 @@ Partial Public Class FormRezervasyon
         End If
 
 
+        _musteriId = _aktifRezervasyonDto.MusteriId
+        _odaNo = _aktifRezervasyonDto.OdaNo
+        _odaAdi = _aktifRezervasyonDto.OdaAdi
+        _musteriAdi = _aktifRezervasyonDto.MusteriAdi
+
         ' A checked-out stay leaves only cleaning enabled; totals, sales and the countdown are
         ' cleared.
         If _aktifRezervasyonDto.Durum = RezervasyonDurumu.TemizlikBekleniyor OrElse
@@ -398,11 +403,6 @@ Partial Public Class FormRezervasyon
 
             Exit Sub
         End If
-
-        _musteriId = _aktifRezervasyonDto.MusteriId
-        _odaNo = _aktifRezervasyonDto.OdaNo
-        _odaAdi = _aktifRezervasyonDto.OdaAdi
-        _musteriAdi = _aktifRezervasyonDto.MusteriAdi
 
         MusteriDurumunuKontrolEt(_musteriId)
 

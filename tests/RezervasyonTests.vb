@@ -216,4 +216,32 @@ Public Class RezervasyonTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Folyo_CikisYapilmisKonaklamaninRaporlariOdayiVeMisafiriBilir()
+        Dim k = Kur()
+        Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun, Bugun.AddDays(2))
+        Dim ry As New RezervasyonYoneticisi()
+        Assert.True(ry.CheckInYap(rez).Item1)
+        Assert.True(ry.Kapat(rez))
+        Dim odaNo = Deger($"SELECT OdaNumarasi FROM Odalar WHERE OdaId = {k.OdaA}").ToString()
+
+        ' The previews' text, or the warning, in the order the two buttons open them.
+        Dim acilanlar As New List(Of String)
+        Using TestOrtami.FormlariYanitla(
+            Sub(f)
+                If TypeOf f Is FormPdfOnizleme Then acilanlar.Add(f.Controls.OfType(Of TextBox)().First().Text)
+                If TypeOf f Is FormMesajDialog Then acilanlar.Add(CType(f, FormMesajDialog).Mesaj)
+                f.DialogResult = DialogResult.OK
+            End Sub)
+            Using frm As New FormRezervasyon(rez, k.OdaA)
+                frm.Show()
+                frm.btnAktifKonaklamaRaporu.PerformClick()
+                frm.btnGenelMusteriRaporu.PerformClick()
+            End Using
+        End Using
+        Assert.Equal(2, acilanlar.Count)
+        Assert.Contains($"Oda: {odaNo} (", acilanlar(0))
+        Assert.Contains("Ali Veli", acilanlar(1))
+    End Sub
 End Class
