@@ -226,13 +226,14 @@ Public Class RezervasyonTests
         Assert.True(ry.Kapat(rez))
         Dim odaNo = Deger($"SELECT OdaNumarasi FROM Odalar WHERE OdaId = {k.OdaA}").ToString()
 
-        ' The previews' text, or the warning, in the order the two buttons open them.
+        ' The previews' text, or the warning, in the order the two buttons open them; only those
+        ' dialogs are answered, so the folio and other open forms are left alone.
         Dim acilanlar As New List(Of String)
         Using TestOrtami.FormlariYanitla(
             Sub(f)
                 If TypeOf f Is FormPdfOnizleme Then acilanlar.Add(f.Controls.OfType(Of TextBox)().First().Text)
                 If TypeOf f Is FormMesajDialog Then acilanlar.Add(CType(f, FormMesajDialog).Mesaj)
-                f.DialogResult = DialogResult.OK
+                If TypeOf f Is FormPdfOnizleme OrElse TypeOf f Is FormMesajDialog Then f.DialogResult = DialogResult.OK
             End Sub)
             Using frm As New FormRezervasyon(rez, k.OdaA)
                 frm.Show()
