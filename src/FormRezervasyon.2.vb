@@ -218,6 +218,7 @@ Partial Public Class FormRezervasyon
                 If dto IsNot Nothing Then
                     _odaNo = dto.OdaNumarasi
                     _odaAdi = dto.OdaAdi
+                    _odaTipAdi = dto.TipAdi
 
                     lblOdaNo.Text = _odaNo
                     lblOdaAdi.Text = _odaAdi
