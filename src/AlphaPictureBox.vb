@@ -59,4 +59,12 @@ Public Class AlphaPictureBox
         Me.Invalidate()
         Me.Refresh()
     End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Ticker IsNot Nothing Then
+            Ticker.Stop()
+            Ticker.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 End Class
