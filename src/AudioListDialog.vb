@@ -32,7 +32,7 @@ Public Class NumericTextBoxHandler
     ' KeyPress Olayı - Yalnızca sayı, virgül ve varsa ₺ kabul et
     Private Sub OnKeyPress(sender As Object, e As KeyPressEventArgs)
         Dim currentText As String = TargetControl.Text
-        Dim decimalSeparator As String = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+        Dim decimalSeparator As String = New CultureInfo("tr-TR").NumberFormat.NumberDecimalSeparator
 
         ' Sayı tuşlarını kabul et
         If Not Char.IsControl(e.KeyChar) AndAlso Not Char.IsDigit(e.KeyChar) Then
@@ -59,9 +59,9 @@ Public Class NumericTextBoxHandler
 
         ' Sayıya çevir
         Dim parsedValue As Decimal
-        ' Parsing uses the current culture after removing ₺ and spaces. Under tr-TR, "12,5 ₺"
+        ' Parsing uses tr-TR, like the formatting, after removing ₺ and spaces. "12,5 ₺"
         ' gives 12.5.
-        If Decimal.TryParse(TargetControl.Text.Replace("₺", "").Trim(), parsedValue) Then
+        If Decimal.TryParse(TargetControl.Text.Replace("₺", "").Trim(), NumberStyles.Number, New CultureInfo("tr-TR"), parsedValue) Then
             lastValidValue = parsedValue ' Geçerli değeri kaydet
         Else
             ErrorProvider.SetError(TargetControl, "Lütfen geçerli bir sayısal değer girin.")
