@@ -323,6 +323,9 @@ Public Class AylikTakvimGosterim
             RemoveHandler dgv.CellMouseMove, AddressOf dgv_CellMouseMove
             ' Re-entrancy sız tek bağlama
             WireGridEvents()
+            AddHandler dgv.CellValueNeeded, AddressOf DataGridView_CellValueNeeded
+            AddHandler dgv.CellFormatting, AddressOf DataGridView_CellFormatting
+            AddHandler dgv.CellToolTipTextNeeded, AddressOf DataGridView_CellToolTipTextNeeded
 
             ' ----- Seçim kipini ayarla
             dgv.SelectionMode = DataGridViewSelectionMode.CellSelect
@@ -773,6 +776,7 @@ Public Class AylikTakvimGosterim
                 Dim girisVar As Boolean = Not String.IsNullOrEmpty(gunDetay.GirisYapanMusteri)
                 Dim cikisVar As Boolean = Not String.IsNullOrEmpty(gunDetay.CikisYapanMusteri)
                 Dim secilecekRezId As Integer = 0
+                ResetSecim()
 
                 ' GİRİŞ veya DEVİR olan hücrelerde, aktif giriş rezervasyonu sürüklenir.
                 If girisVar AndAlso cikisVar Then
@@ -952,6 +956,7 @@ Public Class AylikTakvimGosterim
                 If konaklamaSuresi < 1 Then konaklamaSuresi = 1
                 Dim yeniGirisTarihi As Date = _baslangicTarihi.AddDays(hit.ColumnIndex - 1)
                 Dim yeniCikisTarihi As Date = yeniGirisTarihi.AddDays(konaklamaSuresi)
+                If yeniOdaId = eskiOdaId AndAlso yeniGirisTarihi = CDate(rezDetay.GirisTarihi).Date Then Exit Sub
 
                 If rezervasyonYoneticisi.CakismaVarMi(yeniOdaId, yeniGirisTarihi, yeniCikisTarihi, rezId) Then
                     ' Aynı rezId + oda/tarih için uyarıyı sadece BİR kez göster.
@@ -1033,6 +1038,7 @@ Public Class AylikTakvimGosterim
 
     Private Sub DataGridView_MouseUp(sender As Object, e As MouseEventArgs)
         isDragging = False
+        ResetSecim()
     End Sub
 
     Private Sub ResetSecim()
