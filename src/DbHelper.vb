@@ -37,6 +37,7 @@ Public Module DbHelper
             conn = VeriTabani.BaglantiAc()
         End If
 
+        Try
         Using cmd = New SQLiteCommand(sql, conn)
             
             ' Binds the command to the caller's transaction so its change commits or rolls back
@@ -48,6 +49,9 @@ Public Module DbHelper
             Next
             Return cmd.ExecuteNonQuery()
         End Using
+        Finally
+            If transaction Is Nothing Then conn.Dispose()
+        End Try
 
     End Function
 
