@@ -15,7 +15,9 @@ Public Class DoubleBufferedListBox
     ''' </summary>
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         Dim iRegion As New System.Drawing.Region(e.ClipRectangle)
-        e.Graphics.FillRegion(New SolidBrush(Me.BackColor), iRegion)
+        Using iBrush As New SolidBrush(Me.BackColor)
+            e.Graphics.FillRegion(iBrush, iRegion)
+        End Using
         If Me.Items.Count > 0 Then
             For i As Integer = 0 To Me.Items.Count - 1
                 Dim irect As Rectangle = Me.GetItemRectangle(i)
@@ -31,6 +33,7 @@ Public Class DoubleBufferedListBox
                 End If
             Next
         End If
+        iRegion.Dispose()
         MyBase.OnPaint(e)
     End Sub
 
