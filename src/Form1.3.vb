@@ -59,8 +59,9 @@ Partial Public Class Form1
     Private Sub BtnRaporlama_Click(sender As Object, e As EventArgs)
         ' This opens the reports window modally, which blocks the main window, unlike
         ' ImageBtnRaporlama_Click.
-        Dim raporForm As New FormRaporlama()
-        raporForm.ShowDialog()
+        Using raporForm As New FormRaporlama()
+            raporForm.ShowDialog()
+        End Using
     End Sub
 
     Public Sub OdaPaneliniYenile()
