@@ -412,8 +412,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
-        Dim frm As New FormRezervasyon()
-        frm.ShowDialog()
+        Using frm As New FormRezervasyon()
+            frm.ShowDialog()
+        End Using
 
     End Sub
 
@@ -444,9 +445,9 @@ Partial Public Class Form1
                 ' 2. VEYA Eşlik eden (Konaklayanlar.MusteriId) olarak bulunuyor mu?
                 Dim sql = $"
                 SELECT DISTINCT T1.OdaId FROM Rezervasyonlar T1
-                INNER JOIN Konaklayanlar T2 ON T1.RezId = T2.RezId
+                LEFT JOIN Konaklayanlar T2 ON T1.RezId = T2.RezId
                 WHERE (T1.MusteriId = @musteriId OR T2.MusteriId = @musteriId)
-                AND date('now') BETWEEN date(T1.GirisTarihi) AND date(T1.CikisTarihi)
+                AND date('now', 'localtime') BETWEEN date(T1.GirisTarihi) AND date(T1.CikisTarihi)
                 AND T1.Durum = {0}; "
 
                 Using command As New SQLiteCommand(sql, connection)
