@@ -169,9 +169,8 @@ Public Class FormAileUyesiEkle
                 txtTCKimlikNo.Focus()
                 Return False
             End If
-            ' Length and IsNumeric together require exactly 11 characters that VB accepts as a
-            ' number.
-            If txtTCKimlikNo.Text.Length <> 11 OrElse Not IsNumeric(txtTCKimlikNo.Text) Then
+            ' Length and the pattern together require exactly 11 characters, all of them digits.
+            If txtTCKimlikNo.Text.Length <> 11 OrElse Not Regex.IsMatch(txtTCKimlikNo.Text, "^[0-9]+$") Then
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "T.C. Kimlik Numarası 11 haneli ve sadece rakamlardan oluşmalıdır.")
                 txtTCKimlikNo.Focus()
                 Return False
@@ -319,6 +318,7 @@ Public Class FormAileUyesiEkle
             cmbYakinlikTipi.DataSource = _yakinlikTipleriData
             cmbYakinlikTipi.DisplayMember = "TipAdi"
             cmbYakinlikTipi.ValueMember = "YakinlikTipiID"
+            cmbYakinlikTipi.SelectedIndex = -1
         End If
     End Sub
 
@@ -557,6 +557,22 @@ Public Class FormAileUyesiEkle
     Private Sub btnMevcutMusteriSec_Click(sender As Object, e As EventArgs) Handles btnMevcutMusteriSec.Click
         ' The previous choice is cleared first, so cancelling the picker leaves no customer
         ' selected.
+        If Me._secilenMevcutMusteriId > 0 Then
+            txtAdSoyad.Clear()
+            txtTelefon.Clear()
+            txtTCKimlikNo.Clear()
+            txtPasaport.Clear()
+            txtEmail.Clear()
+            txtDogumTarihi.Clear()
+            cmbCinsiyet.SelectedIndex = 0
+            txtAdSoyad.Enabled = True
+            txtTelefon.Enabled = Not chkTelefonYok.Checked
+            txtTCKimlikNo.Enabled = Not chkTcYok.Checked
+            txtPasaport.Enabled = Not chkPasaportYok.Checked
+            txtEmail.Enabled = True
+            txtDogumTarihi.Enabled = True
+            cmbCinsiyet.Enabled = True
+        End If
         Me._secilenMevcutMusteriId = -1
         Me._secilenMusteriBirAileReisiMi = False
         Using frm As New FormMusteriKayit()
