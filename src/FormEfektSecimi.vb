@@ -382,7 +382,7 @@ Public Class FormEfektSecimi
 
                                                                ' Motor durdu.
                                                                ' Durumu güncelle.
-                                                               suAnCalanEfektAdi = ""
+                                                               If s Is waveOutPreview Then suAnCalanEfektAdi = ""
 
                                                                ' Kaynaklardaki dosya kilidini kaldır.
                                                                dosyaOkuyucu?.Dispose()
