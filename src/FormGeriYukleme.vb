@@ -79,6 +79,7 @@ Public Class FormGeriYukleme
         ' Delete-all stays disabled while loading and is re-enabled at the end only if there is at
         ' least one row.
         Me.btnTumunuSil.Enabled = False
+        Me.btnYenile.Enabled = False
         Me.Cursor = Cursors.WaitCursor
 
         Dim birlesikListe As New List(Of BirlesikYedekBilgisi)
@@ -140,6 +141,7 @@ Public Class FormGeriYukleme
         Dim yedekSayisi As Integer = lvYedekler.Items.Count
         Me.lblDurum.Text = $"Toplam {yedekSayisi} adet yedek bulundu."
         Me.Cursor = Cursors.Default
+        Me.btnYenile.Enabled = True
     End Function
 
     Private Async Sub btnGeriYukle_Click(sender As Object, e As EventArgs) Handles btnGeriYukle.Click
@@ -272,6 +274,7 @@ Public Class FormGeriYukleme
 
         Me.Cursor = Cursors.WaitCursor
         Me.lblDurum.Text = "Tüm yedekler siliniyor, lütfen bekleyin..."
+        Me.btnYenile.Enabled = False
         ' This lets the status text paint before the synchronous local deletes start.
         Application.DoEvents()
 
