@@ -22,8 +22,8 @@ Public Class FormGiderler
         dtpBaslangic.Value = Date.Today.AddDays(-7) ' Başlangıç tarihi = Son 7 gün
         dtpBitis.Value = Date.Today ' Bitiş tarihi = Bugün
         FiltreleVeGoster() ' `cmbYilFiltre`'deki değer değiştirilmediği için bu çağrı tarih filtresini kullanır
-        ' Runs after the grid is filled, so the grid keeps the last-7-days rows while FormuTemizle
-        ' moves both range pickers to now.
+        ' Runs after the grid is filled. FormuTemizle resets only the editor, so the range pickers
+        ' keep the last-7-days range shown in the grid.
         FormuTemizle()
         ToolTipYoneticisi.Yukle("tooltips.json")
         IpuclariniYapilandir()
@@ -233,7 +233,7 @@ Public Class FormGiderler
             .KategoriID = CInt(cmbGiderKategorisi.SelectedValue),
             .Tutar = tutar,
             .Aciklama = txtAciklama.Text,
-            .OdemeTipi = cmbOdemeTipi.Text,
+            .OdemeTipi = If(cmbOdemeTipi.SelectedIndex > 0, cmbOdemeTipi.Text, ""),
             .FaturaNo = txtFaturaNo.Text
         }
         Try
@@ -310,8 +310,6 @@ Public Class FormGiderler
     Private Sub FormuTemizle()
         _seciliGiderId = 0
         dtpGiderTarihi.Value = DateTime.Now
-        dtpBaslangic.Value = DateTime.Now
-        dtpBitis.Value = DateTime.Now
         If cmbGiderKategorisi.Items.Count > 0 Then
             cmbGiderKategorisi.SelectedIndex = 0
         Else

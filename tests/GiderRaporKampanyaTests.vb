@@ -49,7 +49,7 @@ Public Class GiderRaporKampanyaTests
 
                 f.txtTutar.Text = "1.234,50"
                 f.btnKaydet.PerformClick()
-                Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM Giderler WHERE Tutar = 1234.5"))
+                Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM Giderler WHERE Tutar = 1234.5 AND OdemeTipi = ''"))
 
                 ' Year filter: the whole current year, shown in the grid and the range pickers.
                 f.btnBuYil.PerformClick()
