@@ -13,7 +13,12 @@ Partial Public Class FormGunlukTakvim
         If tlp Is Nothing Then Return
 
         tlp.SuspendLayout()
+        Dim oldControls(tlp.Controls.Count - 1) As Control
+        tlp.Controls.CopyTo(oldControls, 0)
         tlp.Controls.Clear()
+        For Each oldCtrl As Control In oldControls
+            oldCtrl.Dispose()
+        Next
 
         ' Küçük bir yardımcı: kare renk kutusu üret
         Dim sw = Function(col As Color) As Windows.Forms.Control
@@ -447,7 +452,9 @@ Partial Public Class FormGunlukTakvim
                     DrawCenteredText(g, "Temizlik", Font, GetBrush(Color.FromArgb(80, 80, 80)), textRect)
                 ElseIf ct = CellType.GecmisKonaklama Then
                     Dim textRect = Rectangle.Inflate(rect, -4, -4)
-                    DrawCenteredText(g, MakeShortName(inf.Musteri), New Font(Font, FontStyle.Italic), GetBrush(Color.FromArgb(SolBaslikGenislik, SolBaslikGenislik, SolBaslikGenislik)), textRect)
+                    Using italicFont As New Font(Font, FontStyle.Italic)
+                        DrawCenteredText(g, MakeShortName(inf.Musteri), italicFont, GetBrush(Color.FromArgb(SolBaslikGenislik, SolBaslikGenislik, SolBaslikGenislik)), textRect)
+                    End Using
                 ElseIf Not inf Is Nothing AndAlso Not String.IsNullOrWhiteSpace(inf.Musteri) Then    'Durum önizleme
                     Dim textRect = Rectangle.Inflate(rect, -4, -4)
                     g.TextRenderingHint = TextRenderingHint.ClearTypeGridFit
@@ -603,8 +610,10 @@ Partial Public Class FormGunlukTakvim
                         End Using
 
                         ' Bugün metinleri
-                        DrawCenteredText(gh, gunAyDegeri, Font, New SolidBrush(_accentToday), circleRect) ' Gün/Ay circleRect içinde
-                        DrawCenteredText(gh, gunIsmiDegeri, Font, New SolidBrush(_accentToday), dayRect) ' Gün ismi dayRect'in ortasına
+                        Using accentBrush As New SolidBrush(_accentToday)
+                            DrawCenteredText(gh, gunAyDegeri, Font, accentBrush, circleRect) ' Gün/Ay circleRect içinde
+                            DrawCenteredText(gh, gunIsmiDegeri, Font, accentBrush, dayRect) ' Gün ismi dayRect'in ortasına
+                        End Using
                     Else
                         ' Normal tarih/gün satırları (Normal hizalama)
                         DrawCenteredText(gh, gunAyDegeri, Font, dateBrush, dateRect) ' Tarih (Üst alan)
