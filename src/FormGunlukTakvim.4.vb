@@ -261,9 +261,10 @@ Partial Public Class FormGunlukTakvim
 
             End Using
         Catch ex As Exception
-            ' Errors are only written to the console, and the grid shows whatever was cached
-            ' before the failure.
+            ' Errors are written to the console and shown to the user, and the grid shows whatever
+            ' was cached before the failure.
             Console.WriteLine("PreloadWindow hata: " & ex.Message)
+            MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Takvim verileri yüklenemedi: " & ex.Message)
         End Try
     End Sub
 
