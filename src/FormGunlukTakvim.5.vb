@@ -170,7 +170,7 @@ Partial Public Class FormGunlukTakvim
                 End If
 
                 ' 1) Geçmişe taşınamaz.
-                If newGiris.Date < Date.Today Then
+                If newGiris.Date < Date.Today AndAlso (newGiris.Date <> _dragSrcGiris.Date OrElse newCikis.Date < Date.Today) Then
                     Media.SystemSounds.Hand.Play()
                     MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Geçmiş tarihe rezervasyon taşıyamazsınız.")
                     pnlTakvim.Invalidate() : Return
