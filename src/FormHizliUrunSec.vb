@@ -22,6 +22,7 @@ Public Class FormHizliUrunSec
     End Property
 
     Private _seciliUrunIdleri As New HashSet(Of Integer)()
+    Private _gosterilenUrunler As New List(Of (Id As Integer, Ad As String))()
 
 
 
@@ -81,6 +82,7 @@ Public Class FormHizliUrunSec
         Dim gosterilecekUrunler = If(String.IsNullOrEmpty(filtre), _urunler, _urunler.Where(Function(u) u.Ad.ToLower().Contains(filtre)).ToList())
         clbUrunler.BeginUpdate()
         clbUrunler.Items.Clear()
+        _gosterilenUrunler = gosterilecekUrunler.ToList()
         For Each urun In gosterilecekUrunler
             Dim isSelected = _seciliUrunIdleri.Contains(urun.Id)
             clbUrunler.Items.Add(urun.Ad, isSelected)
@@ -107,10 +109,10 @@ Public Class FormHizliUrunSec
         End If
         If e.Index >= 0 AndAlso e.Index < clbUrunler.Items.Count Then
             Dim tiklananUrunAdi = clbUrunler.Items(e.Index).ToString()
-            ' Items hold only names, so the ID is found by exact name; products sharing a name all
-            ' resolve to the first one's ID.
-            Dim bulunanUrun = _urunler.FirstOrDefault(Function(urun) urun.Ad = tiklananUrunAdi)
-            ' A default tuple (Id 0) means no name matched, so nothing changes.
+            ' Items hold only names, so the product is taken from the displayed list at the same
+            ' index; products sharing a name each keep their own ID.
+            Dim bulunanUrun = _gosterilenUrunler(e.Index)
+            ' An Id of 0 is not a valid product, so nothing changes.
             If bulunanUrun.Id <> 0 Then
                 If e.NewValue = CheckState.Checked Then
                     _seciliUrunIdleri.Add(bulunanUrun.Id)
