@@ -53,10 +53,10 @@ Public Class FormKoordinatYardimcisi
 
             ' Göreceli ölçüm (%)
             If aktifKontrol.Width > 0 AndAlso aktifKontrol.Height > 0 Then
-                ' Width includes borders while the hit test uses the client area, so values stay
-                ' below 1. Example: client X 50 on a 200-wide control gives 0.2500.
-                Dim relX As Single = CSng(relativePos.X) / CSng(aktifKontrol.Width)
-                Dim relY As Single = CSng(relativePos.Y) / CSng(aktifKontrol.Height)
+                ' ClientSize matches the client area used by the hit test, so values span 0 to
+                ' just under 1. Example: client X 50 on a 200-wide client area gives 0.2500.
+                Dim relX As Single = CSng(relativePos.X) / CSng(aktifKontrol.ClientSize.Width)
+                Dim relY As Single = CSng(relativePos.Y) / CSng(aktifKontrol.ClientSize.Height)
                 lblRelativeX.Text = "Göreceli X: " & relX.ToString("F4")
                 lblRelativeY.Text = "Göreceli Y: " & relY.ToString("F4")
                 lblRelativeX.ForeColor = Color.Black
