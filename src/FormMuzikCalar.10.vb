@@ -259,6 +259,11 @@ Partial Public Class FormMuzikCalar
     End Sub
 
     Private Sub SecilenEfektPaneliniGuncelle()
+        For Each eskiKontrol As Control In pnlSecilenEfektler.Controls.Cast(Of Control)().ToList()
+            Dim eskiFont As Font = eskiKontrol.Font
+            eskiKontrol.Dispose()
+            If eskiFont IsNot pnlSecilenEfektler.Font Then eskiFont.Dispose()
+        Next
         pnlSecilenEfektler.Controls.Clear()
         ' Rebuilding the panel removes the old buttons, so the active selection is cleared with
         ' them.
@@ -311,7 +316,6 @@ Partial Public Class FormMuzikCalar
             AddHandler btn.Click, AddressOf SecilenEfekt_Click
             AddHandler btn.Paint, AddressOf DinamikEfektButon_Paint
             pnlSecilenEfektler.Controls.Add(btn)
-            renkIndex += 1
         Next
     End Sub
 
