@@ -132,17 +132,18 @@ Partial Public Class FormMuzikCalar
             End SyncLock
 
             ' trimSol Resmini Ekleme (Overlay)
-            Dim trimSolImage As Image = My.Resources.trimSol
-            If trimSolImage IsNot Nothing Then
-                Dim olcek As Single = 0.16F
-                Dim overlayWidth As Single = trimSolImage.Width * olcek
-                Dim overlayHeight As Single = trimSolImage.Height * olcek
-                ' The overlay is scaled to 16% of the resource size and placed relative to the
-                ' panel size, so it follows resizing.
-                Dim overlayX As Single = pnlTurntableA.Width * 0.108F
-                Dim overlayY As Single = pnlTurntableA.Height * 0.155F
-                g.DrawImage(trimSolImage, overlayX, overlayY, overlayWidth, overlayHeight)
-            End If
+            Using trimSolImage As Image = My.Resources.trimSol
+                If trimSolImage IsNot Nothing Then
+                    Dim olcek As Single = 0.16F
+                    Dim overlayWidth As Single = trimSolImage.Width * olcek
+                    Dim overlayHeight As Single = trimSolImage.Height * olcek
+                    ' The overlay is scaled to 16% of the resource size and placed relative to the
+                    ' panel size, so it follows resizing.
+                    Dim overlayX As Single = pnlTurntableA.Width * 0.108F
+                    Dim overlayY As Single = pnlTurntableA.Height * 0.155F
+                    g.DrawImage(trimSolImage, overlayX, overlayY, overlayWidth, overlayHeight)
+                End If
+            End Using
 
             ' Yeşil ışık
             If isDeckA_LightOn Then
@@ -206,7 +207,7 @@ Partial Public Class FormMuzikCalar
                 End SyncLock
 
                 ' trimSol Resmini Ekleme (Overlay)
-                Using trimSolImage As New Bitmap(My.Resources.trimSol)
+                Using trimSolImage As Image = My.Resources.trimSol
                     Dim olcek As Single = 0.16F
                     Dim overlayWidth As Single = trimSolImage.Width * olcek
                     Dim overlayHeight As Single = trimSolImage.Height * olcek
@@ -236,7 +237,7 @@ Partial Public Class FormMuzikCalar
             ' data yet, the deck is not playing, or the volume is under 1%.
             If deckA Is Nothing OrElse fftArgsA Is Nothing OrElse deckA.PlaybackState <> NAudio.Wave.PlaybackState.Playing OrElse deckA.Volume < 0.01F Then
                 gDeck.Clear(Color.Black)
-                Using eqImage As New Bitmap(My.Resources.equalizer)
+                Using eqImage As Image = My.Resources.equalizer
                     gDeck.DrawImage(eqImage, 0, 0, bmpNewDeck.Width, bmpNewDeck.Height)
                 End Using
             Else
@@ -301,15 +302,16 @@ Partial Public Class FormMuzikCalar
             End SyncLock
 
             ' trimSağ Resmini Ekleme (Overlay)
-            Dim trimSagImage As Image = My.Resources.trimSag
-            If trimSagImage IsNot Nothing Then
-                Dim olcek As Single = 0.16F
-                Dim overlayWidth As Single = trimSagImage.Width * olcek
-                Dim overlayHeight As Single = trimSagImage.Height * olcek
-                Dim overlayX As Single = pnlTurntableB.Width * 0.52F
-                Dim overlayY As Single = pnlTurntableB.Height * 0.155F
-                g.DrawImage(trimSagImage, overlayX, overlayY, overlayWidth, overlayHeight)
-            End If
+            Using trimSagImage As Image = My.Resources.trimSag
+                If trimSagImage IsNot Nothing Then
+                    Dim olcek As Single = 0.16F
+                    Dim overlayWidth As Single = trimSagImage.Width * olcek
+                    Dim overlayHeight As Single = trimSagImage.Height * olcek
+                    Dim overlayX As Single = pnlTurntableB.Width * 0.52F
+                    Dim overlayY As Single = pnlTurntableB.Height * 0.155F
+                    g.DrawImage(trimSagImage, overlayX, overlayY, overlayWidth, overlayHeight)
+                End If
+            End Using
 
             ' Yeşil ışık
             If isDeckB_LightOn Then
@@ -365,7 +367,7 @@ Partial Public Class FormMuzikCalar
                 End SyncLock
 
                 ' trimSağ Resmini Ekleme (Overlay)
-                Using trimSagImage As New Bitmap(My.Resources.trimSag)
+                Using trimSagImage As Image = My.Resources.trimSag
                     Dim olcek As Single = 0.16F
                     Dim overlayWidth As Single = trimSagImage.Width * olcek
                     Dim overlayHeight As Single = trimSagImage.Height * olcek
@@ -397,7 +399,7 @@ Partial Public Class FormMuzikCalar
             ' FFT data and a volume of at least 1%.
             If deckB Is Nothing OrElse fftArgsB Is Nothing OrElse deckB.PlaybackState <> NAudio.Wave.PlaybackState.Playing OrElse deckB.Volume < 0.01F Then
                 gDeck.Clear(Color.Black)
-                Using eqImage As New Bitmap(My.Resources.equalizer)
+                Using eqImage As Image = My.Resources.equalizer
                     gDeck.DrawImage(eqImage, 0, 0, bmpNewDeck.Width, bmpNewDeck.Height)
                 End Using
             Else

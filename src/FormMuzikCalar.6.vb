@@ -27,7 +27,9 @@ Partial Public Class FormMuzikCalar
         ' Eğer hiçbir deck aktif olarak çalmıyorsa varsayılan resmi çiz
         If Not (deckA?.PlaybackState = PlaybackState.Playing OrElse deckB?.PlaybackState = PlaybackState.Playing).GetValueOrDefault() Then
             g.Clear(Color.Black)
-            If My.Resources.sound_wave__1_ IsNot Nothing Then g.DrawImage(My.Resources.sound_wave__1_, picGorsellestirici.ClientRectangle)
+            Using dalgaResmi As Image = My.Resources.sound_wave__1_
+                If dalgaResmi IsNot Nothing Then g.DrawImage(dalgaResmi, picGorsellestirici.ClientRectangle)
+            End Using
             Return
         End If
 
