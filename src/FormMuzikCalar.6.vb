@@ -243,7 +243,7 @@ Partial Public Class FormMuzikCalar
 
                         ' progress is the beam's share of its maximum length. Below 0.5 the colour
                         ' runs from pale yellow to orange, and above it from orange to red.
-                        Dim progress = (barHeights(i) / availableBeamLength)
+                        Dim progress = If(availableBeamLength > 0, Math.Max(0.0F, Math.Min(1.0F, barHeights(i) / availableBeamLength)), 1.0F)
                         Dim beamColor As Color
                         If progress < 0.5F Then
                             beamColor = InterpoleRenk(Color.FromArgb(255, 255, 180), Color.FromArgb(255, 255, 100, 0), progress * 2)
