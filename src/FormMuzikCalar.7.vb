@@ -26,7 +26,9 @@ Partial Public Class FormMuzikCalar
             g.Clear(Color.Black)
             ' The image is stretched to the box's current size, so it follows any resize of
             ' picDeckA.
-            g.DrawImage(My.Resources.equalizer, 0, 0, picDeckA.Width, picDeckA.Height)
+            Using img As Image = My.Resources.equalizer
+                g.DrawImage(img, 0, 0, picDeckA.Width, picDeckA.Height)
+            End Using
             Return
         End If
         ' Müzik Oynuyorsa: Ana Çizim Fonksiyonunu Çağır (Küçultülmüş)
@@ -45,7 +47,9 @@ Partial Public Class FormMuzikCalar
         ' Reset Durumu: İhtişamlı Equalizer Resmi
         If deckB Is Nothing OrElse fftArgsB Is Nothing OrElse deckB.PlaybackState <> NAudio.Wave.PlaybackState.Playing OrElse deckB.Volume < 0.01F Then
             g.Clear(Color.Black)
-            g.DrawImage(My.Resources.equalizer, 0, 0, picDeckB.Width, picDeckB.Height)
+            Using img As Image = My.Resources.equalizer
+                g.DrawImage(img, 0, 0, picDeckB.Width, picDeckB.Height)
+            End Using
             Return
         End If
 
