@@ -529,10 +529,9 @@ Partial Public Class FormMuzikCalar
 
                 ' Enerji belirli bir eşiğin üzerindeyse yeni parçacıklar oluştur
                 If energy > 1.0F Then
-                    ' The center comes from the size of picGorsellestirici, not from areaWidth and
-                    ' areaHeight.
+                    ' The center comes from areaWidth and areaHeight.
                     Dim nabizmerkezi As Drawing.PointF =
-                        New PointF(picGorsellestirici.Width / 2.0F, picGorsellestirici.Height / 2.0F)
+                        New PointF(areaWidth / 2.0F, areaHeight / 2.0F)
                     ' Six particles are added per frame while the energy stays above 1. The
                     ' parcaciklar list is not chosen by isDeckA, so both decks feed the same list.
                     For i As Integer = 0 To 5
@@ -610,7 +609,7 @@ Partial Public Class FormMuzikCalar
                 ' Clears again with the chosen background, over the black cleared earlier.
                 g.Clear(arkaPlanRengi)
                 ' Çubuk çizim
-                Dim barWidth As Single = CSng(picGorsellestirici.Width) / barSayisi
+                Dim barWidth As Single = CSng(areaWidth) / barSayisi
                 Dim voiceRange As Integer = voicemax - voicemin
                 ' This barHeights is not chosen by isDeckA, so both decks share it in this style.
                 If barHeights Is Nothing OrElse barHeights.Length <> barSayisi Then
@@ -628,7 +627,7 @@ Partial Public Class FormMuzikCalar
                         ' Amplitüd işlemesi - yükseklik sınırlamamıza göre normalize edilmeli
                         Dim amplitude As Single = Math.Min(1.0F, rawAmplitude * 15.0F)
                         ' Merkeze doğru simetrik olacak şekilde yükseklikleri ayarla
-                        Dim maxHeight As Single = picGorsellestirici.Height * 0.9F
+                        Dim maxHeight As Single = areaHeight * 0.9F
                         Dim targetBarHeight As Single = maxHeight * amplitude
                         ' Yumuşak geçiş
                         Dim smoothing As Single = 0.5F
@@ -639,7 +638,7 @@ Partial Public Class FormMuzikCalar
                         ' Half the height above and half below the middle centers each bar
                         ' vertically.
                         Dim barY As Single = barHeights(i) / 2  ' Yarı yükseklik
-                        Dim centerY As Single = picGorsellestirici.Height / 2.0F
+                        Dim centerY As Single = areaHeight / 2.0F
 
                         Using brushMain As New SolidBrush(visualColor)
                             ' barWidth - 2 leaves a 2 px gap between bars.
