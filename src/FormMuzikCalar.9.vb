@@ -247,10 +247,11 @@ Partial Public Class FormMuzikCalar
                     ' the control. E.g. width 100 gives x 1.5 and width 97, so the stroke spans
                     ' 0..100.
                     Dim kenarlikDikdortgen As RectangleF = New RectangleF(ringKalinligi / 2.0F, ringKalinligi / 2.0F, btn.Width - ringKalinligi, btn.Height - ringKalinligi)
-                    Dim yuvarlatilmisYolKenar As Drawing2D.GraphicsPath = GetRoundedRectPath(kenarlikDikdortgen, yuvarlamaYariCapi)
+                    Using yuvarlatilmisYolKenar As Drawing2D.GraphicsPath = GetRoundedRectPath(kenarlikDikdortgen, yuvarlamaYariCapi)
 
-                    g.DrawPath(altSagKalem, yuvarlatilmisYolKenar)
-                    g.DrawPath(ustSolKalem, yuvarlatilmisYolKenar)
+                        g.DrawPath(altSagKalem, yuvarlatilmisYolKenar)
+                        g.DrawPath(ustSolKalem, yuvarlatilmisYolKenar)
+                    End Using
                 End Using
             End Using
 
