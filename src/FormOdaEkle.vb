@@ -47,6 +47,9 @@ Public Class FormOdaEkle
             If odaDto IsNot Nothing Then
                 txtOdaNumarasi.Text = odaDto.OdaNumarasi
                 txtOdaAdi.Text = odaDto.OdaAdi
+                cmbOdaTipi.SelectedValue = CLng(odaDto.TipId)
+                txtKat.Text = odaDto.Kat
+                swKatDurumu.Checked = (odaDto.Kat <> "Zemin Kat")
 
                 For Each row As DataGridViewRow In dgvOdalar.Rows
                     If Convert.ToInt32(row.Cells("OdaId").Value) = SelectedOdaId Then
