@@ -99,7 +99,8 @@ Public Class FormOdaTipleri
     End Sub
 
     ''' <summary>
-    ''' Every committed cell edit writes the whole row back through OdaTipiYoneticisi.Update.
+    ''' Every committed cell edit with a non-empty, unique name writes the whole row back through
+    ''' OdaTipiYoneticisi.Update.
     ''' Declining the warning or a failed update reloads the grid, which throws away the edit.
     ''' </summary>
     Private Sub DgvOdaTipleri_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvOdaTipleri.CellValueChanged
@@ -118,7 +119,7 @@ Public Class FormOdaTipleri
                                       "Yine de devam etmek istiyor musunuz?"
 
                 If MesajModulu.GosterOnayMesaji(mesaj, "Onay Gerekiyor", MesajModulu.MesajTipi.Onay) = DialogResult.No Then
-                    OdaTipleriniYukle()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf OdaTipleriniYukle))
                     Return
                 End If
             End If
@@ -135,10 +136,20 @@ Public Class FormOdaTipleri
             .CocukUcreti = If(IsDBNull(row.Cells("CocukUcreti").Value) OrElse row.Cells("CocukUcreti").Value Is Nothing, 0D, Convert.ToDecimal(row.Cells("CocukUcreti").Value)),
             .MaxBebek = If(IsDBNull(row.Cells("MaxBebek").Value) OrElse row.Cells("MaxBebek").Value Is Nothing, 0, Convert.ToInt32(row.Cells("MaxBebek").Value))
         }
+            If String.IsNullOrWhiteSpace(dto.TipAdi) Then
+                MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Tip Adı boş olamaz!")
+                Me.BeginInvoke(New MethodInvoker(AddressOf OdaTipleriniYukle))
+                Return
+            End If
+            If AyniIsimliKayitVarMi(dto.TipAdi, dto.TipId) Then
+                MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, $"Bu isimde ('{dto.TipAdi}') başka bir oda tipi zaten mevcut.")
+                Me.BeginInvoke(New MethodInvoker(AddressOf OdaTipleriniYukle))
+                Return
+            End If
             OdaTipiYoneticisi.Update(dto)
         Catch ex As Exception
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Güncelleme sırasında hata: " & ex.Message)
-            OdaTipleriniYukle()
+            Me.BeginInvoke(New MethodInvoker(AddressOf OdaTipleriniYukle))
         End Try
     End Sub
 
