@@ -6,6 +6,7 @@ Public Class FormOdemeAl
     ' The discount taken off the total; the bill is closed with it (RestoranYoneticisi.AdisyonKapat).
     Public ReadOnly Property UygulananIndirim As Decimal
     Private _secilenOdemeTipi As String = ""
+    Private _sonIndirimIndeksi As Integer = 0
     Private _yapilanOdemeler As New DataTable()
 
     ' Yerel font nesneleri - Dispose için referansları tutuyoruz
@@ -214,10 +215,12 @@ Public Class FormOdemeAl
         ' The discount is locked once any payment exists, because payments were made against the
         ' discounted remainder.
         If _yapilanOdemeler.Rows.Count > 0 Then
+            If cmbIndirimler.SelectedIndex = _sonIndirimIndeksi Then Return
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Hesaba zaten bir ödeme yapıldığı için indirim değiştirilemez.")
-            cmbIndirimler.SelectedIndex = 0
+            cmbIndirimler.SelectedIndex = _sonIndirimIndeksi
             Return
         End If
+        _sonIndirimIndeksi = cmbIndirimler.SelectedIndex
 
         Dim secilenIndirim = cmbIndirimler.SelectedItem.ToString()
 
