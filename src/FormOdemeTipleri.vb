@@ -139,7 +139,7 @@ Public Class FormOdemeTipleri
             Return
         End If
 
-        Dim tipAdi As String = txtTipAdi.Text
+        Dim tipAdi As String = CType(lstTipler.SelectedItem, OdemeTipiDto).TipAdi
 
         ' The usage check runs before the confirmation, so the dialog only appears for a type that
         ' can actually be deleted.

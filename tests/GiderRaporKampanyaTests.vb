@@ -78,6 +78,16 @@ Public Class GiderRaporKampanyaTests
                 f.btnGuncelle.PerformClick()
                 Assert.Equal("Kayıt başarıyla güncellendi!", cevap.Mesajlar.Last())
             End Using
+
+            ' A payment type that an expense uses stays, whatever the name box holds.
+            Using f As New FormOdemeTipleri()
+                f.Show()
+                f.lstTipler.SelectedIndex = 0
+                TestOrtami.Calistir("UPDATE Giderler SET OdemeTipi = @p0", f.txtTipAdi.Text)
+                f.txtTipAdi.Text = "Başka"
+                f.btnSil.PerformClick()
+                Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM OdemeTipleri JOIN Giderler ON OdemeTipi = TipAdi"))
+            End Using
         End Using
     End Sub
 
