@@ -63,6 +63,7 @@ Public Class FormPrintableCalendar
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Önce takvimi oluşturmalısınız.")
             Return
         End If
+        TakvimiDoldur()
         TakvimiPdfOlarakDisaAktar()
     End Sub
 
@@ -334,9 +335,9 @@ Public Class FormPrintableCalendar
     Private Function RezervasyonlariGetir(yil As Integer, ay As Integer) As List(Of RezervasyonBilgisi)
         Dim liste As New List(Of RezervasyonBilgisi)()
         Dim ayinBasi As DateTime = New DateTime(yil, ay, 1)
-        ' This is the last day of the month at 00:00. For November: ayinBasi is 2025-11-01 and
-        ' ayinSonu is 2025-11-30.
-        Dim ayinSonu As DateTime = ayinBasi.AddMonths(1).AddDays(-1)
+        ' This is the first day of the next month at 00:00. For November: ayinBasi is 2025-11-01 and
+        ' ayinSonu is 2025-12-01.
+        Dim ayinSonu As DateTime = ayinBasi.AddMonths(1)
         ' The query keeps stays overlapping the month, including ones that check out on day 1.
         ' Those mark no day, because the check-out day is excluded.
         Dim sorgu As String = "
@@ -347,7 +348,7 @@ Public Class FormPrintableCalendar
             r.YetiskinSayisi, r.CocukSayisi, r.KaporaVarMi
         FROM Rezervasyonlar r
         INNER JOIN Musteriler m ON r.MusteriId = m.MusteriId
-        WHERE r.GirisTarihi <= @ayinSonu AND r.CikisTarihi >= @ayinBasi"
+        WHERE r.GirisTarihi < @ayinSonu AND r.CikisTarihi >= @ayinBasi"
 
         Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
             Using komut As New SQLiteCommand(sorgu, baglanti)
