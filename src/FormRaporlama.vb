@@ -9,6 +9,11 @@ Public Class FormRaporlama
 
     ' YENİ: Grafik yılını takip etmek için üye değişkeni
     Private _raporYili As Integer
+    ' Çalışan raporun tarih aralığı (rapor başlarken okunur)
+    Private _raporBaslangic As Date
+    Private _raporBitis As Date
+    ' Rapor sürerken istenen yeniden çalıştırma
+    Private _raporYenidenCalistir As Boolean
 
 #Region "Olay Yöneticileri (Event Handlers)"
 
@@ -175,7 +180,7 @@ Public Class FormRaporlama
                 Sub()
                     ' This runs on a thread-pool thread started by Task.Run, so all chart changes
                     ' go to the UI thread through Invoke. Invoke waits until the drawing finishes.
-                    If ChartAylikGelir IsNot Nothing Then
+                    If ChartAylikGelir IsNot Nothing AndAlso yil = _raporYili Then
 
                         ChartAylikGelir.Datasets.Clear()
                         ChartAylikGelir.Title.Text = $"{yil} Yılı Detaylı Gelir Analizi ve {oncekiYil} Karşılaştırması"
@@ -227,7 +232,10 @@ Public Class FormRaporlama
         Catch ex As Exception
             ' The error message also goes through Invoke because this method runs off the UI
             ' thread.
-            Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Yıllık analiz grafiği oluşturulurken hata: {ex.Message}")))
+            Try
+                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Yıllık analiz grafiği oluşturulurken hata: {ex.Message}")))
+            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
+            End Try
         End Try
     End Sub
 
@@ -239,8 +247,8 @@ Public Class FormRaporlama
     Private Sub GenelGelirRaporuVeGrafigi_Async()
         Try
             ' Tarih aralığı sınırlarını en başta hesapla.
-            Dim baslangicSiniri As Date = dtpBaslangic.Value.Date
-            Dim bitisSiniri As Date = dtpBitis.Value.Date ' Bitiş günü dahil edildiği için bitiş tarihinden bir gün sonrasına kadar alınır.
+            Dim baslangicSiniri As Date = _raporBaslangic
+            Dim bitisSiniri As Date = _raporBitis ' Bitiş günü dahil edildiği için bitiş tarihinden bir gün sonrasına kadar alınır.
             Dim bitisSinirArtiBir = bitisSiniri.AddDays(1)
 
             ' Rapor verisini tutacak DataTable
@@ -373,7 +381,10 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Genel gelir raporu hatası: {ex.Message}")))
+            Try
+                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Genel gelir raporu hatası: {ex.Message}")))
+            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
+            End Try
         End Try
     End Sub
 
@@ -386,8 +397,8 @@ Public Class FormRaporlama
             Dim bitisSiniri As Date
             Dim toplamGunSayisi As Integer
 
-            baslangicSiniri = dtpBaslangic.Value.Date
-            bitisSiniri = dtpBitis.Value.Date
+            baslangicSiniri = _raporBaslangic
+            bitisSiniri = _raporBitis
 
             ' Gün sayısını hesapla
             toplamGunSayisi = (bitisSiniri - baslangicSiniri).Days + 1
@@ -486,15 +497,18 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Oda gelir raporu hatası: {ex.Message}")))
+            Try
+                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Oda gelir raporu hatası: {ex.Message}")))
+            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
+            End Try
         End Try
     End Sub
 
     ' 3. EN ÇOK SATILAN EK ÜRÜNLER RAPORU
     Private Sub EnCokSatilanUrunlerRaporuVeGrafigi_Async()
         Try
-            Dim baslangicSiniri As Date = dtpBaslangic.Value.Date
-            Dim bitisSiniri As Date = dtpBitis.Value.Date
+            Dim baslangicSiniri As Date = _raporBaslangic
+            Dim bitisSiniri As Date = _raporBitis
             Dim bitisSinirArtiBir = bitisSiniri.AddDays(1)
 
             Dim raporTablosu As New DataTable()
@@ -555,15 +569,18 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"En çok satılan ürünler raporu hatası: {ex.Message}")))
+            Try
+                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"En çok satılan ürünler raporu hatası: {ex.Message}")))
+            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
+            End Try
         End Try
     End Sub
 
     ' 4. MÜŞTERİ BAZINDA HARCAMA RAPORU
     Private Sub MusteriHarcamaRaporuVeGrafigi_Async()
         Try
-            Dim baslangicSiniri As Date = dtpBaslangic.Value.Date
-            Dim bitisSiniri As Date = dtpBitis.Value.Date
+            Dim baslangicSiniri As Date = _raporBaslangic
+            Dim bitisSiniri As Date = _raporBitis
             Dim bitisSinirArtiBir = bitisSiniri.AddDays(1)
             Dim raporTablosu As New DataTable()
             Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
@@ -611,7 +628,10 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Müşteri harcama raporu hatası: {ex.Message}")))
+            Try
+                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Müşteri harcama raporu hatası: {ex.Message}")))
+            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
+            End Try
         End Try
     End Sub
 
@@ -702,10 +722,13 @@ Public Class FormRaporlama
     ' 2. YENİ METOT: YILLIK VERİLERİ YENİLER
     Private Async Sub YillikGrafigiYenile()
         ' Yıl etiketini güncelle
-        lblGrafikYili.Text = _raporYili.ToString()
+        Dim yil As Integer = _raporYili
+        lblGrafikYili.Text = yil.ToString()
 
         ' Asenkron olarak yıllık analiz grafiğini oluştur
-        Await Task.Run(Sub() YillikAylikGelirGrafigi_Async(_raporYili))
+        Await Task.Run(Sub() YillikAylikGelirGrafigi_Async(yil))
+        ' Bu arada yıl değiştiyse, güncel yılın yenilemesi devam eder
+        If yil <> _raporYili Then Return
 
         ' İleri butonunun etkinliğini ayarla
         btnGrafikSonrakiYil.Enabled = _raporYili < Date.Today.Year
@@ -721,7 +744,12 @@ Public Class FormRaporlama
         End If
 
         ' Seçili raporu yeni tarih aralığıyla yeniden oluştur
-        BtnRaporla.PerformClick()
+        If BtnRaporla.Enabled Then
+            BtnRaporla.PerformClick()
+        Else
+            ' Rapor sürüyorsa, bittiğinde yeniden çalıştırılır
+            _raporYenidenCalistir = True
+        End If
     End Sub
 
     ' KODUN ASENKRON YÖNETİMİ VE KONTROLÜ
@@ -756,6 +784,8 @@ Public Class FormRaporlama
             ' Both picker values are read here on the UI thread, before the await, and are passed
             ' to the query by value.
             Dim seciliTarihBitis As DateTime = dtpBitis.Value.Date
+            _raporBaslangic = seciliTarihBaslangic
+            _raporBitis = seciliTarihBitis
 
             Dim gelirler As Tuple(Of Decimal, Decimal, Decimal) = Await GetGenelGelirlerAsync(seciliTarihBaslangic, seciliTarihBitis)
 
@@ -794,6 +824,10 @@ Public Class FormRaporlama
         Finally
             ' İşlem bitince kontrolleri tekrar etkinleştir
             KontrolleriAyarla(True, "")
+            If _raporYenidenCalistir Then
+                _raporYenidenCalistir = False
+                BtnRaporla.PerformClick()
+            End If
         End Try
     End Sub
 
@@ -850,10 +884,10 @@ Public Class FormRaporlama
             ' --- BAŞLANGIÇ: PDF Tasarımı ---
             ' Fontları yapılandır
             Dim baseFont As BaseFont = BaseFont.CreateFont(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.NOT_EMBEDDED)
-            Dim baslikFont As New Font(baseFont, 16, CInt(Me.Font.Bold))
-            Dim altBaslikFont As New Font(baseFont, 10, CInt(Me.Font.Italic))
-            Dim basliklarFont As New Font(baseFont, 9, CInt(Me.Font.Bold))
-            Dim hucrelerFont As New Font(baseFont, 8, CInt(Me.Font.Italic))
+            Dim baslikFont As New Font(baseFont, 16, iTextSharp.text.Font.BOLD)
+            Dim altBaslikFont As New Font(baseFont, 10, iTextSharp.text.Font.ITALIC)
+            Dim basliklarFont As New Font(baseFont, 9, iTextSharp.text.Font.BOLD)
+            Dim hucrelerFont As New Font(baseFont, 8, iTextSharp.text.Font.ITALIC)
 
             document.Open()
 
