@@ -15,7 +15,9 @@ Partial Class FormResimSec
                     For Each tab As TabPage In TabControl1.TabPages
                         If tab.Controls.Count > 0 AndAlso TypeOf tab.Controls(0) Is FlowLayoutPanel Then
                             Dim flp As FlowLayoutPanel = DirectCast(tab.Controls(0), FlowLayoutPanel)
-                            For Each ctrl As Control In flp.Controls
+                            Dim kontroller(flp.Controls.Count - 1) As Control
+                            flp.Controls.CopyTo(kontroller, 0)
+                            For Each ctrl As Control In kontroller
                                 If TypeOf ctrl Is PictureBox Then
                                     Dim pb As PictureBox = DirectCast(ctrl, PictureBox)
                                     If pb.Image IsNot Nothing Then
