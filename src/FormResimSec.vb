@@ -90,7 +90,7 @@ Public Class FormResimSec
     End Function
     ' YENİ: Özel resimler sekmesini yükleyen ayrı bir metod
     Private Sub LoadOzelResimler(hedefPanel As FlowLayoutPanel)
-        Dim resimYolu As String = GetOzelResimlerYolu()
+        Dim resimYolu As String = CStr(Me.Invoke(New Func(Of String)(AddressOf GetOzelResimlerYolu)))
         If resimYolu IsNot Nothing Then
             Dim desteklenenFormatlar As String() = {".jpg", ".jpeg", ".png", ".bmp"}
             ' The extension check is case-insensitive; files with any other extension are skipped.
@@ -107,7 +107,9 @@ Public Class FormResimSec
                     ' The stream closes at End Using, so this method keeps no open handle on the
                     ' file.
                     Using fs As New FileStream(dosyaYolu, FileMode.Open, FileAccess.Read)
-                        resim = Image.FromStream(fs)
+                        Using geciciResim = Image.FromStream(fs)
+                            resim = New Bitmap(geciciResim)
+                        End Using
                     End Using
                     ' Tag keeps the full file path that BtnResimSil_Click deletes.
                     Dim pb As New PictureBox With {
@@ -174,7 +176,7 @@ Public Class FormResimSec
         ' Sil butonunu aktif et
         BtnResimSil.Enabled = True
     End Sub
-    Private Sub BtnResimEkle_Click(sender As Object, e As EventArgs) Handles BtnResimEkle.Click
+    Private Async Sub BtnResimEkle_Click(sender As Object, e As EventArgs) Handles BtnResimEkle.Click
         Using ofd As New OpenFileDialog()
             ofd.Title = "Resim Seç"
             ' The loader also lists .jpeg files, which this filter does not offer.
@@ -193,7 +195,7 @@ Public Class FormResimSec
                         resim.Save(yeniDosyaYolu, System.Drawing.Imaging.ImageFormat.Png)
                     End Using
                     ' Sekmeyi en baştan yeniden yükle
-                    YenileOzelResimlerSekmesi()
+                    Await YenileOzelResimlerSekmesi()
                 Catch ex As OutOfMemoryException
                     ' GDI+ reports a file that is not a valid image as OutOfMemoryException.
                     GosterMesaj(MesajTipi.Hata, "Seçilen dosya geçerli bir resim formatında değil.")
@@ -268,11 +270,13 @@ Public Class FormResimSec
         ProgressBar1.Style = ProgressBarStyle.Marquee
         ' Disabling the tabs prevents a second SelectedIndexChanged from starting a parallel load.
         TabControl1.Enabled = False ' Yüklerken sekmeler arası geçişi engelle
+        BtnResimEkle.Enabled = False
+        BtnResimYoluSec.Enabled = False
         Try
             Dim secilenPanel = DirectCast(secilenSekme.Controls(0), FlowLayoutPanel)
             Dim sekmeEtiketi As String = secilenSekme.Tag.ToString()
             If sekmeEtiketi = "OZEL_RESIMLER" Then
-                secilenPanel.Controls.Clear()
+                PaneliTemizle(secilenPanel)
                 Await Task.Run(Sub() LoadOzelResimler(secilenPanel))
             Else
                 Await Task.Run(Sub() ResimleriYukle(sekmeEtiketi, secilenPanel))
@@ -285,6 +289,8 @@ Public Class FormResimSec
         Finally
             ProgressBar1.Visible = False
             TabControl1.Enabled = True
+            BtnResimEkle.Enabled = True
+            BtnResimYoluSec.Enabled = True
         End Try
     End Function
     Private Async Sub BtnResimSil_Click(sender As Object, e As EventArgs) Handles BtnResimSil.Click
@@ -317,15 +323,29 @@ Public Class FormResimSec
         If ozelSekme IsNot Nothing Then
             ProgressBar1.Visible = True
             TabControl1.Enabled = False
-            Dim panel = DirectCast(ozelSekme.Controls(0), FlowLayoutPanel)
-            panel.Controls.Clear()
-            Await Task.Run(Sub() LoadOzelResimler(panel))
-            ProgressBar1.Visible = False
-            TabControl1.Enabled = True
+            BtnResimEkle.Enabled = False
+            BtnResimYoluSec.Enabled = False
+            Try
+                Dim panel = DirectCast(ozelSekme.Controls(0), FlowLayoutPanel)
+                PaneliTemizle(panel)
+                Await Task.Run(Sub() LoadOzelResimler(panel))
+            Finally
+                ProgressBar1.Visible = False
+                TabControl1.Enabled = True
+                BtnResimEkle.Enabled = True
+                BtnResimYoluSec.Enabled = True
+            End Try
             ' Reloading creates new boxes, so the old selection reference no longer points to a
             ' shown picture.
             _seciliOzelResimPb = Nothing
             BtnResimSil.Enabled = False
         End If
     End Function
+    Private Sub PaneliTemizle(panel As FlowLayoutPanel)
+        For Each eskiPb As PictureBox In panel.Controls.OfType(Of PictureBox)().ToList()
+            If eskiPb.Image IsNot Nothing Then eskiPb.Image.Dispose()
+            eskiPb.Dispose()
+        Next
+        panel.Controls.Clear()
+    End Sub
 End Class
