@@ -98,6 +98,8 @@ Partial Public Class FormRestoran
     ''' </summary>
     Private Sub IkonlariYukleDinamik()
 
+        Dim seciliId As Integer = If(Me.selectedMasaIcon IsNot Nothing, Me.GetMasaIdFromControl(Me.selectedMasaIcon), -1)
+
         Me.TemizleVeDisposeEt()
 
         ' Controls.Clear removes the icons without disposing them, which is why TemizleVeDisposeEt
@@ -116,16 +118,18 @@ Partial Public Class FormRestoran
 
             Dim durum As Integer = yonetici.MasaDurumuHesapla(id)
 
-            Select Case durum
-                Case 0
-                    btnRezerveEt.Text = "Oluştur"
-                    btnRezerveEt.Enabled = True
-                Case 2
-                    btnRezerveEt.Text = "Güncelle"
-                    btnRezerveEt.Enabled = True
-                Case Else
-                    btnRezerveEt.Enabled = False
-            End Select
+            If id = seciliId Then
+                Select Case durum
+                    Case 0
+                        btnRezerveEt.Text = "Oluştur"
+                        btnRezerveEt.Enabled = True
+                    Case 2
+                        btnRezerveEt.Text = "Güncelle"
+                        btnRezerveEt.Enabled = True
+                    Case Else
+                        btnRezerveEt.Enabled = False
+                End Select
+            End If
 
             ' Size 100x135 must match the size passed to BulMusaitKonum when a table is added. The
             ' Tag carries the id that the click, drag and double-click handlers read back.
