@@ -309,10 +309,10 @@ Partial Public Class FormRezervasyon
     Private Sub HandleHizliUrunKaldirildi(urunId As Integer)
 
 
-        ' Removal matches on the panel's own Tag, which must hold a boxed Integer product id;
-        ' DirectCast throws for any other non-null Tag type.
+        ' Removal matches on the Tag of the tile's PictureBox, where UrunPaneliOlustur puts the
+        ' product id.
         Dim panelToRemove = flpHizliUrunler.Controls.OfType(Of Panel)().
-                        FirstOrDefault(Function(p) p.Tag IsNot Nothing AndAlso DirectCast(p.Tag, Integer) = urunId)
+                        FirstOrDefault(Function(p) p.Controls.OfType(Of PictureBox)().Any(Function(pb) pb.Tag IsNot Nothing AndAlso CInt(pb.Tag) = urunId))
 
         If panelToRemove IsNot Nothing Then
 
@@ -320,7 +320,6 @@ Partial Public Class FormRezervasyon
             ' Removing a control does not dispose it, so the panel and its image are disposed
             ' here.
             panelToRemove.Dispose()
-        End If
 
 
         ' Asks for a suggestion that excludes the ids already shown, so the tile count stays the
@@ -337,6 +336,7 @@ Partial Public Class FormRezervasyon
 
             Dim pnl = UrunPaneliOlustur(yeniOneriDto.UrunId, yeniOneriDto.UrunAdi, resim, True)
             flpHizliUrunler.Controls.Add(pnl)
+        End If
         End If
 
         flpHizliUrunler.PerformLayout()

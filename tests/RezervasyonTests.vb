@@ -204,6 +204,7 @@ Public Class RezervasyonTests
         Dim rez = TestOrtami.Rezervasyon(k.OdaA, k.MusteriId, Bugun, Bugun.AddDays(2))
         Assert.True(New RezervasyonYoneticisi().CheckInYap(rez).Item1)
         Assert.True(HizliSatisYoneticisi.UrunEkle(rez, k.MusteriId, urunId).Item1)
+        Assert.True(HizliUrunYoneticisi.HizliUrunEkle(urunId).Item1)
 
         Using New MesajYanitlayici()
             Using frm As New FormRezervasyon(rez, k.OdaA)
@@ -213,6 +214,10 @@ Public Class RezervasyonTests
                 TestOrtami.Tetikle(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("ArtirColumn").Index, 0))
                 Assert.Equal(2L, TestOrtami.Sayi($"SELECT Adet FROM Satislar WHERE RezId = {rez}"))
                 Assert.Equal(30.0, New RaporlamaYoneticisi().GetirRezervasyonDetaylari(rez).ToplamUrunSatisi)
+                ' A removed quick product's tile goes, and a suggestion tile takes its place.
+                Assert.True(HizliUrunYoneticisi.HizliUrunKaldir(urunId))
+                MainEventHub.Instance.OnHizliUrunKaldirildi(urunId)
+                Assert.Equal({Cursors.Help}, frm.flpHizliUrunler.Controls.OfType(Of Panel)().Select(Function(p) p.Controls.OfType(Of PictureBox)().First().Cursor))
             End Using
         End Using
     End Sub
