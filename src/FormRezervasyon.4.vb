@@ -153,8 +153,9 @@ Partial Public Class FormRezervasyon
                 lbl.BackColor = Color.FromArgb(230, 126, 34) ' Canlı Turuncu
                 lbl.ForeColor = Color.Black
 
-            Case durum.Contains("bu odada bugün çıkış var") OrElse
+            Case durum.Contains("bugün çıkış") OrElse
                  durum.Contains("rezerve") OrElse
+                 durum.Contains("rezervasyon") OrElse
                  durum.Contains("çıkış bekleniyor")
                 lbl.BackColor = Color.FromArgb(241, 196, 15) ' Parlak Sarı
                 lbl.ForeColor = Color.Black
@@ -283,6 +284,13 @@ Partial Public Class FormRezervasyon
         flpHizliUrunler.Height = 172
 
         flpHizliUrunler.SuspendLayout()
+        For Each eskiPnl In flpHizliUrunler.Controls.OfType(Of Panel)().ToList()
+            Dim eskiResimler = eskiPnl.Controls.OfType(Of PictureBox)().Select(Function(pb) pb.Image).ToList()
+            eskiPnl.Dispose()
+            For Each eskiResim In eskiResimler
+                eskiResim?.Dispose()
+            Next
+        Next
         flpHizliUrunler.Controls.Clear()
 
         Dim tumUrunler = HizliUrunYoneticisi.GetirHizliUrunListesi()
@@ -416,9 +424,9 @@ Partial Public Class FormRezervasyon
     Private Sub SetHizliSatisAktif(aktif As Boolean)
         For Each item In flpHizliUrunler.Controls.OfType(Of Panel)().SelectMany(Function(p) p.Controls.OfType(Of PictureBox)())
             item.Enabled = aktif
-            ' Suggestion tiles also get Hand or No here. Because the Help cursor marks a
-            ' suggestion, GetMevcutOneriIdleri finds none after this call.
-            item.Cursor = If(aktif, Cursors.Hand, Cursors.No)
+            ' Suggestion tiles carry no context menu and keep the Help cursor, because
+            ' GetMevcutOneriIdleri uses it to find them.
+            item.Cursor = If(item.ContextMenuStrip Is Nothing, Cursors.Help, If(aktif, Cursors.Hand, Cursors.No))
             If item.Parent IsNot Nothing Then
                 item.Parent.BackColor = Color.Transparent
             End If
