@@ -202,6 +202,7 @@ Public Class FormRezervasyonEkle
                     MainEventHub.Instance.OnRezervasyonIslemiTamamlandi(RezId)
                 Else
                     MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Rezervasyon güncellenemedi.")
+                    Return
                 End If
             End If
 
@@ -531,6 +532,7 @@ Public Class FormRezervasyonEkle
 
         ' Verileri forma yükle
         MevcutRezervasyonVerileriniYukle(rezDetayDto)
+        If AnaMusteriDto Is Nothing Then Return
 
         ' Rezervasyon 'Kapalı' ise form düzenlenemez
         If rezDetayDto.Durum <> RezervasyonDurumu.Kapatildi Then
@@ -600,10 +602,10 @@ Public Class FormRezervasyonEkle
                 Dim cocukSayisi As Integer = CInt(nudCocuk.Value)
 
                 ' Çocuk için maksimum limiti, toplam kapasiteden seçilen yetişkin sayısını çıkararak ayarla.
-                nudCocuk.Maximum = _odaKapasitesi_YetiskinCocuk - yetiskinSayisi
+                nudCocuk.Maximum = Math.Max(0, _odaKapasitesi_YetiskinCocuk - yetiskinSayisi)
 
                 ' Yetişkin için maksimum limiti, toplam kapasiteden seçilen çocuk sayısını çıkararak ayarla.
-                nudYetiskin.Maximum = _odaKapasitesi_YetiskinCocuk - cocukSayisi
+                nudYetiskin.Maximum = Math.Max(0, _odaKapasitesi_YetiskinCocuk - cocukSayisi)
             End If
 
             ' --- KURAL 2: Bebekler (Beşik) ---
@@ -616,10 +618,12 @@ Public Class FormRezervasyonEkle
             FiyatiGuncelle()
 
         Catch ex As Exception
-            ' Hata durumunda varsayılan limitlere dön.
-            nudYetiskin.Maximum = 10
-            nudCocuk.Maximum = 10
-            nudBebek.Maximum = 10
+            LogYoneticisi.HataKaydet(ex, "FormRezervasyonEkle.KisiSayisi_Degisti")
+            MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Kişi sayısı güncellenirken bir hata oluştu: " & ex.Message)
+            ' Hata durumunda oda kapasitesine, kapasite yoksa varsayılan limitlere dön.
+            nudYetiskin.Maximum = If(_odaKapasitesi_YetiskinCocuk > 0, _odaKapasitesi_YetiskinCocuk, 10)
+            nudCocuk.Maximum = If(_odaKapasitesi_YetiskinCocuk > 0, _odaKapasitesi_YetiskinCocuk, 10)
+            nudBebek.Maximum = If(_odaKapasitesi_YetiskinCocuk > 0, _odaKapasitesi_Bebek, 10)
         Finally
             ' Event'leri tekrar aktifleştir
             AddHandler nudYetiskin.ValueChanged, AddressOf KisiSayisi_Degisti
