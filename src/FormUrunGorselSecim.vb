@@ -8,6 +8,7 @@ Public Class FormUrunGorselSecim
     ''' </summary>
     Public Property SecilenUrunId As Integer = -1
     Private UrunListesi As List(Of UrunVerisi)
+    Private ReadOnly UrunResimleri As New List(Of Image)()
 
     Public Sub New(gosterilecekUrunler As List(Of UrunVerisi))
         InitializeComponent()
@@ -57,11 +58,17 @@ Public Class FormUrunGorselSecim
             picResim.Tag = urunPanel.Tag ' Tıklama olayı için
 
             If urun.Resim IsNot Nothing AndAlso urun.Resim.Length > 0 Then
-                ' Bytes that are not a readable image make FromStream throw, which stops the
-                ' loading of the remaining tiles.
-                Using ms As New MemoryStream(urun.Resim)
-                    picResim.Image = Image.FromStream(ms)
-                End Using
+                ' Bytes that are not a readable image make FromStream throw; that tile is left
+                ' without a picture and the remaining tiles still load.
+                Try
+                    Using ms As New MemoryStream(urun.Resim)
+                        Using geciciResim As Image = Image.FromStream(ms)
+                            picResim.Image = New Bitmap(geciciResim)
+                        End Using
+                    End Using
+                    UrunResimleri.Add(picResim.Image)
+                Catch ex As Exception
+                End Try
             End If
 
             Dim lblAd As New Label()
@@ -92,6 +99,13 @@ Public Class FormUrunGorselSecim
             Me.DialogResult = DialogResult.OK ' Seçim yapıldı, formu kapat
             Me.Close()
         End If
+    End Sub
+
+    Private Sub FormUrunGorselSecim_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        For Each resim As Image In UrunResimleri
+            resim.Dispose()
+        Next
+        UrunResimleri.Clear()
     End Sub
 End Class
 Public Class UrunVerisi
