@@ -499,7 +499,7 @@ Public Class FormUrunSatis
         If urunId <= 0 Then
             ' Restores the shared placeholder image and the -1 Tag, so saving is refused until a
             ' product is picked.
-            picUrunResmi.Image = defaultProductImage
+            UrunResminiAyarla(defaultProductImage)
             picUrunResmi.Tag = -1
             lblSeciliUrunAdi.Text = "Ürün Seçilmedi"
             lblFiyat.Text = "₺0.00"
@@ -541,10 +541,12 @@ Public Class FormUrunSatis
                 If Not IsDBNull(dr("Resim")) Then
                     Dim bytes As Byte() = dr("Resim")
                     Using ms As New IO.MemoryStream(bytes)
-                        picUrunResmi.Image = Image.FromStream(ms)
+                        Using img As Image = Image.FromStream(ms)
+                            UrunResminiAyarla(New Bitmap(img))
+                        End Using
                     End Using
                 Else
-                    picUrunResmi.Image = defaultProductImage
+                    UrunResminiAyarla(defaultProductImage)
                 End If
 
                 ' Toplam fiyatı hesapla
@@ -561,6 +563,14 @@ Public Class FormUrunSatis
             Exit Sub
         End Try
 
+    End Sub
+
+    Private Sub UrunResminiAyarla(yeniResim As Image)
+        Dim eskiResim As Image = picUrunResmi.Image
+        picUrunResmi.Image = yeniResim
+        If eskiResim IsNot Nothing AndAlso eskiResim IsNot defaultProductImage AndAlso eskiResim IsNot yeniResim Then
+            eskiResim.Dispose()
+        End If
     End Sub
 
     Private Sub BtnYeniKayit_Click(sender As Object, e As EventArgs) Handles BtnYeniKayit.Click
