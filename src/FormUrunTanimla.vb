@@ -16,6 +16,7 @@ Public Class FormUrunTanimla
     Private orjinalBirimFiyat As String
     Private orjinalKategori As String
     Private OrjinalResim As Image
+    Private eskiFiyatDegeri As Object
     Public Property SecimModu As Boolean = False
     ''' <summary>
     ''' Starts True so SelectionChanged ignores the grid while Load fills it. If the manager fails
@@ -221,16 +222,15 @@ Public Class FormUrunTanimla
         ' tr-TR reads as 12.5.
         Dim fiyatText As String = txtFiyat.Text.Replace("₺", "").Trim()
 
-        If Not Double.TryParse(fiyatText, NumberStyles.Any, CultureInfo.GetCultureInfo("tr-TR"), fiyat) _
-        AndAlso Not Double.TryParse(fiyatText, NumberStyles.Any, CultureInfo.GetCultureInfo("en-US"), fiyat) Then
+        If Not TryParseFiyat(fiyatText, fiyat) Then
 
             fiyat = 0
         End If
 
-        ' This must use the same "F2" format as UrunBilgileriniYukle, because the no-change check
-        ' compares text. Example: 12.5 gives "12.50" under en-US or "12,50" under tr-TR, which
-        ' matches the text loaded for that product.
-        Dim yeniFiyatStr As String = fiyat.ToString("F2")
+        ' This must use the same "F2" format and tr-TR culture as UrunBilgileriniYukle, because the
+        ' no-change check compares text. Example: 12.5 gives "12,50", which matches the text loaded
+        ' for that product.
+        Dim yeniFiyatStr As String = fiyat.ToString("F2", CultureInfo.GetCultureInfo("tr-TR"))
 
         ' The no-change check runs before the other validations, so an untouched record always
         ' reports no change. The category is compared by its displayed name, not by its id.
@@ -352,19 +352,19 @@ Public Class FormUrunTanimla
 
         txtUrunAdi.Text = Convert.ToString(seciliSatir.Cells("UrunAdi").Value)
 
-        ' The price is written with "F2" in the current culture, and this same text becomes
-        ' orjinalBirimFiyat.
-        txtFiyat.Text = Convert.ToDouble(seciliSatir.Cells("BirimFiyat").Value).ToString("F2")
+        ' The price is written with "F2" in tr-TR, the culture the price box reads, and this same
+        ' text becomes orjinalBirimFiyat.
+        txtFiyat.Text = Convert.ToDouble(seciliSatir.Cells("BirimFiyat").Value).ToString("F2", CultureInfo.GetCultureInfo("tr-TR"))
         ' On a DropDownList combo, setting Text selects the item with that display name.
         cmbKategori.Text = Convert.ToString(seciliSatir.Cells("KategoriAdi").Value)
 
         ' Resmi yükle
-        PicResimSol.Image = defaultImage
+        SetPictureImage(PicResimSol, defaultImage)
         ' The placeholder set just above stays when the read fails or returns no bytes.
         Try
             Dim resimVeri As Byte() = yonetici.UrunResminiGetir(GuncellenecekUrunId)
             If resimVeri IsNot Nothing AndAlso resimVeri.Length > 0 Then
-                PicResimSol.Image = ResimYardimci.ByteArraydenResimYap(resimVeri)
+                SetPictureImage(PicResimSol, ResimYardimci.ByteArraydenResimYap(resimVeri))
             End If
         Catch ex As Exception
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Resim yüklenemedi: " & ex.Message)
@@ -475,6 +475,7 @@ Public Class FormUrunTanimla
 
         ' The grid is cleared before the manager check, so a missing manager leaves it empty.
         DgvUrunler.Rows.Clear()
+        Dim oncekiIsLoading As Boolean = isLoading
 
         Try
             If yonetici Is Nothing Then
@@ -490,6 +491,7 @@ Public Class FormUrunTanimla
                 Return
             End If
 
+            isLoading = True
             For Each row As DataRow In dt.Rows
                 ' Values are positional and must follow the column order set in DgvUrunlerAyarla.
                 ' The price goes in as a Double so the "C2" format applies. A DBNull price throws,
@@ -507,6 +509,7 @@ Public Class FormUrunTanimla
         ' Cleared so no row looks chosen after a reload; SelectionChanged then finds no row and
         ' loads nothing.
         DgvUrunler.ClearSelection()
+        isLoading = oncekiIsLoading
     End Sub
 
     Private Sub TxtAra_TextChanged(sender As Object, e As EventArgs) Handles txtAra.TextChanged
@@ -740,14 +743,17 @@ Public Class FormUrunTanimla
     End Sub
 
     ''' <summary>
-    ''' Tries tr-TR, then en-US, then tr-TR again after removing spaces and the lira sign and
-    ''' turning dots into commas. Example: "150,50" succeeds on the first try as 150.5.
+    ''' Tries tr-TR without grouping, then en-US, then tr-TR with grouping, then tr-TR again after
+    ''' removing spaces and the lira sign and turning dots into commas. Example: "150,50" succeeds
+    ''' on the first try as 150.5.
     ''' </summary>
     Private Function TryParseFiyat(girdi As String, ByRef sonuc As Double) As Boolean
         ' 1. Deneme: Türkçe (0,99)
-        If Double.TryParse(girdi, NumberStyles.Any, CultureInfo.GetCultureInfo("tr-TR"), sonuc) Then
+        If Double.TryParse(girdi, NumberStyles.Any And Not NumberStyles.AllowThousands, CultureInfo.GetCultureInfo("tr-TR"), sonuc) Then
             Return True
         ElseIf Double.TryParse(girdi, NumberStyles.Any, CultureInfo.GetCultureInfo("en-US"), sonuc) Then
+            Return True
+        ElseIf Double.TryParse(girdi, NumberStyles.Any, CultureInfo.GetCultureInfo("tr-TR"), sonuc) Then
             Return True
         End If
 
@@ -763,6 +769,8 @@ Public Class FormUrunTanimla
         ' Only the price column may be edited in place; any other cell edit is cancelled here.
         If e.RowIndex >= 0 AndAlso DgvUrunler.Columns(e.ColumnIndex).Name <> "BirimFiyat" Then
             e.Cancel = True
+        ElseIf e.RowIndex >= 0 Then
+            eskiFiyatDegeri = DgvUrunler.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         End If
     End Sub
 
@@ -771,9 +779,9 @@ Public Class FormUrunTanimla
             Dim girdi As String = Convert.ToString(e.FormattedValue)
             Dim sonuc As Double
 
-            ' Cancelling keeps the cell in edit mode until a parseable price is typed or the edit
-            ' is abandoned.
-            If Not TryParseFiyat(girdi, sonuc) Then
+            ' Cancelling keeps the cell in edit mode until a parseable price is typed, above zero
+            ' when it was edited, or the edit is abandoned.
+            If Not TryParseFiyat(girdi, sonuc) OrElse (DgvUrunler.IsCurrentCellInEditMode AndAlso sonuc <= 0) Then
                 e.Cancel = True
                 ' Hata mesajını burada göster, kullanıcı anlasın:
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Geçerli bir fiyat girin (ör. 150,50).")
@@ -788,8 +796,8 @@ Public Class FormUrunTanimla
             Dim girilenFiyat As String = Convert.ToString(seciliSatir.Cells("BirimFiyat").Value)
             Dim yeniFiyat As Double
 
-            ' Only parsing is checked here, so zero and negative prices pass, unlike the fiyat <=
-            ' 0 rules of the add and update buttons.
+            ' Only parsing is checked here; CellValidating already rejects zero and negative prices,
+            ' like the fiyat <= 0 rules of the add and update buttons.
             If TryParseFiyat(girilenFiyat, yeniFiyat) Then
                 Try
                     yonetici.UrunFiyatGuncelle(urunId, yeniFiyat)
@@ -799,7 +807,7 @@ Public Class FormUrunTanimla
                     DgvUrunler.InvalidateRow(e.RowIndex)
                 Catch ex As Exception
                     MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Fiyat güncellenirken hata: " & ex.Message)
-                    DgvUrunler.CancelEdit()
+                    seciliSatir.Cells("BirimFiyat").Value = eskiFiyatDegeri
                 End Try
             Else
                 DgvUrunler.CancelEdit()

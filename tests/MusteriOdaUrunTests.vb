@@ -99,5 +99,16 @@ Public Class MusteriOdaUrunTests
         Assert.NotEqual(String.Empty, yonetici.UrunSil(cay))
         Assert.Equal(String.Empty, yonetici.UrunSil(kola))
         Assert.Equal(1, yonetici.UrunleriGetir().Rows.Count)
+
+        ' A price typed with a dot is read as a decimal point, not as a thousands mark.
+        Using New MesajYanitlayici()
+            Using f As New FormUrunTanimla()
+                f.Show()
+                f.DgvUrunler.Rows(0).Selected = True
+                f.txtFiyat.Text = "25.5"
+                f.btnGuncelle.PerformClick()
+            End Using
+        End Using
+        Assert.Equal(1L, TestOrtami.Sayi("SELECT COUNT(*) FROM Urunler WHERE BirimFiyat = 25.5"))
     End Sub
 End Class
