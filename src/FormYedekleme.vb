@@ -106,10 +106,10 @@ Public Class FormYedekleme
         ' Drive options stay locked until BaglantiDurumunuGuncelle confirms the connection works.
         switchOtomatikDrive.Enabled = False
         cmbDriveAralik.Enabled = False
-        Await BaglantiDurumunuGuncelle()
-        ' Reset after the await, because the Drive settings restored by BaglantiDurumunuGuncelle
-        ' can fire AyarDegistirildi once the form is visible.
+        ' Reset before the await; BaglantiDurumunuGuncelle keeps the flag as it was when it restores
+        ' the Drive settings, so changes the user makes while it waits still count.
         ayarlarDegisti = False
+        Await BaglantiDurumunuGuncelle()
     End Sub
 
     Private Async Function BaglantiDurumunuGuncelle() As Task
@@ -132,8 +132,10 @@ Public Class FormYedekleme
             lblDriveDurum.ForeColor = Color.Green
             switchOtomatikDrive.Enabled = True
             cmbDriveAralik.Enabled = True
+            Dim oncekiDegisti As Boolean = ayarlarDegisti
             switchOtomatikDrive.Checked = My.Settings.OtomatikDriveYedekAktif
             cmbDriveAralik.SelectedIndex = My.Settings.DriveYedekAralikIndex
+            ayarlarDegisti = oncekiDegisti
 
         Catch ex As Exception
             lblDriveDurum.Text = "Bağlantı Gerekli"
@@ -142,7 +144,9 @@ Public Class FormYedekleme
             cmbDriveAralik.Enabled = False
             ' Unchecks only the switch; saving afterwards would store automatic Drive backup as
             ' off.
+            Dim hataOncesiDegisti As Boolean = ayarlarDegisti
             switchOtomatikDrive.Checked = False
+            ayarlarDegisti = hataOncesiDegisti
         End Try
     End Function
 
