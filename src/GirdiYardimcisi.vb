@@ -268,9 +268,9 @@ Public Class GirdiYardimcisi
         Dim part3 As String = If(restDigits.Length > 6, restDigits.Substring(6), "")
 
 
-        Dim formatted As String = $"0 ({part1})"
+        Dim formatted As String = If(part1 = "", "0", $"0 ({part1}")
         If part2 <> "" Then
-            formatted &= $" {part2}"
+            formatted &= $") {part2}"
         End If
         If part3 <> "" Then
             formatted &= $" {part3}"
