@@ -87,6 +87,7 @@ Public Module IliskiMotoru
             ' when the path fails. This blocks cycles along the current path but lets a member be
             ' reused on other branches.
             If Not ziyaretEdilenler.Contains(aradakiUyeId) Then
+                Dim oncekiZiyaretler As New HashSet(Of Integer)(ziyaretEdilenler)
                 ziyaretEdilenler.Add(aradakiUyeId)
                 Dim ara_hedef_yakinlik = HesaplaYakinlikRecursive(aradakiUyeId, hedefId, tumIliskiler, ziyaretEdilenler, yeniDerinlik)
                 If ara_hedef_yakinlik <> "Aile Üyesi" Then
@@ -96,13 +97,14 @@ Public Module IliskiMotoru
                     Dim cikarsanmisYakinlik As String = KuralaGoreYakinlikGetir(iliskiAzmm.Yakinlik, ara_hedef_yakinlik, hedefUyeCinsiyet)
                     If Not String.IsNullOrEmpty(cikarsanmisYakinlik) Then Return cikarsanmisYakinlik
                 End If
-                ziyaretEdilenler.Remove(aradakiUyeId)
+                ziyaretEdilenler.IntersectWith(oncekiZiyaretler)
             End If
         Next
 
         For Each iliskiAzterHedef In tumIliskiler.Where(Function(i) i.HedefId = kaynakId)
             Dim aradakiUyeId As Integer = iliskiAzterHedef.KaynakId
             If Not ziyaretEdilenler.Contains(aradakiUyeId) Then
+                Dim oncekiZiyaretler As New HashSet(Of Integer)(ziyaretEdilenler)
                 ziyaretEdilenler.Add(aradakiUyeId)
                 Dim ara_hedef_yakinlik = HesaplaYakinlikRecursive(aradakiUyeId, hedefId, tumIliskiler, ziyaretEdilenler, yeniDerinlik)
                 If ara_hedef_yakinlik <> "Aile Üyesi" Then
@@ -114,7 +116,7 @@ Public Module IliskiMotoru
                     cikarsanmisYakinlik = KuralaGoreYakinlikGetir(TersIliskiyiBul(iliskiAzterHedef.Yakinlik, aradakiUyeCinsiyet), ara_hedef_yakinlik, hedefUyeCinsiyet)
                     If Not String.IsNullOrEmpty(cikarsanmisYakinlik) Then Return cikarsanmisYakinlik
                 End If
-                ziyaretEdilenler.Remove(aradakiUyeId)
+                ziyaretEdilenler.IntersectWith(oncekiZiyaretler)
             End If
         Next
 
