@@ -305,7 +305,13 @@ Public Class FormRezervasyonEkle
         End If
 
         ' Seçili oda için uygun kampanyaları veritabanından çek
-        Dim uygunKampanyalar As List(Of KampanyaDto) = KampanyaYoneticisi.GetirUygunKampanyalar(Me.OdaId)
+        Dim uygunKampanyalar As List(Of KampanyaDto)
+        Try
+            uygunKampanyalar = KampanyaYoneticisi.GetirUygunKampanyalar(Me.OdaId)
+        Catch ex As Exception
+            MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Kampanyalar okunamadı: " & ex.Message)
+            Return
+        End Try
 
         ' Bulunan kampanya sayısına göre işlem yap
         If uygunKampanyalar.Count = 0 Then

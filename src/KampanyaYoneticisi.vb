@@ -48,6 +48,7 @@ Public Class KampanyaYoneticisi
             End Using
         Catch ex As Exception
             Console.WriteLine($"KampanyaYoneticisi Hatası: {ex.Message}")
+            Throw
         End Try
 
         Return liste
@@ -77,6 +78,7 @@ Public Class KampanyaYoneticisi
             End Using
         Catch ex As Exception
             Console.WriteLine($"Kampanya Detay Hatası: {ex.Message}")
+            Throw
         End Try
         Return Nothing
     End Function
