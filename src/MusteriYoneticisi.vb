@@ -30,8 +30,8 @@ Public Class MusteriYoneticisi
 
         If Not String.IsNullOrEmpty(telefonMetni) Then
             ' Düzeltilmiş telefon aratması - parantez karakterlerini doğru kullanıyoruz
-            filtreler.Add("REPLACE(REPLACE(REPLACE(M.Telefon, '(', ''), ')', ''), ' ', '') LIKE @telefonMetni")
-            aileFiltreleri.Add("REPLACE(REPLACE(REPLACE(T.Telefon, '(', ''), ')', ''), ' ', '') LIKE @telefonMetni")
+            filtreler.Add("REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(M.Telefon, '(', ''), ')', ''), ' ', ''), '-', ''), '+', ''), '.', '') LIKE @telefonMetni")
+            aileFiltreleri.Add("REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(T.Telefon, '(', ''), ')', ''), ' ', ''), '-', ''), '+', ''), '.', '') LIKE @telefonMetni")
         End If
 
         If Not String.IsNullOrEmpty(tcKimlikMetni) Then
@@ -94,7 +94,7 @@ Public Class MusteriYoneticisi
                 End If
 
                 If Not String.IsNullOrEmpty(telefonMetni) Then
-                    komut.Parameters.AddWithValue("@telefonMetni", "%" & telefonMetni & "%")
+                    komut.Parameters.AddWithValue("@telefonMetni", "%" & Regex.Replace(telefonMetni, "[^0-9]", "") & "%")
                 End If
 
                 If Not String.IsNullOrEmpty(tcKimlikMetni) Then
@@ -161,9 +161,10 @@ Public Class MusteriYoneticisi
                 End Using
             End Using
         Catch ex As Exception
-            ' On a database error, the error is logged and the table is returned as filled so far.
-            ' Callers cannot tell this apart from an empty period.
+            ' On a database error, the error is logged and rethrown, so callers never receive an
+            ' incomplete list as if it were complete.
             LogYoneticisi.HataKaydet(ex, "MusteriYoneticisi.GetirJandarmaListesi")
+            Throw
         End Try
         Return dt
     End Function
@@ -849,8 +850,8 @@ Public Class MusteriYoneticisi
     End Function
     ''' <summary>
     ''' Updates the member's fields and the head→member kinship type. Values are stored untrimmed
-    ''' and uniqueness is not checked here. A missing kinship row is not created, because only
-    ''' UPDATE statements run.
+    ''' and uniqueness is not checked here. A missing kinship row is not created, because no
+    ''' INSERT statement runs.
     ''' </summary>
     Public Shared Function AileUyesiGuncelle(anaMusteriId As Integer, duzenlenenMusteriId As Integer, adSoyad As String, telefon As String, tcKimlik As String, pasaportNo As String, email As String, dogumTarihi As Object, cinsiyet As String, yakinlikTipiId As Integer, yakinlikTipiAdi As String) As Boolean
         Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
@@ -899,6 +900,13 @@ Public Class MusteriYoneticisi
 
                         Using cmd As New SQLiteCommand(karsiTarafIliskiSql, baglanti, transaction)
                             cmd.Parameters.AddWithValue("@yakinlikId", yakinlikTipiId)
+                            cmd.Parameters.AddWithValue("@kaynakId", anaMusteriId)
+                            cmd.Parameters.AddWithValue("@hedefId", duzenlenenMusteriId)
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    Else
+                        Dim karsiTarafSilSql As String = "DELETE FROM MusteriIliskileri WHERE KaynakMusteriID = @hedefId AND HedefMusteriID = @kaynakId"
+                        Using cmd As New SQLiteCommand(karsiTarafSilSql, baglanti, transaction)
                             cmd.Parameters.AddWithValue("@kaynakId", anaMusteriId)
                             cmd.Parameters.AddWithValue("@hedefId", duzenlenenMusteriId)
                             cmd.ExecuteNonQuery()

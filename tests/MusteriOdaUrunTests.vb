@@ -2,7 +2,7 @@ Public Class MusteriOdaUrunTests
     <Fact>
     Public Sub Musteri_EkleAraGuncelleSil_BenzersizlikVeAileReisiKurali()
         TestOrtami.YeniVeritabani()
-        Dim ali = TestOrtami.Musteri("Ali Veli", "5551112233", "12345678901")
+        Dim ali = TestOrtami.Musteri("Ali Veli", "(555) 111-2233", "12345678901")
         Dim ayse = TestOrtami.Musteri("Ayşe Kaya", "5554445566", "10987654321")
 
         Dim ikinci = MusteriYoneticisi.YeniAnaMusteriOlustur("Başka Biri", "5559990000", "12345678901", "", "", New Date(1990, 1, 1), "Kadın")
@@ -11,6 +11,7 @@ Public Class MusteriOdaUrunTests
         Dim bulunan = MusteriYoneticisi.MusteriAra("ali", "555111", "123", False)
         Assert.Equal(1, bulunan.Rows.Count)
         Assert.Equal(ali, Convert.ToInt32(bulunan.Rows(0)("MusteriId")))
+        Assert.Equal(1, MusteriYoneticisi.MusteriAra("", "5551112", "", False).Rows.Count)
 
         Dim guncelle = MusteriYoneticisi.Guncelle(ayse, "Ayşe Demir", "5554445566", "10987654321", "", "", New Date(1985, 5, 5), "Kadın")
         Assert.True(guncelle.Basarili, guncelle.Mesaj)
@@ -48,6 +49,10 @@ Public Class MusteriOdaUrunTests
         Assert.False(MusteriYoneticisi.AiledenCikar(anne).Basarili)
         Assert.True(MusteriYoneticisi.AiledenCikar(ogul).Basarili)
         Assert.Equal(1, MusteriYoneticisi.AileUyeleriniGetir(anne).Rows.Count)
+
+        ' Eşin yakınlığı değişince karşı taraftaki eş satırı da kalkar, yeni bir eş eklenebilir.
+        Assert.True(MusteriYoneticisi.AileUyesiGuncelle(anne, es, "Mehmet Yıldız", "", "", "", "", New Date(1978, 3, 3), "Erkek", 6, "Kardeşi"))
+        Assert.True(MusteriYoneticisi.IliskiGecerliMi(anne, ogul, 1).Basarili)
     End Sub
 
     <Fact>
