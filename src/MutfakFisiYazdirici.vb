@@ -39,9 +39,9 @@ Public Class MutfakFisiYazdirici
         Dim leftMargin As Single = 5
 
         ' Yazı Tipleri
-        Dim fontBaslik As New Font("Arial", 14, FontStyle.Bold)
-        Dim fontIcerik As New Font("Arial", 12, FontStyle.Regular)
-        Dim fontNot As New Font("Arial", 12, FontStyle.Italic)
+        Using fontBaslik As New Font("Arial", 14, FontStyle.Bold),
+              fontIcerik As New Font("Arial", 12, FontStyle.Regular),
+              fontNot As New Font("Arial", 12, FontStyle.Italic)
 
         ' Masa Adı
         g.DrawString("MASA: " & _masaAdi.ToUpper(), fontBaslik, Brushes.Black, leftMargin, y)
@@ -63,5 +63,6 @@ Public Class MutfakFisiYazdirici
         y += fontIcerik.GetHeight(g) * 2
         ' Shows when the page is drawn, not when the order was placed.
         g.DrawString(DateTime.Now.ToString("HH:mm:ss"), fontIcerik, Brushes.Black, leftMargin, y)
+        End Using
     End Sub
 End Class
