@@ -363,6 +363,14 @@ Public Class OdaYoneticisi
                             meta.Durum = Form1.OdaDurumu.Bos
                             meta.MusteriAdi = ""
                             meta.CikisTarihi = Nothing
+                        Else
+                            Dim detaylar = New OdaDurumAnalizcisi().AnalizEt(meta.OdaId, bugun)
+                            meta.Durum = detaylar.AnaDurum
+                            meta.MusteriAdi = detaylar.MusteriAdi
+                            meta.CikisTarihi = detaylar.CikisTarihi
+                            meta.GirisTarihi = detaylar.GirisTarihi
+                            meta.CheckInYapildi = detaylar.CheckInYapildi
+                            meta.RezId = detaylar.RezId
                         End If
                     End If
                 End Using
