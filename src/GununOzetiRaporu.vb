@@ -1,6 +1,6 @@
 ''' <summary>
 ''' RaporRepository.GetirGununOzeti'nin doldurduğu günlük özet. Listeler nesneyle birlikte boş
-''' olarak oluşur, böylece hata durumunda dönen rapor da sessiz bir gün gibi okunur.
+''' olarak oluşur.
 ''' </summary>
 Public Class GununOzetiRaporu
     Public Property Girisler As New List(Of Form1.GunlukAksiyon)

@@ -77,10 +77,9 @@ Public Module RaporRepository
 
             End Using
         Catch ex As Exception
-            ' Any failure throws away rows already read and returns an empty report, so the caller
-            ' sees the same thing as a quiet day.
+            ' Any failure is logged and Nothing is returned, which the caller shows as an error.
             Console.WriteLine("GetirGununOzeti Hatası: " & ex.Message)
-            Return New GununOzetiRaporu()
+            Return Nothing
         End Try
         Return rapor
     End Function
