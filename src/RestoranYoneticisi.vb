@@ -1144,11 +1144,13 @@ Public Class RestoranYoneticisi
                 ' INNER JOIN with Masalar means that a bill whose table row is gone yields an
                 ' empty "Adisyon" table. The stored ToplamTutar is the value written at close; for
                 ' an open bill, GetAdisyonAktifTutar gives the live sum.
-                Dim adapterAdisyon As New SQLiteDataAdapter(sqlAdisyon, baglanti)
-                adapterAdisyon.SelectCommand.Parameters.AddWithValue("@AdisyonID", adisyonId)
-                Dim tabloAdisyon As New DataTable("Adisyon")
-                adapterAdisyon.Fill(tabloAdisyon)
-                sonuc.Tables.Add(tabloAdisyon)
+                Using adapterAdisyon As New SQLiteDataAdapter(sqlAdisyon, baglanti)
+                    adapterAdisyon.SelectCommand.Parameters.AddWithValue("@AdisyonID", adisyonId)
+                    Dim tabloAdisyon As New DataTable("Adisyon")
+                    adapterAdisyon.Fill(tabloAdisyon)
+                    sonuc.Tables.Add(tabloAdisyon)
+                    adapterAdisyon.SelectCommand.Dispose()
+                End Using
 
                 ' 2. Adisyon Kalemlerini Getir (Ürünler, Adetler, Fiyatlar, Not)
                 Dim sqlDetaylar As String = "SELECT AD.DetayID, AD.UrunID, U.UrunAdi, AD.Adet, AD.BirimFiyat, AD.Tutar, AD.[Not], AD.Durum AS KalemDurum " &
@@ -1158,11 +1160,13 @@ Public Class RestoranYoneticisi
                 ' INNER JOIN with Urunler drops lines whose product no longer exists. The line
                 ' status is aliased as KalemDurum so that it is not confused with the header's
                 ' Durum.
-                Dim adapterDetaylar As New SQLiteDataAdapter(sqlDetaylar, baglanti)
-                adapterDetaylar.SelectCommand.Parameters.AddWithValue("@AdisyonID", adisyonId)
-                Dim tabloDetaylar As New DataTable("Detaylar")
-                adapterDetaylar.Fill(tabloDetaylar)
-                sonuc.Tables.Add(tabloDetaylar)
+                Using adapterDetaylar As New SQLiteDataAdapter(sqlDetaylar, baglanti)
+                    adapterDetaylar.SelectCommand.Parameters.AddWithValue("@AdisyonID", adisyonId)
+                    Dim tabloDetaylar As New DataTable("Detaylar")
+                    adapterDetaylar.Fill(tabloDetaylar)
+                    sonuc.Tables.Add(tabloDetaylar)
+                    adapterDetaylar.SelectCommand.Dispose()
+                End Using
 
             End Using
         Catch ex As Exception
