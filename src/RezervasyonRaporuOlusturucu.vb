@@ -254,14 +254,14 @@ Public Class RezervasyonRaporuOlusturucu
             INNER JOIN Odalar AS O ON R.OdaId = O.OdaId
             WHERE R.Durum = 0
               AND R.CheckInYapildi = 1
-              AND @tarih >= R.GirisTarihi
-              AND @tarih < R.CikisTarihi
+              AND date(@tarih) >= date(R.GirisTarihi)
+              AND date(@tarih) < date(R.CikisTarihi)
             ORDER BY O.OdaNumarasi, M.AdSoyad"
 
         Using conn As SQLiteConnection = VeriTabani.BaglantiAc()
             Using cmd As New SQLiteCommand(sql, conn)
-                ' Only the date part is sent, so the check is made at midnight of the report day.
-                ' For dates stored without a time, the half-open range below means a stay from
+                ' Only the date part is sent, and the stored dates are cut to their day in SQL, so
+                ' clock times are ignored. The half-open range above means a stay from
                 ' 10.03 to 12.03 appears in the reports for the 10th and the 11th but not the
                 ' 12th, the checkout day.
                 cmd.Parameters.AddWithValue("@tarih", raporTarihi.Date)

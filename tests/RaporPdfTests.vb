@@ -15,6 +15,8 @@ Public Class RaporPdfTests
         Rezervasyon(deniz, gun.AddDays(-1), gun.AddDays(2), True, 0, 0, ayse, mehmet)
         Rezervasyon(bahce, gun, gun.AddDays(1), True, 0, 0, zeynep)
         Rezervasyon(bahce, gun.AddDays(-2), gun.AddDays(3), False, 0, 0, ali) ' check-in yok
+        ' A stay stored with clock times counts by its days: arriving at 14:00 is on the list.
+        Rezervasyon(OdaYoneticisi.InsertReturningId("103", "Köşe", 0, "1"), gun.AddHours(14), gun.AddDays(1).AddHours(12), True, 0, 0, TestOrtami.Musteri("Can Demir"))
 
         Dim sonuc = New RezervasyonRaporuOlusturucu().GunlukKonaklamaRaporuOlustur_Hafiza(gun)
         Assert.True(sonuc.Success, sonuc.Message)
@@ -23,6 +25,7 @@ Public Class RaporPdfTests
         Assert.Contains("Ayşe Yılmaz", metin)
         Assert.Contains("Mehmet Öztürk", metin)
         Assert.Contains("Zeynep Kaya", metin)
+        Assert.Contains("Can Demir", metin)
         Assert.DoesNotContain("Ali Çelik", metin)
 
         ' Nobody stays the day before: no PDF, a message instead.
