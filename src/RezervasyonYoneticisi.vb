@@ -434,7 +434,7 @@ Public Class RezervasyonYoneticisi
             WHERE OdaId = @odaId 
             AND RezId != @rezId
             AND Durum = @aktifDurum
-            AND GirisTarihi < @cikis AND CikisTarihi > @giris
+            AND date(GirisTarihi) < date(@cikis) AND date(CikisTarihi) > date(@giris)
             ", con)
                 cmd.Parameters.AddWithValue("@odaId", odaId)
                 ' Passing the dragged reservation's own id keeps it from clashing with its old

@@ -38,6 +38,9 @@ Public Class RezervasyonTests
         Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(7), Bugun.AddDays(10), -1))
         Assert.False(ry.CakismaVarMi(k.OdaB, Bugun.AddDays(11), Bugun.AddDays(12), -1))
         Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(11), Bugun.AddDays(12), rez))
+        ' A stay stored as a bare date, as a drag leaves it, still turns over on its arrival day.
+        TestOrtami.Calistir("UPDATE Rezervasyonlar SET GirisTarihi = date(GirisTarihi) WHERE RezId = @p0", rez)
+        Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(7), Bugun.AddDays(10), -1))
         ' A cancelled stay no longer blocks the room.
         TestOrtami.Calistir($"UPDATE Rezervasyonlar SET Durum = {CInt(RezervasyonDurumu.IptalEdildi)} WHERE RezId = {rez}")
         Assert.False(ry.CakismaVarMi(k.OdaA, Bugun.AddDays(12), Bugun.AddDays(14), -1))
