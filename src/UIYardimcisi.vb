@@ -20,7 +20,10 @@ Public Module UIYardimcisi
 
         End If
         ' Yazı tipi boyutu büyütme
-        Dim buyukFont As New Font("Segoe UI", 16, FontStyle.Regular)
+        Dim buyukFont As Font = lblOda.Font
+        If Not (buyukFont.Name = "Segoe UI" AndAlso buyukFont.Size = 16 AndAlso buyukFont.Style = FontStyle.Regular AndAlso buyukFont.Unit = GraphicsUnit.Point) Then
+            buyukFont = New Font("Segoe UI", 16, FontStyle.Regular)
+        End If
 
         lblOda.Font = buyukFont
         lblKapora.Font = buyukFont
