@@ -30,7 +30,14 @@ Module SystemBootLoader
         System.Threading.Thread.Sleep(1500)
 
         ' Veritabanı oluştur
-        VeritabaniKur.VeritabaniOlustur()
+        ' A failed setup has already shown its message; the program stops here.
+        Try
+            VeritabaniKur.VeritabaniOlustur()
+        Catch
+            splash.Close()
+            splash.Dispose()
+            Return
+        End Try
 
         ' Font Kontrolü
         Dim kontrolSonucu As Integer = FontModulu.GetFontStatusLevel()

@@ -11,8 +11,8 @@ Public Class VeritabaniKur
     ''' Veritabanı dosyasını oluşturur ve tüm tabloları/için ilk verileri ekler.
     ''' </summary>
     Public Shared Sub VeritabaniOlustur()
-        ' Any error is shown as a message and swallowed, so the caller cannot tell that setup
-        ' failed.
+        ' Any error is shown as a message and then thrown again, so the caller can tell that
+        ' setup failed.
         Try
             Dim yeniDosya As Boolean = False
 
@@ -42,6 +42,7 @@ Public Class VeritabaniKur
 
         Catch ex As Exception
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Veritabanı oluşturma hatası: " & ex.Message)
+            Throw
         End Try
     End Sub
 
