@@ -52,9 +52,7 @@ Public Class RezervasyonYoneticisi
         Try
             Using con = Sollavio.VeriTabani.BaglantiAc()
                 ' Counts only arrivals strictly after today, so today's arrivals are left out.
-                ' SQLite's date('now') is the UTC date, which can differ from the local date near
-                ' midnight.
-                Const sql As String = "SELECT COUNT(*) FROM Rezervasyonlar WHERE date(GirisTarihi) > date('now') AND Durum = @aktifDurum"
+                Const sql As String = "SELECT COUNT(*) FROM Rezervasyonlar WHERE date(GirisTarihi) > date('now', 'localtime') AND Durum = @aktifDurum"
                 Using cmd As New SQLiteCommand(sql, con)
                     ' BAKIM MODU KARARI UYARINCA SADECE `0` (Aktif) durumu sayılıyor.
                     cmd.Parameters.AddWithValue("@aktifDurum", CInt(Sollavio.RezervasyonDurumu.Aktif))
@@ -93,7 +91,7 @@ Public Class RezervasyonYoneticisi
                 FROM Rezervasyonlar R
                 INNER JOIN Odalar O ON R.OdaId = O.OdaId
                 INNER JOIN Musteriler M ON R.MusteriId = M.MusteriId
-                WHERE date(R.GirisTarihi) > date('now') 
+                WHERE date(R.GirisTarihi) > date('now', 'localtime') 
                   AND R.Durum = @aktifDurum
                 ORDER BY R.GirisTarihi ASC"
 
