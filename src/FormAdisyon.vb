@@ -520,9 +520,7 @@ Public Class FormAdisyon
                 Try
                     Dim resimBytes As Byte() = CType(rowUrun("Resim"), Byte())
                     If resimBytes.Length > 0 Then
-                        Using ms As New MemoryStream(resimBytes)
-                            btn.Image = Image.FromStream(ms)
-                        End Using
+                        btn.Image = ResimYardimci.ByteArraydenResimYap(resimBytes)
                     End If
                 Catch ex As Exception
                     btn.Image = Nothing
