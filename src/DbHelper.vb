@@ -38,17 +38,17 @@ Public Module DbHelper
         End If
 
         Try
-        Using cmd = New SQLiteCommand(sql, conn)
+            Using cmd = New SQLiteCommand(sql, conn)
             
-            ' Binds the command to the caller's transaction so its change commits or rolls back
-            ' together with the other commands in it.
-            If transaction IsNot Nothing Then cmd.Transaction = transaction
+                ' Binds the command to the caller's transaction so its change commits or rolls back
+                ' together with the other commands in it.
+                If transaction IsNot Nothing Then cmd.Transaction = transaction
 
-            For Each kvp In params
-                cmd.Parameters.AddWithValue(kvp.Key, kvp.Value)
-            Next
-            Return cmd.ExecuteNonQuery()
-        End Using
+                For Each kvp In params
+                    cmd.Parameters.AddWithValue(kvp.Key, kvp.Value)
+                Next
+                Return cmd.ExecuteNonQuery()
+            End Using
         Finally
             If transaction Is Nothing Then conn.Dispose()
         End Try

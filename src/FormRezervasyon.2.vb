@@ -322,21 +322,21 @@ Partial Public Class FormRezervasyon
             panelToRemove.Dispose()
 
 
-        ' Asks for a suggestion that excludes the ids already shown, so the tile count stays the
-        ' same whenever one is available.
-        Dim yeniOneriDto = HizliUrunYoneticisi.GetirYeniOneri(GetMevcutOneriIdleri())
+            ' Asks for a suggestion that excludes the ids already shown, so the tile count stays
+            ' the same whenever one is available.
+            Dim yeniOneriDto = HizliUrunYoneticisi.GetirYeniOneri(GetMevcutOneriIdleri())
 
-        If yeniOneriDto IsNot Nothing Then
-            Dim resim As Image
-            If yeniOneriDto.Resim IsNot Nothing Then
-                resim = HizliUrunYoneticisi.BytesToImage(yeniOneriDto.Resim)
-            Else
-                resim = My.Resources.resimyok
+            If yeniOneriDto IsNot Nothing Then
+                Dim resim As Image
+                If yeniOneriDto.Resim IsNot Nothing Then
+                    resim = HizliUrunYoneticisi.BytesToImage(yeniOneriDto.Resim)
+                Else
+                    resim = My.Resources.resimyok
+                End If
+
+                Dim pnl = UrunPaneliOlustur(yeniOneriDto.UrunId, yeniOneriDto.UrunAdi, resim, True)
+                flpHizliUrunler.Controls.Add(pnl)
             End If
-
-            Dim pnl = UrunPaneliOlustur(yeniOneriDto.UrunId, yeniOneriDto.UrunAdi, resim, True)
-            flpHizliUrunler.Controls.Add(pnl)
-        End If
         End If
 
         flpHizliUrunler.PerformLayout()

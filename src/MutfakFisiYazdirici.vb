@@ -43,26 +43,26 @@ Public Class MutfakFisiYazdirici
               fontIcerik As New Font("Arial", 12, FontStyle.Regular),
               fontNot As New Font("Arial", 12, FontStyle.Italic)
 
-        ' Masa Adı
-        g.DrawString("MASA: " & _masaAdi.ToUpper(), fontBaslik, Brushes.Black, leftMargin, y)
-        y += fontBaslik.GetHeight(g) * 2
+            ' Masa Adı
+            g.DrawString("MASA: " & _masaAdi.ToUpper(), fontBaslik, Brushes.Black, leftMargin, y)
+            y += fontBaslik.GetHeight(g) * 2
 
-        ' Sipariş Satırı
-        g.DrawString($"{_adet} x {_urunAdi.ToUpper()}", fontBaslik, Brushes.Black, leftMargin, y)
-        y += fontIcerik.GetHeight(g)
-
-        ' Notlar varsa ekle
-        If Not String.IsNullOrWhiteSpace(_notlar) Then
-            ' Leaves a blank line above the note.
+            ' Sipariş Satırı
+            g.DrawString($"{_adet} x {_urunAdi.ToUpper()}", fontBaslik, Brushes.Black, leftMargin, y)
             y += fontIcerik.GetHeight(g)
-            g.DrawString("--> " & _notlar, fontNot, Brushes.Black, leftMargin, y)
-            y += fontNot.GetHeight(g)
-        End If
 
-        ' Saat
-        y += fontIcerik.GetHeight(g) * 2
-        ' Shows when the page is drawn, not when the order was placed.
-        g.DrawString(DateTime.Now.ToString("HH:mm:ss"), fontIcerik, Brushes.Black, leftMargin, y)
+            ' Notlar varsa ekle
+            If Not String.IsNullOrWhiteSpace(_notlar) Then
+                ' Leaves a blank line above the note.
+                y += fontIcerik.GetHeight(g)
+                g.DrawString("--> " & _notlar, fontNot, Brushes.Black, leftMargin, y)
+                y += fontNot.GetHeight(g)
+            End If
+
+            ' Saat
+            y += fontIcerik.GetHeight(g) * 2
+            ' Shows when the page is drawn, not when the order was placed.
+            g.DrawString(DateTime.Now.ToString("HH:mm:ss"), fontIcerik, Brushes.Black, leftMargin, y)
         End Using
     End Sub
 End Class
