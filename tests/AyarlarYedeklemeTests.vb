@@ -1,4 +1,4 @@
-﻿' Issue 5: admin password helpers, local backup and restore, Drive backup against the
+﻿' Admin password helpers, local backup and restore, Drive backup against the
 ' replacement server (stubs/DriveSunucusu, started as its own process here).
 Imports System.Net
 Imports System.Net.Sockets

@@ -1,4 +1,4 @@
-' Issue 4: the start path's licence result, the room cards' status analysis and the day summary.
+' The start path's licence result, the room cards' status analysis and the day summary.
 Public Class BaslangicTests
 
     ''' <summary>
@@ -59,7 +59,7 @@ Public Class BaslangicTests
         Assert.Equal({"2", "5"}, rapor.BosOdaListesi.Select(Function(b) b.Item1).OrderBy(Function(s) s))
     End Sub
 
-    ''' <summary>Issue 14: Form1's counters and blinking follow the hub event that the folio's check-in raises.</summary>
+    ''' <summary>Form1's counters and blinking follow the hub event that the folio's check-in raises.</summary>
     <Fact>
     Public Sub Form1_SayaclarHubOlayinaUyar()
         TestOrtami.YeniVeritabani()

@@ -1,4 +1,4 @@
-' Issue 10: expenses (GiderYoneticisi, FormGiderler, FormGiderKategorileri), income reports
+' Expenses (GiderYoneticisi, FormGiderler, FormGiderKategorileri), income reports
 ' (FormRaporlama) and campaigns (FormKampanyaYonetimi, KampanyaYoneticisi).
 Public Class GiderRaporKampanyaTests
 

@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 Imports UglyToad.PdfPig.DocumentLayoutAnalysis.TextExtractor
 
-' Issue 8: the PDF report builders, as Form1, FormRezervasyon, FormPrintableCalendar and
+' The PDF report builders, as Form1, FormRezervasyon, FormPrintableCalendar and
 ' FormJandarmaRaporu call them, on rooms, guests and stays made here.
 Public Class RaporPdfTests
 
@@ -121,7 +121,7 @@ Public Class RaporPdfTests
         Rezervasyon(deniz, New Date(2026, 3, 15), New Date(2026, 3, 17), False, 0, 0, can) ' son gün giriş
         Rezervasyon(bahce, New Date(2026, 3, 1), New Date(2026, 3, 5), True, 0, 0, ayse) ' önce
         Rezervasyon(deniz, New Date(2026, 3, 20), New Date(2026, 3, 22), False, 0, 0, ali) ' sonra
-        Rezervasyon(bahce, New Date(2026, 3, 10), New Date(2026, 3, 12), False, 2, 0, ali) ' iptal (issue 15)
+        Rezervasyon(bahce, New Date(2026, 3, 10), New Date(2026, 3, 12), False, 2, 0, ali) ' iptal
 
         ' As FormJandarmaRaporu: every guest, then one guest (whose reservation brings the roommate).
         Dim dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis)

@@ -145,7 +145,7 @@ Public Class RezervasyonTests
         Assert.False(ry.TemizlikTamamlandi(rez))
     End Sub
 
-    ''' <summary>Issue 15: the maintenance clean-up reads the closed statuses that check-out and cleaning write.</summary>
+    ''' <summary>The maintenance clean-up reads the closed statuses that check-out and cleaning write.</summary>
     <Fact>
     Public Sub AyniGunKapananlariTemizle_EnYeniKapaliKalir()
         Dim k = Kur()
