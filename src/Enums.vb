@@ -13,8 +13,8 @@ Public Enum RezervasyonDurumu
     Kapatildi = 1
     IptalEdildi = 2
     IslemTamamlandi = 3
-    TemizlikBekleniyor = 4 ' YENİ: Kapatıldı yerine geçen durum
-    Bakimda = 5 ' YENİ EKLENDİ
+    TemizlikBekleniyor = 4 ' Kapatıldı yerine geçen durum
+    Bakimda = 5
 End Enum
 
 Public Enum MusteriKategorisi
