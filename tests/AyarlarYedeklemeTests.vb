@@ -43,11 +43,6 @@ Public Class AyarlarYedeklemeTests
         Assert.Equal("", GuvenlikYardimcisi.SifreCoz(""))
     End Sub
 
-    ''' <summary>
-    ''' The local backup as Form1's timer takes it, then FormGeriYukleme lists it and restores it.
-    ''' Application.Restart cannot run inside the test runner's AppDomain (no entry assembly), so
-    ''' it throws there and the form's own Catch reports it; everything before it runs as written.
-    ''' </summary>
     <Fact>
     Public Sub Kaydet_BuCalismadaOkunmayanAyarlarinVarsayilaniniKorur()
         Dim ayarlar = Sollavio.My.MySettings.Default
@@ -59,6 +54,11 @@ Public Class AyarlarYedeklemeTests
         Assert.Equal("https://example.com/", ayarlar.FirmaWeb)
     End Sub
 
+    ''' <summary>
+    ''' The local backup as Form1's timer takes it, then FormGeriYukleme lists it and restores it.
+    ''' Application.Restart cannot run inside the test runner's AppDomain (no entry assembly), so
+    ''' it throws there and the form's own Catch reports it; everything before it runs as written.
+    ''' </summary>
     <Fact>
     Public Sub YerelYedek_GeriYukleme_YedektenSonrakiVeriGider()
         Dim klasor = TestOrtami.YeniVeritabani()
