@@ -19,7 +19,7 @@ Public Class Sunucu
     Private ReadOnly _klasor As String
     Private ReadOnly _port As Integer
     Private ReadOnly _dinleyici As New HttpListener()
-    Private _is As Thread
+    Private _dinlemeIsParcacigi As Thread
     Private ReadOnly _oturumlar As New Dictionary(Of String, YuklemeOturumu)
     Private Shared ReadOnly _jsonAyarlari As New JsonSerializerSettings With {
         .DateParseHandling = DateParseHandling.None,
@@ -56,8 +56,8 @@ Public Class Sunucu
     Public Sub Baslat()
         Directory.CreateDirectory(_klasor)
         _dinleyici.Start()
-        _is = New Thread(AddressOf Dinle) With {.IsBackground = True}
-        _is.Start()
+        _dinlemeIsParcacigi = New Thread(AddressOf Dinle) With {.IsBackground = True}
+        _dinlemeIsParcacigi.Start()
     End Sub
 
     Public Sub Durdur()

@@ -241,7 +241,6 @@ Namespace Guna.UI2.WinForms
             Dim range = Math.Max(1, Maximum - Minimum)
             Dim w = CInt((Width - 1) * (MyBase.Value - Minimum) / range)
             If w > 0 Then
-                Dim r As New Rectangle(0, 0, w, Height)
                 g.SmoothingMode = SmoothingMode.AntiAlias
                 Using path = RoundedRect(New RectangleF(0, 0, w, Height - 1), BorderRadius, CustomizableEdges),
                       b As New LinearGradientBrush(New Rectangle(0, 0, Math.Max(1, w), Math.Max(1, Height)), ProgressColor, ProgressColor2, LinearGradientMode.Horizontal)

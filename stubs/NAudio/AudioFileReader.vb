@@ -33,8 +33,7 @@ Namespace NAudio.Wave
                 readerStream.Dispose()
                 Throw
             End Try
-            Dim source = readerStream.WaveFormat
-            sourceBytesPerFrame = source.BlockAlign
+            sourceBytesPerFrame = readerStream.WaveFormat.BlockAlign
             destBytesPerFrame = 4 * sampleChannel.WaveFormat.Channels
         End Sub
 
