@@ -81,12 +81,12 @@ Public Class BaslangicTests
     ''' </summary>
     Private Shared Sub OrnekGunuKur()
         Dim bugun = Date.Today
-        Rezervasyon(1, "Ali Giren", bugun, bugun.AddDays(2), 0, False)
-        Rezervasyon(2, "Ayşe Cikan", bugun.AddDays(-2), bugun, 4, True)
-        Rezervasyon(3, "Can Eski", bugun.AddDays(-2), bugun, 0, True)
-        Rezervasyon(3, "Deniz Yeni", bugun, bugun.AddDays(3), 0, False)
-        Rezervasyon(4, "Ece Kalan", bugun.AddDays(-1), bugun.AddDays(1), 0, True)
-        Rezervasyon(5, "Fatih Gec", bugun.AddDays(-3), bugun, 0, True)
+        Rezervasyon(1, "Ali Giren", bugun, bugun.AddDays(2), RezervasyonDurumu.Aktif, False)
+        Rezervasyon(2, "Ayşe Cikan", bugun.AddDays(-2), bugun, RezervasyonDurumu.TemizlikBekleniyor, True)
+        Rezervasyon(3, "Can Eski", bugun.AddDays(-2), bugun, RezervasyonDurumu.Aktif, True)
+        Rezervasyon(3, "Deniz Yeni", bugun, bugun.AddDays(3), RezervasyonDurumu.Aktif, False)
+        Rezervasyon(4, "Ece Kalan", bugun.AddDays(-1), bugun.AddDays(1), RezervasyonDurumu.Aktif, True)
+        Rezervasyon(5, "Fatih Gec", bugun.AddDays(-3), bugun, RezervasyonDurumu.Aktif, True)
     End Sub
 
     Private Shared Sub Rezervasyon(odaId As Integer, adSoyad As String, giris As Date, cikis As Date, durum As Integer, checkIn As Boolean)

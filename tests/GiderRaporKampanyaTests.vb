@@ -100,9 +100,9 @@ Public Class GiderRaporKampanyaTests
         Dim musteri = TestOrtami.Musteri("Ayşe Kaya", "555")
         Dim urun = TestOrtami.Urun("Su", 20)
         Dim masa = New RestoranYoneticisi().MasaEkle("M1")
-        Dim rez = TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 7), New Date(2025, 6, 10)), False, 0, 500D) ' first day: counted
-        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 18), New Date(2025, 6, 21)), False, 0, 900D)          ' after the range
-        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 12), New Date(2025, 6, 14)), False, 0, 0D)            ' nothing collected
+        Dim rez = TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 7), New Date(2025, 6, 10)), False, RezervasyonDurumu.Aktif, 500D) ' first day: counted
+        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 18), New Date(2025, 6, 21)), False, RezervasyonDurumu.Aktif, 900D)          ' after the range
+        TestOrtami.DurumAyarla(TestOrtami.Rezervasyon(odaId, musteri, New Date(2025, 6, 12), New Date(2025, 6, 14)), False, RezervasyonDurumu.Aktif, 0D)            ' nothing collected
         Dim satisSql = "INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, @p3, @p4)"
         TestOrtami.Calistir(satisSql, rez, musteri, urun, 3, New Date(2025, 6, 20, 18, 0, 0)) ' last day: counted
         TestOrtami.Calistir(satisSql, rez, musteri, urun, 5, New Date(2025, 6, 9, 23, 0, 0))  ' before the range

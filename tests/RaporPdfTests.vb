@@ -12,11 +12,11 @@ Public Class RaporPdfTests
         Dim deniz = OdaYoneticisi.InsertReturningId("101", "Deniz", 0, "1")
         Dim bahce = OdaYoneticisi.InsertReturningId("102", "Bahçe", 0, "1")
         Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk"), zeynep = TestOrtami.Musteri("Zeynep Kaya"), ali = TestOrtami.Musteri("Ali Çelik")
-        Rezervasyon(deniz, gun.AddDays(-1), gun.AddDays(2), True, 0, 0, ayse, mehmet)
-        Rezervasyon(bahce, gun, gun.AddDays(1), True, 0, 0, zeynep)
-        Rezervasyon(bahce, gun.AddDays(-2), gun.AddDays(3), False, 0, 0, ali) ' check-in yok
+        Rezervasyon(deniz, gun.AddDays(-1), gun.AddDays(2), True, RezervasyonDurumu.Aktif, 0, ayse, mehmet)
+        Rezervasyon(bahce, gun, gun.AddDays(1), True, RezervasyonDurumu.Aktif, 0, zeynep)
+        Rezervasyon(bahce, gun.AddDays(-2), gun.AddDays(3), False, RezervasyonDurumu.Aktif, 0, ali) ' check-in yok
         ' A stay stored with clock times counts by its days: arriving at 14:00 is on the list.
-        Rezervasyon(OdaYoneticisi.InsertReturningId("103", "Köşe", 0, "1"), gun.AddHours(14), gun.AddDays(1).AddHours(12), True, 0, 0, TestOrtami.Musteri("Can Demir"))
+        Rezervasyon(OdaYoneticisi.InsertReturningId("103", "Köşe", 0, "1"), gun.AddHours(14), gun.AddDays(1).AddHours(12), True, RezervasyonDurumu.Aktif, 0, TestOrtami.Musteri("Can Demir"))
 
         Dim sonuc = New RezervasyonRaporuOlusturucu().GunlukKonaklamaRaporuOlustur_Hafiza(gun)
         Assert.True(sonuc.Success, sonuc.Message)
@@ -40,7 +40,7 @@ Public Class RaporPdfTests
         Dim deniz = OdaYoneticisi.InsertReturningId("101", "Deniz", 0, "1")
         Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk")
         ' 3 nights x 750,00 + 2 x 35,00 coffee = 2320,00, checked in.
-        Dim rezId = Rezervasyon(deniz, New Date(2026, 3, 9), New Date(2026, 3, 12), True, 0, 0, ayse, mehmet)
+        Dim rezId = Rezervasyon(deniz, New Date(2026, 3, 9), New Date(2026, 3, 12), True, RezervasyonDurumu.Aktif, 0, ayse, mehmet)
         Dim urun = TestOrtami.Urun("Türk Kahvesi", 35.0)
         TestOrtami.Calistir("INSERT INTO Satislar (RezId, MusteriId, UrunId, Adet, SatisTarihi) VALUES (@p0, @p1, @p2, 2, @p3)", rezId, ayse, urun, New Date(2026, 3, 10, 9, 30, 0))
         Dim olusturucu As New RezervasyonRaporuOlusturucu()
@@ -84,8 +84,8 @@ Public Class RaporPdfTests
             If ilkOda = 0 Then ilkOda = oda
         Next
         Dim ayBasi As New Date(Date.Today.Year, Date.Today.Month, 1)
-        Rezervasyon(1, ayBasi.AddDays(2), ayBasi.AddDays(5), True, 0, 0, TestOrtami.Musteri("Ayşe Yılmaz"))
-        Rezervasyon(ilkOda, ayBasi.AddDays(3), ayBasi.AddDays(4), False, 0, 0, TestOrtami.Musteri("Zeynep Kaya"))
+        Rezervasyon(1, ayBasi.AddDays(2), ayBasi.AddDays(5), True, RezervasyonDurumu.Aktif, 0, TestOrtami.Musteri("Ayşe Yılmaz"))
+        Rezervasyon(ilkOda, ayBasi.AddDays(3), ayBasi.AddDays(4), False, RezervasyonDurumu.Aktif, 0, TestOrtami.Musteri("Zeynep Kaya"))
 
         Dim metinler As List(Of String)
         Using yanitlayici As New MesajYanitlayici(), frm As New FormPrintableCalendar()
@@ -116,12 +116,12 @@ Public Class RaporPdfTests
         Dim ayse = TestOrtami.Musteri("Ayşe Yılmaz"), mehmet = TestOrtami.Musteri("Mehmet Öztürk"), zeynep = TestOrtami.Musteri("Zeynep Kaya")
         Dim ali = TestOrtami.Musteri("Ali Çelik"), can = TestOrtami.Musteri("Can Demir")
         Dim baslangic As New Date(2026, 3, 10), bitis As New Date(2026, 3, 15)
-        Rezervasyon(deniz, New Date(2026, 3, 8), New Date(2026, 3, 11), True, 0, 0, ayse, mehmet) ' içeri taşan
-        Rezervasyon(bahce, New Date(2026, 3, 12), New Date(2026, 3, 14), True, 0, 0, zeynep)
-        Rezervasyon(deniz, New Date(2026, 3, 15), New Date(2026, 3, 17), False, 0, 0, can) ' son gün giriş
-        Rezervasyon(bahce, New Date(2026, 3, 1), New Date(2026, 3, 5), True, 0, 0, ayse) ' önce
-        Rezervasyon(deniz, New Date(2026, 3, 20), New Date(2026, 3, 22), False, 0, 0, ali) ' sonra
-        Rezervasyon(bahce, New Date(2026, 3, 10), New Date(2026, 3, 12), False, 2, 0, ali) ' iptal
+        Rezervasyon(deniz, New Date(2026, 3, 8), New Date(2026, 3, 11), True, RezervasyonDurumu.Aktif, 0, ayse, mehmet) ' içeri taşan
+        Rezervasyon(bahce, New Date(2026, 3, 12), New Date(2026, 3, 14), True, RezervasyonDurumu.Aktif, 0, zeynep)
+        Rezervasyon(deniz, New Date(2026, 3, 15), New Date(2026, 3, 17), False, RezervasyonDurumu.Aktif, 0, can) ' son gün giriş
+        Rezervasyon(bahce, New Date(2026, 3, 1), New Date(2026, 3, 5), True, RezervasyonDurumu.Aktif, 0, ayse) ' önce
+        Rezervasyon(deniz, New Date(2026, 3, 20), New Date(2026, 3, 22), False, RezervasyonDurumu.Aktif, 0, ali) ' sonra
+        Rezervasyon(bahce, New Date(2026, 3, 10), New Date(2026, 3, 12), False, RezervasyonDurumu.IptalEdildi, 0, ali)
 
         ' As FormJandarmaRaporu: every guest, then one guest (whose reservation brings the roommate).
         Dim dt = MusteriYoneticisi.GetirJandarmaListesi(baslangic, bitis)
