@@ -68,7 +68,7 @@ Public Class MusicDeck
             ' samples before volume is applied, so the spectrum does not change with volume.
             aggregator = New SampleAggregator(audioFile, 2048)
             aggregator.PerformFFT = True
-            AddHandler aggregator.FftCalculated, New EventHandler(Of FftEventArgs)(AddressOf waveIn_FftCalculated)
+            AddHandler aggregator.FftCalculated, New EventHandler(Of FftEventArgs)(AddressOf aggregator_FftCalculated)
 
             volumeProvider = New VolumeSampleProvider(aggregator)
             volumeProvider.Volume = 1.0F
@@ -110,7 +110,7 @@ Public Class MusicDeck
         End If
 
         If aggregator IsNot Nothing Then
-            RemoveHandler aggregator.FftCalculated, AddressOf waveIn_FftCalculated
+            RemoveHandler aggregator.FftCalculated, AddressOf aggregator_FftCalculated
             aggregator = Nothing
         End If
 
@@ -130,7 +130,7 @@ Public Class MusicDeck
         RaiseEvent PlaybackStopped(Me, e)
     End Sub
 
-    Private Sub waveIn_FftCalculated(sender As Object, e As FftEventArgs)
+    Private Sub aggregator_FftCalculated(sender As Object, e As FftEventArgs)
         RaiseEvent FftCalculated(Me, e)
     End Sub
 #End Region

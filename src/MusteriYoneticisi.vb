@@ -573,8 +573,8 @@ Public Class MusteriYoneticisi
                     End Using
 
                     ' 2. Kişiyi ana müşteri yap ve AileID'sini temizle.
-                    Dim musteriySql As String = "UPDATE Musteriler SET IsAnaMusteri = 1, AileID = NULL WHERE MusteriId = @uyeId"
-                    Using komut2 As New SQLiteCommand(musteriySql, baglanti, transaction)
+                    Dim musteriSql As String = "UPDATE Musteriler SET IsAnaMusteri = 1, AileID = NULL WHERE MusteriId = @uyeId"
+                    Using komut2 As New SQLiteCommand(musteriSql, baglanti, transaction)
                         komut2.Parameters.AddWithValue("@uyeId", uyeId)
                         komut2.ExecuteNonQuery()
                     End Using

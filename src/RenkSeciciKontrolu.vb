@@ -314,33 +314,33 @@ Public Class RenkSeciciKontrolu
             ' The colour is always built from the number boxes, so the mirror step above has to
             ' run first. For example, moving trackR to 200 sets numR to 200, and only then does
             ' the new colour carry R=200.
-            Dim yeniOlusanLocaRenk As Color = Color.FromArgb(Convert.ToInt32(numA.Value), Convert.ToInt32(numR.Value), Convert.ToInt32(numG.Value), Convert.ToInt32(numB.Value))
-            pnlYeniRenk.BackColor = yeniOlusanLocaRenk
-            txtHexCode.Text = String.Format("#{0:X2}{1:X2}{2:X2}{3:X2}", yeniOlusanLocaRenk.A, yeniOlusanLocaRenk.R, yeniOlusanLocaRenk.G, yeniOlusanLocaRenk.B)
+            Dim yeniRenk As Color = Color.FromArgb(Convert.ToInt32(numA.Value), Convert.ToInt32(numR.Value), Convert.ToInt32(numG.Value), Convert.ToInt32(numB.Value))
+            pnlYeniRenk.BackColor = yeniRenk
+            txtHexCode.Text = String.Format("#{0:X2}{1:X2}{2:X2}{3:X2}", yeniRenk.A, yeniRenk.R, yeniRenk.G, yeniRenk.B)
 
             ' Writes the field rather than the property. The setter would call UpdateUIFromColor,
             ' which returns at once here because _isUpdating is True.
-            Me._selectedColor = yeniOlusanLocaRenk
+            Me._selectedColor = yeniRenk
             ' These keys must match the Tag strings set in MevcutRenkleriYukleVeYedekle. With any
             ' other key only the preview panel and hex text change, but the hub event is still
             ' raised.
             Select Case Me._aktifRenkAnahtari
-                Case "HaftaIci" : _takvimForm._colWeekdayBack = yeniOlusanLocaRenk
-                Case "HaftaSonu" : _takvimForm._colWeekendBack = yeniOlusanLocaRenk
-                Case "Giris" : _takvimForm._colGiris = yeniOlusanLocaRenk
-                Case "Konaklama" : _takvimForm._colKonaklama = yeniOlusanLocaRenk
-                Case "Devir" : _takvimForm._colDevir = yeniOlusanLocaRenk
-                Case "Cikis" : _takvimForm._colCikisTri = yeniOlusanLocaRenk
-                Case "Beklemede" : _takvimForm._colBeklemede = yeniOlusanLocaRenk
-                Case "Temizlik" : _takvimForm._colTemizlikBekleniyor = yeniOlusanLocaRenk
-                Case "GecmisKonaklama" : _takvimForm._colGecmisKonaklama = yeniOlusanLocaRenk
-                Case "UstBaslikArkaPlan" : _takvimForm._headerBackColor = yeniOlusanLocaRenk
-                Case "SolBaslikArkaPlan" : _takvimForm._leftHeaderBackColor = yeniOlusanLocaRenk
-                Case "BugunVurgu" : _takvimForm._accentToday = yeniOlusanLocaRenk
-                Case "UstBaslikGunYazisi" : _takvimForm._headerDayForeColor = yeniOlusanLocaRenk
-                Case "UstBaslikTarihYazisi" : _takvimForm._headerDateForeColor = yeniOlusanLocaRenk
-                Case "SolBaslikOdaYazisi" : _takvimForm._odaAdiForeColor = yeniOlusanLocaRenk
-                Case "SatirVurgu" : _takvimForm._colSatirVurgu = yeniOlusanLocaRenk
+                Case "HaftaIci" : _takvimForm._colWeekdayBack = yeniRenk
+                Case "HaftaSonu" : _takvimForm._colWeekendBack = yeniRenk
+                Case "Giris" : _takvimForm._colGiris = yeniRenk
+                Case "Konaklama" : _takvimForm._colKonaklama = yeniRenk
+                Case "Devir" : _takvimForm._colDevir = yeniRenk
+                Case "Cikis" : _takvimForm._colCikisTri = yeniRenk
+                Case "Beklemede" : _takvimForm._colBeklemede = yeniRenk
+                Case "Temizlik" : _takvimForm._colTemizlikBekleniyor = yeniRenk
+                Case "GecmisKonaklama" : _takvimForm._colGecmisKonaklama = yeniRenk
+                Case "UstBaslikArkaPlan" : _takvimForm._headerBackColor = yeniRenk
+                Case "SolBaslikArkaPlan" : _takvimForm._leftHeaderBackColor = yeniRenk
+                Case "BugunVurgu" : _takvimForm._accentToday = yeniRenk
+                Case "UstBaslikGunYazisi" : _takvimForm._headerDayForeColor = yeniRenk
+                Case "UstBaslikTarihYazisi" : _takvimForm._headerDateForeColor = yeniRenk
+                Case "SolBaslikOdaYazisi" : _takvimForm._odaAdiForeColor = yeniRenk
+                Case "SatirVurgu" : _takvimForm._colSatirVurgu = yeniRenk
             End Select
 
             MainEventHub.Instance.OnTakvimRenkleriAnlikDegisti()
@@ -466,8 +466,8 @@ Public Class RenkSeciciKontrolu
     End Sub
 
     Private Sub TemelRenkPaletiniOlustur()
-        Dim platteRenkListesi As New List(Of Color)
-        platteRenkListesi.AddRange(
+        Dim temelRenkListesi As New List(Of Color)
+        temelRenkListesi.AddRange(
         {Color.FromArgb(255, 128, 128), Color.FromArgb(255, 255, 128), Color.FromArgb(128, 255, 128),
         Color.FromArgb(0, 255, 128), Color.FromArgb(128, 255, 255), Color.FromArgb(0, 128, 255),
         Color.FromArgb(255, 128, 192), Color.FromArgb(255, 128, 255), Color.FromArgb(255, 0, 0),
@@ -490,7 +490,7 @@ Public Class RenkSeciciKontrolu
         Try
             ' The swatch list is rebuilt each time, so repeated calls do not pile up panels.
             flpTemelRenkler.Controls.Clear()
-            For Each colorItem As Color In platteRenkListesi
+            For Each colorItem As Color In temelRenkListesi
                 Dim pnl As New Panel()
                 ' FromArgb with three arguments gives alpha 255, so every basic swatch is opaque.
                 pnl.BackColor = colorItem

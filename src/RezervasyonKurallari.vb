@@ -24,11 +24,11 @@ Public Module RezervasyonKurallari
         End If
 
         Dim rezDurumu As Integer = bilgiTuple.Item4
-        Dim cicoYapildi As Boolean = bilgiTuple.Item3
+        Dim checkInYapildi As Boolean = bilgiTuple.Item3
 
         ' This runs before the status check, so a guest in the room always gets this message
         ' whatever the status.
-        If cicoYapildi Then
+        If checkInYapildi Then
             hataMesaji = "Misafir odada konaklarken bu işlem yapılamaz."
             Return False
         End If
@@ -51,10 +51,10 @@ Public Module RezervasyonKurallari
             Return False
         End If
 
-        Dim odaDurumu As Integer = bilgiTuple.Item4
+        Dim rezDurumu As Integer = bilgiTuple.Item4
 
         ' Only TemizlikBekleniyor allows cleaning; every other status is refused.
-        If odaDurumu = RezervasyonDurumu.TemizlikBekleniyor Then
+        If rezDurumu = RezervasyonDurumu.TemizlikBekleniyor Then
             hataMesaji = ""
             Return True
         Else
@@ -73,10 +73,10 @@ Public Module RezervasyonKurallari
         End If
 
         Dim girisTarihi As Date = bilgiTuple.Item5
-        Dim cicoYapildi As Boolean = bilgiTuple.Item3
-        Dim odaDurumu As Integer = bilgiTuple.Item4
+        Dim checkInYapildi As Boolean = bilgiTuple.Item3
+        Dim rezDurumu As Integer = bilgiTuple.Item4
 
-        If cicoYapildi Then
+        If checkInYapildi Then
             hataMesaji = "Bu rezervasyon için zaten check-in yapılmış."
             Return False
         End If
@@ -88,7 +88,7 @@ Public Module RezervasyonKurallari
             Return False
         End If
 
-        If odaDurumu <> RezervasyonDurumu.Aktif Then
+        If rezDurumu <> RezervasyonDurumu.Aktif Then
             hataMesaji = "Sadece aktif durumdaki rezervasyonlar için check-in yapılabilir."
             Return False
         End If

@@ -128,10 +128,10 @@ Public Class RezervasyonYoneticisi
                     Using reader = cmd.ExecuteReader()
                         If reader.Read() Then
                             Dim odaId As Integer = Convert.ToInt32(reader("OdaId"))
-                            Dim chk As Boolean = Convert.ToBoolean(reader("CheckInYapildi"))
+                            Dim checkInYapildi As Boolean = Convert.ToBoolean(reader("CheckInYapildi"))
                             Dim durum As Integer = Convert.ToInt32(reader("Durum"))
                             Dim girisTarihi As Date = CType(reader("GirisTarihi"), Date)
-                            Return (True, odaId, chk, durum, girisTarihi)
+                            Return (True, odaId, checkInYapildi, durum, girisTarihi)
                         End If
                     End Using
                 End Using
@@ -463,12 +463,12 @@ Public Class RezervasyonYoneticisi
         ' No Try here; database errors reach the caller.
         Using con = VeriTabani.BaglantiAc()
             ' Adım 1: Rezervasyonun mevcut check-in durumunu öğren.
-            Dim isChcekedIn = False
+            Dim checkInYapildi = False
             Using cmdGetStatus = New SQLiteCommand("SELECT CheckInYapildi FROM Rezervasyonlar WHERE RezId = @rezId", con)
                 cmdGetStatus.Parameters.AddWithValue("@rezId", rezId)
                 Dim result = cmdGetStatus.ExecuteScalar()
                 If result IsNot Nothing AndAlso Not IsDBNull(result) Then
-                    isChcekedIn = Convert.ToBoolean(result)
+                    checkInYapildi = Convert.ToBoolean(result)
                 End If
             End Using
 
@@ -476,7 +476,7 @@ Public Class RezervasyonYoneticisi
             Dim updateSql = New Text.StringBuilder("UPDATE Rezervasyonlar SET OdaId = @odaId, GirisTarihi = @giris, CikisTarihi = @cikis")
 
             ' Gelecek tarihli ve check-in'i olan bir rezervasyon taşınıyorsa, check-in'i iptal et.
-            If isChcekedIn AndAlso yeniGirisTarihi.Date > DateTime.Today Then
+            If checkInYapildi AndAlso yeniGirisTarihi.Date > DateTime.Today Then
                 updateSql.Append(", CheckInYapildi = 0")
             End If
 

@@ -4,9 +4,9 @@ Public Module UIYardimcisi
 
     ' --- FİNANSAL ÖZET GÜNCELLEME ---
     Public Sub GuncelleFinansEtiketleri(rezId As Integer, lblOda As Label, lblKapora As Label, lblSatis As Label, lblGenel As Label)
-        Dim rezYon As New RaporlamaYoneticisi() ' Raporlama yöneticisini kullanarak detayları çekiyoruz
+        Dim raporlamaYoneticisi As New RaporlamaYoneticisi() ' Raporlama yöneticisini kullanarak detayları çekiyoruz
 
-        Dim veri As RezervasyonBilgisi = rezYon.GetirRezervasyonDetaylari(rezId)
+        Dim veri As RezervasyonBilgisi = raporlamaYoneticisi.GetirRezervasyonDetaylari(rezId)
 
         ' An unknown rezId clears the text of all four labels but leaves their fonts and colours
         ' unchanged.
