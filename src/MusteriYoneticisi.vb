@@ -1,6 +1,6 @@
 Imports System.Data.SQLite
 Imports System.Text
-Imports System.Text.RegularExpressions ' Regex için eklendi
+Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' Shared data-access helpers for customers, families and kinship links. Each call opens and closes
@@ -13,7 +13,7 @@ Public Class MusteriYoneticisi
     ''' </summary>
     Public Shared Function MusteriAra(aramaMetni As String, telefonMetni As String, tcKimlikMetni As String, sadeceAnaMusteriler As Boolean) As DataTable
         Dim sonuclar As New DataTable()
-        ' Türkçe karakterler için düzeltilmiş SQL sorgusu - doğru parantez kullanımı
+        ' Türkçe karakterler için büyük harfe çeviren SQL ifadesi
         Dim turkishUpperReplace As String = "UPPER(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE({0}.AdSoyad, 'ç', 'Ç'), 'ö', 'Ö'), 'ş', 'Ş'), 'ü', 'Ü'), 'ğ', 'Ğ'), 'i', 'İ'), 'ı', 'I'))"
 
         ' Temel sorgu
@@ -29,7 +29,7 @@ Public Class MusteriYoneticisi
         End If
 
         If Not String.IsNullOrEmpty(telefonMetni) Then
-            ' Düzeltilmiş telefon aratması - parantez karakterlerini doğru kullanıyoruz
+            ' Telefon araması: maske karakterleri temizlenir
             filtreler.Add("REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(M.Telefon, '(', ''), ')', ''), ' ', ''), '-', ''), '+', ''), '.', '') LIKE @telefonMetni")
             aileFiltreleri.Add("REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(T.Telefon, '(', ''), ')', ''), ' ', ''), '-', ''), '+', ''), '.', '') LIKE @telefonMetni")
         End If
@@ -117,12 +117,12 @@ Public Class MusteriYoneticisi
     ''' </summary>
     Public Shared Function GetirJandarmaListesi(baslangic As Date, bitis As Date, Optional musteriIdFiltresi As Integer = -1) As DataTable
         Dim dt As New DataTable()
-        ' KİMLİK BİLGİLERİNİ ÇEKEN YENİ SORGU
+        ' KİMLİK BİLGİLERİNİ ÇEKEN SORGU
         Dim sql As String = "SELECT " &
                         "   M.AdSoyad, " &
-                        "   M.TcKimlik, " & ' YENİ: Alan eklendi
-                        "   M.PasaportNo, " & ' YENİ: Alan eklendi
-                        "   M.DogumTarihi, " & ' YENİ: Alan eklendi
+                        "   M.TcKimlik, " &
+                        "   M.PasaportNo, " &
+                        "   M.DogumTarihi, " &
                         "   M.Telefon, " &
                         "   R.GirisTarihi, " &
                         "   R.CikisTarihi, " &
@@ -210,7 +210,7 @@ Public Class MusteriYoneticisi
         End Try
     End Function
 
-    ' 2. GÜNCELLENEN GENEL TELEFON KONTROL METODU:
+    ' 2. GENEL TELEFON KONTROL METODU:
     Public Shared Function TelefonVarMi(telefon As String, Optional haricId As Integer = -1) As Boolean
         Return DegerMevcutMu("Telefon", telefon, haricId)
     End Function
@@ -226,7 +226,7 @@ Public Class MusteriYoneticisi
     ''' </summary>
     Public Shared Function YeniAnaMusteriOlustur(adSoyad As String, telefon As String, tcKimlik As String, pasaportNo As String, email As String, dogumTarihi As Object, cinsiyet As String) As (Basarili As Boolean, SonucID As Integer, Mesaj As String)
 
-        ' YENİ MÜŞTERİ BENZERSİZLİK KONTROLÜ (Telefon da eklendi)
+        ' YENİ MÜŞTERİ BENZERSİZLİK KONTROLÜ
         Try
             ' Maskeyi kaldırıyoruz
             Dim temizTelefon As String = Regex.Replace(telefon, "[^0-9]", "")
@@ -380,7 +380,7 @@ Public Class MusteriYoneticisi
     ''' </summary>
     Public Shared Function Guncelle(musteriId As Integer, adSoyad As String, telefon As String, tcKimlik As String, pasaportNo As String, email As String, dogumTarihi As Object, cinsiyet As String) As (Basarili As Boolean, Mesaj As String)
 
-        ' GÜNCELLEME BENZERSİZLİK KONTROLÜ (Telefon da eklendi ve maske kaldırıldı)
+        ' GÜNCELLEME BENZERSİZLİK KONTROLÜ (telefon maskesiz karşılaştırılır)
         Try
             Dim temizTelefon As String = Regex.Replace(telefon, "[^0-9]", "")
             Dim sonuc As (Basarili As Boolean, Mesaj As String) = MusteriYoneticisi.MusteriBenzersizMi(tcKimlik.Trim(), pasaportNo.Trim(), email.Trim(), temizTelefon, musteriId)

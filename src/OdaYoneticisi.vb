@@ -16,8 +16,8 @@ Public Class OdaYoneticisi
         Public Property OdaId As Integer
         Public Property OdaNumarasi As String
         Public Property OdaAdi As String
-        Public Property TipId As Integer  ' Yeni alan
-        Public Property TipAdi As String  ' Yeni alan
+        Public Property TipId As Integer
+        Public Property TipAdi As String
         Public Property Kat As String ' Kat bilgisi
     End Class
     ''' <summary>

@@ -399,7 +399,7 @@ Public Class RenkSeciciKontrolu
         numR.Value = tiklananRenk.R
         numG.Value = tiklananRenk.G
         numB.Value = tiklananRenk.B
-        ' Tek ve doğru yol: Her şeyi değer değişim olayına bırak.
+        ' Her şeyi değer değişim olayına bırak.
         Me.RGBA_Control_ValueChanged(numR, EventArgs.Empty)
     End Sub
 

@@ -399,7 +399,7 @@ Public Class RestoranYoneticisi
                         komutAdisyon.Parameters.AddWithValue("@KapanisTarihi", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"))
                         ' The discount given at payment is taken off, so the stored total is what was charged.
                         komutAdisyon.Parameters.AddWithValue("@ToplamTutar", toplamTutar - indirim)
-                        ' Parametreye artık sadece özet metin değeri veriliyor.
+                        ' Parametreye sadece özet metin değeri veriliyor.
                         komutAdisyon.Parameters.AddWithValue("@OdemeYontemi", odemeYontemiOzeti)
                         komutAdisyon.Parameters.AddWithValue("@AdisyonID", adisyonId)
                         komutAdisyon.ExecuteNonQuery()
@@ -470,7 +470,7 @@ Public Class RestoranYoneticisi
                         komutKapatBagliReza.Dispose()
                     End If
 
-                    ' ÖNEMLİ DEĞİŞİKLİK: Tüm bağlı masaların durumunu 0 (Boş) yap ve BagliAnaMasaID'yi NULL'la
+                    ' Tüm bağlı masaların durumunu 0 (Boş) yap ve BagliAnaMasaID'yi NULL'la
                     Dim sqlBagliMasaSifirla As String = "UPDATE Masalar SET Durum = @Durum, BagliAnaMasaID = NULL WHERE BagliAnaMasaID = @AnaMasaID;"
                     ' This also clears BagliAnaMasaID, so the tables returned below are no longer
                     ' grouped once the commit succeeds.
@@ -678,7 +678,7 @@ Public Class RestoranYoneticisi
                         komutAdisyon.ExecuteNonQuery()
                     End Using
 
-                    ' 4. YENİ MANTIK: Ana masaya bağlı OLAN TÜM rezervasyonları tamamla.
+                    ' 4. Ana masaya bağlı OLAN TÜM rezervasyonları tamamla.
                     ' Bu rezervasyonun başka masalara bağlı olduğu bilgisine gerek yoktur.
                     Dim sqlDiğerRezervasyonlariKapat As String =
                     "UPDATE MasaRezervasyonlari SET Durum = 'TAMAMLANDI' " &
@@ -743,7 +743,7 @@ Public Class RestoranYoneticisi
                         komutKapatBagliReza.Dispose()
                     End If
 
-                    ' ÖNEMLİ DEĞİŞİKLİK: Tüm bağlı masaların durumunu 0 (Boş) yap ve BagliAnaMasaID'yi NULL'la
+                    ' Tüm bağlı masaların durumunu 0 (Boş) yap ve BagliAnaMasaID'yi NULL'la
                     Dim sqlBagliMasaSifirla As String = "UPDATE Masalar SET Durum = @Durum, BagliAnaMasaID = NULL WHERE BagliAnaMasaID = @AnaMasaID;"
                     ' Linked tables end with Durum 0 and no link, even if one of them had a
                     ' reservation that was not completed above.
@@ -930,7 +930,7 @@ Public Class RestoranYoneticisi
                         komutMasa.ExecuteNonQuery()
                     End Using
 
-                    ' ---- 3. YENİ EKLENEN ADIM: İLGİLİ REZERVASYONU TAMAMLA ----
+                    ' ---- 3. ADIM: İLGİLİ REZERVASYONU TAMAMLA ----
                     ' Eğer bu masanın aktif bir rezervasyonu varsa, onu "TAMAMLANDI" olarak işaretle.
                     ' Bu koşul, sadece bitiş zamanı henüz geçmemiş rezervasyonlar için geçerlidir.
                     Dim sqlRezervasyon As String = "UPDATE MasaRezervasyonlari SET Durum = 'TAMAMLANDI' WHERE MasaId = @MasaId AND Durum = 'AKTIF' AND datetime('now', 'localtime') < Bitis;"
@@ -1435,7 +1435,7 @@ Public Class RestoranYoneticisi
         Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
             Using transaction As SQLiteTransaction = baglanti.BeginTransaction()
                 Try
-                    ' 1. ADIM: Rezervasyon kaydını yeni Durum sütunuyla oluştur.
+                    ' 1. ADIM: Rezervasyon kaydını Durum sütunuyla oluştur.
                     ' Yeni bir rezervasyon oluştururken durum varsayılan olarak 'AKTIF' olacaktır.
                     Dim sqlRezerve As String = "INSERT INTO MasaRezervasyonlari (MasaId, AdSoyad, Telefon, Baslangic, Bitis, KisiSayisi, [Not], Durum) VALUES (@MasaId, @AdSoyad, @Telefon, @Baslangic, @Bitis, @KisiSayisi, @Not, 'AKTIF');"
                     Using komutRezerve As New SQLiteCommand(sqlRezerve, baglanti, transaction)
@@ -1518,7 +1518,7 @@ Public Class RestoranYoneticisi
         Dim dt As New DataTable()
         Try
             Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
-                ' Sorgu artık saat ve tarihi de içeren tam bir DateTime nesnesini kullanıyor.
+                ' Sorgu saat ve tarihi de içeren tam bir DateTime nesnesini kullanıyor.
                 Dim sql As String = "SELECT * FROM MasaRezervasyonlari WHERE MasaId = @MasaId AND Durum = 'AKTIF' AND @ReferansZaman BETWEEN Baslangic AND Bitis;"
                 ' BETWEEN includes both ends, and the values are compared as text. Example: a
                 ' reservation from 19:00 to 21:00 matches reference times from 19:00:00 through
@@ -1649,7 +1649,6 @@ Public Class RestoranYoneticisi
         Dim urunTablosu As New DataTable()
         Try
             Using baglanti As SQLiteConnection = VeriTabani.BaglantiAc()
-                ' Sorgudan U.KategoriId ve R.Resim alanları çıkarıldı.
                 Dim sql As String = "SELECT UrunId, UrunAdi, BirimFiyat FROM Urunler ORDER BY UrunAdi;"
                 Using komut As New SQLiteCommand(sql, baglanti)
                     Using adapter As New SQLiteDataAdapter(komut)

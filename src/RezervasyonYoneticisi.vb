@@ -54,7 +54,7 @@ Public Class RezervasyonYoneticisi
                 ' Counts only arrivals strictly after today, so today's arrivals are left out.
                 Const sql As String = "SELECT COUNT(*) FROM Rezervasyonlar WHERE date(GirisTarihi) > date('now', 'localtime') AND Durum = @aktifDurum"
                 Using cmd As New SQLiteCommand(sql, con)
-                    ' BAKIM MODU KARARI UYARINCA SADECE `0` (Aktif) durumu sayılıyor.
+                    ' SADECE `0` (Aktif) durumu sayılıyor.
                     cmd.Parameters.AddWithValue("@aktifDurum", CInt(Sollavio.RezervasyonDurumu.Aktif))
                     Dim result = cmd.ExecuteScalar()
                     If result IsNot Nothing AndAlso Not IsDBNull(result) Then
@@ -77,9 +77,7 @@ Public Class RezervasyonYoneticisi
         Dim dt As New DataTable()
         Try
             Using con = VeriTabani.BaglantiAc()
-                ' 1. Tüm tablo ve sütun adları veritabanı şemasıyla eşleştirildi.
-                ' 2. "KisiSayisi" için hesaplama ve takma ad (alias) eklendi.
-                ' 3. Tarih karşılaştırması daha güvenilir "date()" fonksiyonu ile yapıldı.
+                ' Tarih karşılaştırması "date()" fonksiyonu ile yapılır.
                 Const sql As String = "
                 SELECT 
                     O.OdaNumarasi AS 'Oda',
@@ -440,7 +438,7 @@ Public Class RezervasyonYoneticisi
                 cmd.Parameters.AddWithValue("@rezId", haricTutulanRezId)
                 cmd.Parameters.AddWithValue("@giris", giris)
                 cmd.Parameters.AddWithValue("@cikis", cikis)
-                ' BAKIM MODU KARARI UYARINCA SADECE `0` (Aktif) durumu kontrol ediliyor.
+                ' SADECE `0` (Aktif) durumu kontrol ediliyor.
                 cmd.Parameters.AddWithValue("@aktifDurum", CInt(RezervasyonDurumu.Aktif))
 
                 Return Convert.ToInt32(cmd.ExecuteScalar()) > 0

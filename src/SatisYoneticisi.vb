@@ -94,7 +94,6 @@ Public Class SatisYoneticisi
                 End Using
             End Using
         Catch ex As Exception
-            ' HATA YÖNETİMİ: LogYoneticisi ve MesajModulu kullanıldı.
             LogYoneticisi.HataKaydet(ex, $"SatisYoneticisi.GetirSatislarDataTable (RezID: {rezId})")
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Satış listesi getirilirken bir veritabanı hatası oluştu: " & ex.Message)
         End Try

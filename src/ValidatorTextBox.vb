@@ -79,8 +79,7 @@ Public Class ValidatorTextBox
         Return True
     End Function
 
-    ' 4. GÜÇLENDİRİLMİŞ TOPLU DOĞRULAMA (Yeni ve Tek Metot)
-    ' Sınıf yönteminizdeki gibi Tuple yapısı kullanıyoruz.
+    ' 4. TOPLU DOĞRULAMA
     Public Shared Function TopluDogrula(ByVal ParamArray dogrulamalar() _
         As (kontrol As Control, hata As String, SayisalKontrol As Boolean)) As Boolean
 

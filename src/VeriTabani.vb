@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 Imports System.IO
 
 Public Module VeriTabani
-    ' Artık tam yol ile erişilen dosya adı
+    ' Veritabanı dosyasının tam yolu
     Public ReadOnly Property VeritabaniYolu As String
         Get
             ' Every read of the path also creates the folder under the user's AppData if missing,
