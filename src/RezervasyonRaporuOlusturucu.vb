@@ -585,11 +585,10 @@ Public Class RezervasyonRaporuOlusturucu
         Dim odaTablosu As New PdfPTable(2) With {.WidthPercentage = 100}
         odaTablosu.SetWidths({85.0F, 15.0F})
         odaTablosu.AddCell(New PdfPCell(New Phrase("Açıklama", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .Padding = 5})
-        ' Alignment 2 is Element.ALIGN_RIGHT.
-        odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2, .Padding = 5})
+        odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_RIGHT, .Padding = 5})
         Dim gecelikAciklama As String = $"Konaklama Süresi: {data.KonaklamaSuresi} Gece x {data.GecelikOdaFiyati:C2}"
         odaTablosu.AddCell(New PdfPCell(New Phrase(gecelikAciklama, fontTabloIcerik)) With {.Padding = 5})
-        odaTablosu.AddCell(New PdfPCell(New Phrase(data.ToplamOdaUcreti.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = 2, .Padding = 5})
+        odaTablosu.AddCell(New PdfPCell(New Phrase(data.ToplamOdaUcreti.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = Element.ALIGN_RIGHT, .Padding = 5})
         document.Add(odaTablosu)
         If data.DetayliSatislar.Any() Then
             document.Add(New Paragraph("Ekstra Harcamalar", fontBaslik2) With {.SpacingBefore = 15, .SpacingAfter = 10})
@@ -598,9 +597,8 @@ Public Class RezervasyonRaporuOlusturucu
         End If
         Dim toplamTablosu As New PdfPTable(2) With {.WidthPercentage = 100}
         toplamTablosu.SetWidths({85.0F, 15.0F})
-        ' Border 1 is Rectangle.TOP, so only a line above the total row is drawn.
-        toplamTablosu.AddCell(New PdfPCell(New Phrase("GENEL TOPLAM:", fontToplam)) With {.Border = 1, .HorizontalAlignment = 2, .PaddingTop = 10})
-        toplamTablosu.AddCell(New PdfPCell(New Phrase(data.GenelToplam.ToString("C2"), fontToplam)) With {.Border = 1, .HorizontalAlignment = 2, .PaddingTop = 10})
+        toplamTablosu.AddCell(New PdfPCell(New Phrase("GENEL TOPLAM:", fontToplam)) With {.Border = iTextSharp.text.Rectangle.TOP_BORDER, .HorizontalAlignment = Element.ALIGN_RIGHT, .PaddingTop = 10})
+        toplamTablosu.AddCell(New PdfPCell(New Phrase(data.GenelToplam.ToString("C2"), fontToplam)) With {.Border = iTextSharp.text.Rectangle.TOP_BORDER, .HorizontalAlignment = Element.ALIGN_RIGHT, .PaddingTop = 10})
         document.Add(toplamTablosu)
     End Sub
 
@@ -967,10 +965,10 @@ Public Class RezervasyonRaporuOlusturucu
             Dim odaTablosu As New PdfPTable(2) With {.WidthPercentage = 100}
             odaTablosu.SetWidths({85.0F, 15.0F})
             odaTablosu.AddCell(New PdfPCell(New Phrase("Açıklama", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .Padding = 5})
-            odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2, .Padding = 5})
+            odaTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_RIGHT, .Padding = 5})
             Dim gecelikAciklama As String = $"Konaklama Süresi: {data.KonaklamaSuresi} Gece x {data.GecelikOdaFiyati:C2}"
             odaTablosu.AddCell(New PdfPCell(New Phrase(gecelikAciklama, fontTabloIcerik)) With {.Padding = 5})
-            odaTablosu.AddCell(New PdfPCell(New Phrase(data.ToplamOdaUcreti.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = 2, .Padding = 5})
+            odaTablosu.AddCell(New PdfPCell(New Phrase(data.ToplamOdaUcreti.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = Element.ALIGN_RIGHT, .Padding = 5})
             document.Add(odaTablosu)
             If data.DetayliSatislar.Any() Then
                 document.Add(New Paragraph("Ekstra Harcamalar", fontBaslik2) With {.SpacingBefore = 15, .SpacingAfter = 10})
@@ -979,8 +977,8 @@ Public Class RezervasyonRaporuOlusturucu
             End If
             Dim toplamTablosu As New PdfPTable(2) With {.WidthPercentage = 100}
             toplamTablosu.SetWidths({85.0F, 15.0F})
-            toplamTablosu.AddCell(New PdfPCell(New Phrase("GENEL TOPLAM:", fontToplam)) With {.Border = 1, .HorizontalAlignment = 2, .PaddingTop = 10})
-            toplamTablosu.AddCell(New PdfPCell(New Phrase(data.GenelToplam.ToString("C2"), fontToplam)) With {.Border = 1, .HorizontalAlignment = 2, .PaddingTop = 10})
+            toplamTablosu.AddCell(New PdfPCell(New Phrase("GENEL TOPLAM:", fontToplam)) With {.Border = iTextSharp.text.Rectangle.TOP_BORDER, .HorizontalAlignment = Element.ALIGN_RIGHT, .PaddingTop = 10})
+            toplamTablosu.AddCell(New PdfPCell(New Phrase(data.GenelToplam.ToString("C2"), fontToplam)) With {.Border = iTextSharp.text.Rectangle.TOP_BORDER, .HorizontalAlignment = Element.ALIGN_RIGHT, .PaddingTop = 10})
             document.Add(toplamTablosu)
             document.Close()
         End Using
@@ -1062,16 +1060,15 @@ Public Class RezervasyonRaporuOlusturucu
         satisTablosu.SetWidths({20.0F, 45.0F, 10.0F, 12.5F, 12.5F})
         satisTablosu.AddCell(New PdfPCell(New Phrase("Tarih", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
         satisTablosu.AddCell(New PdfPCell(New Phrase("Ürün Adı", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray})
-        ' Alignment 1 is Element.ALIGN_CENTER and 2 is Element.ALIGN_RIGHT.
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Adet", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 1})
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Fiyat", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2})
-        satisTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = 2})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Adet", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_CENTER})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Fiyat", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_RIGHT})
+        satisTablosu.AddCell(New PdfPCell(New Phrase("Tutar", fontTabloBaslik)) With {.BackgroundColor = BaseColor.LightGray, .HorizontalAlignment = Element.ALIGN_RIGHT})
         For Each satis In veriler
             satisTablosu.AddCell(New Phrase(satis.SatisTarihi.ToString("dd.MM.yy HH:mm"), fontTabloIcerik))
             satisTablosu.AddCell(New Phrase(satis.UrunAdi, fontTabloIcerik))
-            satisTablosu.AddCell(New PdfPCell(New Phrase(satis.Adet.ToString(), fontTabloIcerik)) With {.HorizontalAlignment = 1})
-            satisTablosu.AddCell(New PdfPCell(New Phrase(satis.BirimFiyat.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = 2})
-            satisTablosu.AddCell(New PdfPCell(New Phrase(satis.ToplamTutar.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = 2})
+            satisTablosu.AddCell(New PdfPCell(New Phrase(satis.Adet.ToString(), fontTabloIcerik)) With {.HorizontalAlignment = Element.ALIGN_CENTER})
+            satisTablosu.AddCell(New PdfPCell(New Phrase(satis.BirimFiyat.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = Element.ALIGN_RIGHT})
+            satisTablosu.AddCell(New PdfPCell(New Phrase(satis.ToplamTutar.ToString("C2"), fontTabloIcerik)) With {.HorizontalAlignment = Element.ALIGN_RIGHT})
         Next
         Return satisTablosu
     End Function
