@@ -1226,11 +1226,8 @@ Public Class MusteriYoneticisi
         Dim aileUyeleri As List(Of Musteri) = GetirTümAile(aileId)
         If aileUyeleri Is Nothing OrElse aileUyeleri.Count = 0 Then Return New DataTable()
 
-        ' 3. Adım: İlişki motorunu çağır.
-        Dim sonuc As DataTable = IliskiMotoru.IliskileriHesapla(secilenMusteriId, aileUyeleri)
-
-        ' 4. Adım: Sonucu geri döndür.
-        Return sonuc
+        ' 3. Adım: İlişki motorunu çağır ve sonucu döndür.
+        Return IliskiMotoru.IliskileriHesapla(secilenMusteriId, aileUyeleri)
     End Function
     ''' <summary>
     ''' Does not look at the customer's current AileID. Any previous one is replaced, and its

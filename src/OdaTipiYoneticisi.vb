@@ -118,8 +118,7 @@ Public NotInheritable Class OdaTipiYoneticisi
                 cmd.Parameters.AddWithValue("@tipId", tipId)
                 ' Local date in yyyy-MM-dd, the text form SQLite date() reads.
                 cmd.Parameters.AddWithValue("@bugun", Date.Today.ToString("yyyy-MM-dd"))
-                ' Only bookings with Durum 0 count as active.
-                cmd.Parameters.AddWithValue("@aktifDurum", 0)
+                cmd.Parameters.AddWithValue("@aktifDurum", CInt(RezervasyonDurumu.Aktif))
                 Return (cmd.ExecuteScalar() IsNot Nothing)
             End Using
         End Using

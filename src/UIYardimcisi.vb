@@ -35,12 +35,12 @@ Public Module UIYardimcisi
         Dim trCulture As New Globalization.CultureInfo("tr-TR")
 
         ' Etiketleri RezervasyonBilgisi nesnesinden gelen değerlerle doldur
-        lblOda.Text = $"{veri.ToplamOdaUcreti.ToString("C2", trCulture)}"
-        lblKapora.Text = $"{veri.KaporaTutari.ToString("C2", trCulture)}"
-        lblSatis.Text = $"{veri.ToplamUrunSatisi.ToString("C2", trCulture)}"
+        lblOda.Text = veri.ToplamOdaUcreti.ToString("C2", trCulture)
+        lblKapora.Text = veri.KaporaTutari.ToString("C2", trCulture)
+        lblSatis.Text = veri.ToplamUrunSatisi.ToString("C2", trCulture)
 
         ' The balance text is shown as RezervasyonBilgisi formats it, not with the culture above.
-        lblGenel.Text = $"{veri.GenelBakiyeMetni}"
+        lblGenel.Text = veri.GenelBakiyeMetni
 
         ' Genel Bakiye rengini ayarla
         If veri.Durum = 1 Then

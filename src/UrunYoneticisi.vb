@@ -143,8 +143,7 @@ Public Class UrunYoneticisi
                 Using cmd As New SQLiteCommand(sql, baglanti)
                     cmd.Parameters.AddWithValue("@ad", ad)
                     cmd.Parameters.AddWithValue("@id", guncellenenId)
-                    Dim result = cmd.ExecuteScalar()
-                    varMi = Convert.ToInt32(result) > 0
+                    varMi = Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
             End Using
 
@@ -308,8 +307,7 @@ Public Class UrunYoneticisi
                 Using cmd As New SQLiteCommand(sql, baglanti)
                     cmd.Parameters.AddWithValue("@ad", ad)
                     cmd.Parameters.AddWithValue("@id", guncellenenId)
-                    Dim result = cmd.ExecuteScalar()
-                    varMi = Convert.ToInt32(result) > 0
+                    varMi = Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
             End Using
 
