@@ -900,9 +900,9 @@ Public Class AylikTakvimGosterim
             Dim rezervasyonYoneticisi As New RezervasyonYoneticisi()
             Dim raporlamaYoneticisi As New RaporlamaYoneticisi()
 
-            Dim g_currentScrollX As Integer = -1
+            Dim ilkGorunurSutun As Integer = -1
             If Me.dgv.ColumnCount > 0 AndAlso Me.dgv.FirstDisplayedScrollingColumnIndex >= 0 Then
-                g_currentScrollX = Me.dgv.FirstDisplayedScrollingColumnIndex
+                ilkGorunurSutun = Me.dgv.FirstDisplayedScrollingColumnIndex
             End If
 
             ' --- Süre Uzatma/Kısaltma Veri Bırakma Kontrolü ---
@@ -975,8 +975,8 @@ Public Class AylikTakvimGosterim
             ' restoring it is swallowed, so it cannot turn a completed move or resize into an
             ' error message.
             Try
-                If g_currentScrollX >= 0 AndAlso Me.dgv.ColumnCount > g_currentScrollX Then
-                    Me.dgv.FirstDisplayedScrollingColumnIndex = g_currentScrollX
+                If ilkGorunurSutun >= 0 AndAlso Me.dgv.ColumnCount > ilkGorunurSutun Then
+                    Me.dgv.FirstDisplayedScrollingColumnIndex = ilkGorunurSutun
                 End If
             Catch
             End Try
@@ -1189,8 +1189,8 @@ LIMIT 1"
     Private Function GetAksiyonlarForDay(odaId As Integer, tarih As Date) _
     As List(Of (RezId As Integer, MusteriAdi As String, IslemTipi As String, Durum As Integer))
         Dim list As New List(Of (Integer, String, String, Integer))
-        Dim bugun = tarih.Date
-        Dim yarin = bugun.AddDays(1)
+        Dim gunBasi = tarih.Date
+        Dim ertesiGun = gunBasi.AddDays(1)
 
         ' Each booking can appear under three labels. ÇIKIŞ YAPAN and GİRİŞ YAPAN match a
         ' timestamp inside [@bas, @son), which is the whole given day. KONAKLAYAN means the
@@ -1226,8 +1226,8 @@ LIMIT 1"
         Using baglanti = VeriTabani.BaglantiAc()
             Using cmd As New SQLiteCommand(sql, baglanti)
                 cmd.Parameters.AddWithValue("@odaId", odaId)
-                cmd.Parameters.AddWithValue("@bas", bugun)
-                cmd.Parameters.AddWithValue("@son", yarin)
+                cmd.Parameters.AddWithValue("@bas", gunBasi)
+                cmd.Parameters.AddWithValue("@son", ertesiGun)
                 Using rdr = cmd.ExecuteReader()
                     While rdr.Read()
                         list.Add((rdr.GetInt32(0), rdr.GetString(1), rdr.GetString(2), rdr.GetInt32(3)))

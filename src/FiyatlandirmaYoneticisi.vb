@@ -48,15 +48,15 @@ Public Class FiyatlandirmaYoneticisi
         End Using
 
         ' --- FİYAT HESAPLAMA MANTIĞI ---
-        Dim toplamToplamUcret As Decimal = 0
+        Dim toplamUcret As Decimal = 0
         Dim toplamKisiSayisi As Integer = yetiskinSayisi + cocukSayisi
 
         ' Durum 1: Misafir sayısı standart kapasite ile aynıysa sadece taban fiyat ödenir.
         If toplamKisiSayisi <= standartKisiSayisi Then
-            toplamToplamUcret = tabanFiyat
+            toplamUcret = tabanFiyat
         Else
             ' Durum 2: Misafir sayısı standart kapasiteyi (örn: 2 kişi) aşıyorsa ek ücretler hesaplanır.
-            toplamToplamUcret = tabanFiyat ' İlk standart kapasiteli kişilerin ücreti taban fiyattır.
+            toplamUcret = tabanFiyat ' İlk standart kapasiteli kişilerin ücreti taban fiyattır.
 
             ' Ekstra yetişkin sayısını belirle
             Dim ekstraYetiskinAdedi As Integer = 0
@@ -79,12 +79,12 @@ Public Class FiyatlandirmaYoneticisi
 
             ' Toplam ek ücreti bul ve toplam ücrete ekle
             Dim ekstraUcret = (ekstraYetiskinAdedi * ekstraYetiskinUcreti) + (ekstraCocukAdedi * cocukUcreti)
-            toplamToplamUcret += ekstraUcret
+            toplamUcret += ekstraUcret
         End If
 
         ' Not: Bu örnekte bebeklerin fiyata etkisi yoktur.
 
-        Return toplamToplamUcret
+        Return toplamUcret
     End Function
 
 End Class

@@ -502,7 +502,7 @@ Partial Public Class Form1
         Dim screenHeight As Integer = Screen.PrimaryScreen.WorkingArea.Height
         ' Caps the form at 95% of the working area. For example, a 1040 px working area gives
         ' CInt(988.0) = 988.
-        Dim maxBurntHeight As Integer = CInt(screenHeight * 0.95)
+        Dim maksYukseklik As Integer = CInt(screenHeight * 0.95)
         ' This is the height of everything around the card panel, such as the title bar and status
         ' panels. It assumes the panel grows and shrinks one-for-one with the form.
         Dim panelMargins As Integer = Me.Height - FlowLayoutPanel1.Height
@@ -522,7 +522,7 @@ Partial Public Class Form1
         Dim requiredHeight As Integer = panelMargins + contentHeight + 1
 
         ' Hesaplanan ideal yüksekliği, Minimum ve Maksimum sınırlar arasında tut.
-        Dim newHeight As Integer = Math.Max(250, Math.Min(maxBurntHeight, requiredHeight))
+        Dim newHeight As Integer = Math.Max(250, Math.Min(maksYukseklik, requiredHeight))
 
         ' Boyutu ata
         If Me.Height <> newHeight Then

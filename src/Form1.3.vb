@@ -135,10 +135,10 @@ Partial Public Class Form1
         Dim tumCikislar = gunlukRapor.Cikislar
         ' The HashSet gives one lookup per arrival, and several departures from the same room
         ' collapse to one id.
-        Dim cikisYapilacakOdaIslemleri As New HashSet(Of Integer)(tumCikislar.Select(Function(c) c.OdaId))
+        Dim cikisYapilacakOdaIdleri As New HashSet(Of Integer)(tumCikislar.Select(Function(c) c.OdaId))
 
         ' 2. Giriş yapacak misafiri olan odaları, çıkış yapacak odalarla karşılaştırıp filtreleyelim.
-        Dim ortakCikisGirisOdaIslemleri = gunlukRapor.Girisler.Where(Function(g) cikisYapilacakOdaIslemleri.Contains(g.OdaId)).ToList()
+        Dim ortakCikisGirisOdaIslemleri = gunlukRapor.Girisler.Where(Function(g) cikisYapilacakOdaIdleri.Contains(g.OdaId)).ToList()
 
         ' 4. Bu odalar için özel mesajları oluşturalım.
         If ortakCikisGirisOdaIslemleri.Any() Then
@@ -185,12 +185,12 @@ Partial Public Class Form1
         End If
 
         ' 3. Gün Boyu Odada Kalacak Misafirler
-        Dim ayniGunUykuCheckOutYapacaklar = gunlukRapor.Girisler.Except(ortakCikisGirisOdaIslemleri).Where(Function(g) g.CheckInYapildi).ToList()
+        Dim checkInYapanGirisler = gunlukRapor.Girisler.Except(ortakCikisGirisOdaIslemleri).Where(Function(g) g.CheckInYapildi).ToList()
 
         ' Except removes the turnover entries, which are items taken from gunlukRapor.Girisler
         ' itself. What remains is arrivals in rooms with no departure today whose check-in is
         ' already done.
-        For Each misafir In ayniGunUykuCheckOutYapacaklar
+        For Each misafir In checkInYapanGirisler
             ozetFormu.GununMesajlari.Add((My.Resources.otelGiris,
                              $"Bugün, {misafir.OdaNumarasi} Nolu '{misafir.OdaAdi}' → odasına {misafir.MusteriAdi} giriş yaptı."))
         Next
@@ -236,11 +236,11 @@ Partial Public Class Form1
             "Doğum günü veya özel günlerde kişisel tebrik mesajı gönderin. Küçük bir jestle müşteri sadakati kazanabilirsiniz."
             }
 
-            Dim rastgeleMesaj As New Random()
+            Dim rastgele As New Random()
 
             ' Next(Count) returns 0 to Count - 1, so with 20 tips the index is 0 to 19, and adding
             ' or removing tips needs no other change.
-            Dim secilenMesaj As String = kampanyaTavsiyeleriListesi(rastgeleMesaj.Next(kampanyaTavsiyeleriListesi.Count))
+            Dim secilenMesaj As String = kampanyaTavsiyeleriListesi(rastgele.Next(kampanyaTavsiyeleriListesi.Count))
 
             ozetFormu.GununMesajlari.Add((My.Resources.megaphone, secilenMesaj))
 
@@ -283,7 +283,7 @@ Partial Public Class Form1
     ''' A click can come from a child control inside the card, so the parent chain is walked up to
     ''' the first Guna2GradientButton. If none is found, the click is ignored.
     ''' </summary>
-    Private Sub OdaButon_ClickAsync(sender As Object, e As EventArgs)
+    Private Sub OdaButon_Click(sender As Object, e As EventArgs)
         Dim tiklananButton As Guna.UI2.WinForms.Guna2GradientButton = Nothing
         Dim currentControl As Control = TryCast(sender, Control)
 

@@ -28,7 +28,7 @@ Partial Public Class Form1
 
             ' Handlers are attached only when the card is created. Updates reuse the card, so no
             ' handler is ever added twice.
-            AddHandler odaButon.Click, AddressOf OdaButon_ClickAsync
+            AddHandler odaButon.Click, AddressOf OdaButon_Click
 
 
             ' Child controls receive their own mouse events, which would otherwise not reach the
@@ -38,7 +38,7 @@ Partial Public Class Form1
             statusPanel.Dock = DockStyle.Top
             statusPanel.Height = 22
             statusPanel.BackColor = Color.Transparent
-            AddHandler statusPanel.Click, AddressOf OdaButon_ClickAsync
+            AddHandler statusPanel.Click, AddressOf OdaButon_Click
 
             statusLabel = New Label()
             statusLabel.Name = "lblStatus"
@@ -46,7 +46,7 @@ Partial Public Class Form1
             statusLabel.ForeColor = Color.White
             statusLabel.Font = New Font("Segoe UI", 9, FontStyle.Bold)
             statusLabel.TextAlign = ContentAlignment.MiddleCenter
-            AddHandler statusLabel.Click, AddressOf OdaButon_ClickAsync
+            AddHandler statusLabel.Click, AddressOf OdaButon_Click
             statusPanel.Controls.Add(statusLabel)
 
 
@@ -60,7 +60,7 @@ Partial Public Class Form1
             ' The left padding keeps the text clear of the 48-pixel icon on the left. The top
             ' padding keeps it below the 22-pixel status strip.
             infoLabel.Padding = New Padding(45, 20, 0, 0)
-            AddHandler infoLabel.Click, AddressOf OdaButon_ClickAsync
+            AddHandler infoLabel.Click, AddressOf OdaButon_Click
 
             'HOVER
             AddHandler odaButon.MouseEnter, AddressOf RoomCard_MouseEnter
@@ -633,10 +633,10 @@ Partial Public Class Form1
 
             ' A setting of zero or below falls back to 8, and the width is never based on fewer
             ' than 5 cards. For example, 0 gives 8, 3 gives 5 and 10 gives 10.
-            Dim panelSize = My.Settings.SatirBasinaKartSayisi
-            If panelSize <= 0 Then panelSize = 8
-            Dim baseTile = Math.Max(panelSize, 5)
-            FormGenisliginiAyarla(baseTile)
+            Dim kartSayisi = My.Settings.SatirBasinaKartSayisi
+            If kartSayisi <= 0 Then kartSayisi = 8
+            Dim hedefKartSayisi = Math.Max(kartSayisi, 5)
+            FormGenisliginiAyarla(hedefKartSayisi)
 
             ' Cards are built from this queue in small batches by tmrKartYukleyici, not all at
             ' once, so the UI stays responsive.

@@ -340,16 +340,16 @@ Public Class FormEfektSecimi
                 If OzelEfektSozlugu.ContainsKey(efektAdi) Then
 
                     Dim aktifFizikselYol As String = String.Empty
-                    Dim yaml_dosya_yolu As String = OzelEfektSozlugu(efektAdi)
+                    Dim kayitliYol As String = OzelEfektSozlugu(efektAdi)
 
                     ' a) Önce geçici hafızayı kontrol et (En hızlı yol)
-                    If File.Exists(yaml_dosya_yolu) Then
-                        aktifFizikselYol = yaml_dosya_yolu
+                    If File.Exists(kayitliYol) Then
+                        aktifFizikselYol = kayitliYol
 
                     Else
                         ' b) Geçici hafızada yoksa, 'OzelEfektler' standart klasörüne bak (Kaydedilmiş olabilir)
                         Dim standartKlasor As String = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Sollavio", "OzelEfektler")
-                        Dim sadeceDosyaAdi As String = System.IO.Path.GetFileName(yaml_dosya_yolu)
+                        Dim sadeceDosyaAdi As String = System.IO.Path.GetFileName(kayitliYol)
                         Dim kaliciYol As String = System.IO.Path.Combine(standartKlasor, sadeceDosyaAdi)
 
                         If File.Exists(kaliciYol) Then
@@ -360,7 +360,7 @@ Public Class FormEfektSecimi
                     ' c) KONTROL: Eğer yol bulunduysa oynat.
                     If String.IsNullOrEmpty(aktifFizikselYol) Then
                         ' Thrown so the catch below shows the message and resets the button.
-                        Throw New FileNotFoundException($"Özel efekt dosyası ('{Path.GetFileName(yaml_dosya_yolu)}') hiçbir konumda bulunamadı.")
+                        Throw New FileNotFoundException($"Özel efekt dosyası ('{Path.GetFileName(kayitliYol)}') hiçbir konumda bulunamadı.")
                     End If
 
                     dosyaOkuyucu = New AudioFileReader(aktifFizikselYol)

@@ -166,33 +166,33 @@ Public Class FormGeriYukleme
         Me.btnGeriYukle.Enabled = False
         Me.btnYenile.Enabled = False
 
-        Dim gecici_dosya_yolu As String = ""
+        Dim kaynakDosyaYolu As String = ""
         ' The live database is the one the program opens (VeriTabani.VeritabaniYolu), not the backup folder.
-        Dim kritikDosyaYolu As String = VeriTabani.VeritabaniYolu
+        Dim canliVeritabaniYolu As String = VeriTabani.VeritabaniYolu
         Dim basarili As Boolean = False
 
         Try
             ' A local backup is copied straight from its folder, with no intermediate temp file.
             If secilenYedek.Kaynak = "Yerel" Then
-                gecici_dosya_yolu = secilenYedek.TamYol
+                kaynakDosyaYolu = secilenYedek.TamYol
                 basarili = True
             Else
                 ' The temp file is named after the Drive file, so an earlier download with the
                 ' same name is replaced.
-                gecici_dosya_yolu = Path.Combine(Path.GetTempPath(), secilenYedek.DosyaAdi)
-                basarili = Await GoogleDriveHelper.DownloadFile(driveService, secilenYedek.DriveDosyasi, gecici_dosya_yolu)
+                kaynakDosyaYolu = Path.Combine(Path.GetTempPath(), secilenYedek.DosyaAdi)
+                basarili = Await GoogleDriveHelper.DownloadFile(driveService, secilenYedek.DriveDosyasi, kaynakDosyaYolu)
             End If
 
             ' A Drive restore needs both a successful download and the file on disk. A local
             ' restore only needs the file to still exist.
-            If basarili AndAlso File.Exists(gecici_dosya_yolu) Then
-                If File.Exists(kritikDosyaYolu) Then
+            If basarili AndAlso File.Exists(kaynakDosyaYolu) Then
+                If File.Exists(canliVeritabaniYolu) Then
                     ' Keeps the live database as "<name>.onceki" before it is overwritten. The
                     ' overwrite flag means only the latest previous copy survives each restore.
-                    File.Copy(kritikDosyaYolu, kritikDosyaYolu & ".onceki", True)
+                    File.Copy(canliVeritabaniYolu, canliVeritabaniYolu & ".onceki", True)
                 End If
 
-                File.Copy(gecici_dosya_yolu, kritikDosyaYolu, True)
+                File.Copy(kaynakDosyaYolu, canliVeritabaniYolu, True)
 
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.KayitBasarili, "Geri yükleme başarıyla tamamlandı. Uygulama şimdi yeniden başlatılacak.")
                 ' The app restarts so that nothing keeps using the database that was just
@@ -207,8 +207,8 @@ Public Class FormGeriYukleme
         Finally
             ' Only a Drive download is a temporary copy. For a local backup this path is the
             ' backup file itself, so deleting it here would destroy the backup.
-            If secilenYedek.Kaynak = "Google Drive" AndAlso File.Exists(gecici_dosya_yolu) Then
-                File.Delete(gecici_dosya_yolu)
+            If secilenYedek.Kaynak = "Google Drive" AndAlso File.Exists(kaynakDosyaYolu) Then
+                File.Delete(kaynakDosyaYolu)
             End If
             Me.Cursor = Cursors.Default
             Me.lblDurum.Visible = False

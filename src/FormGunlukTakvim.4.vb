@@ -64,7 +64,7 @@ Partial Public Class FormGunlukTakvim
                 "AND R.Durum NOT IN (@iptalDurumu, @islemTamamlandiDurumu) " &
                 "ORDER BY R.OdaId, R.GirisTarihi;"
 
-        Dim cleaningSql As String =
+        Dim gecmisKonaklamaSql As String =
             "SELECT R.RezId, R.OdaId, R.GirisTarihi, R.CikisTarihi, M.AdSoyad " &
             "FROM Rezervasyonlar R " &
             "JOIN Musteriler M ON R.MusteriId = M.MusteriId " &
@@ -214,17 +214,17 @@ Partial Public Class FormGunlukTakvim
 
                         ' Cleaning markers are applied after turnovers and never replace a Devir
                         ' cell. They go only on the exit day.
-                        For Each binaRow In cleaningRowsInCache
-                            Dim ttmp As Date = binaRow.cikis.Date
-                            If ttmp >= _startDate AndAlso ttmp < _startDate.AddDays(_windowDays) Then
-                                SetCellCleaningMarker(binaRow.odaId, ttmp, binaRow.rezId, binaRow.musteri, binaRow.giris, binaRow.cikis, binaRow.checkIn)
+                        For Each temizlikSatiri In cleaningRowsInCache
+                            Dim cikisGunu As Date = temizlikSatiri.cikis.Date
+                            If cikisGunu >= _startDate AndAlso cikisGunu < _startDate.AddDays(_windowDays) Then
+                                SetCellCleaningMarker(temizlikSatiri.odaId, cikisGunu, temizlikSatiri.rezId, temizlikSatiri.musteri, temizlikSatiri.giris, temizlikSatiri.cikis, temizlikSatiri.checkIn)
                             End If
                         Next
                     End Using
                 End Using
 
                 ' --- Geçmiş Konaklama (Durum = 3) ---
-                Using komut As New SQLiteCommand(cleaningSql, baglanti)
+                Using komut As New SQLiteCommand(gecmisKonaklamaSql, baglanti)
                     komut.Parameters.AddWithValue("@p0", qStart.ToString("yyyy-MM-dd"))
                     komut.Parameters.AddWithValue("@p1", qEnd.ToString("yyyy-MM-dd"))
                     komut.Parameters.AddWithValue("@islemTamamlandiDurumu", 3)

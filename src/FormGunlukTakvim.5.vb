@@ -374,11 +374,11 @@ Partial Public Class FormGunlukTakvim
     Private Sub pnlLeftHeader_MouseMove(sender As Object, e As MouseEventArgs) Handles pnlLeftHeader.MouseMove
         ' This is still a pixel offset, not an index. With GridOriginY 30 and e.Y 120 the offset
         ' is 90, and 90 \ 45 gives row 2. Offsets past the last room give -1.
-        Dim oldaIdx As Integer = e.Y - GridOriginY()
+        Dim yPiksel As Integer = e.Y - GridOriginY()
         Dim newHover As Integer = -1
 
-        If oldaIdx > 0 Then
-            newHover = oldaIdx \ HucreYukseklik
+        If yPiksel > 0 Then
+            newHover = yPiksel \ HucreYukseklik
             If newHover >= _odaList.Count Then newHover = -1
         End If
 

@@ -573,9 +573,9 @@ Partial Public Class FormGunlukTakvim
         ' Holds the day count from before the recalculation. If the count did not change, only the
         ' left header is rebuilt and the grid repainted. Otherwise the data, headers and scroll
         ' size are all rebuilt.
-        Dim newDays As Integer = _windowDays
+        Dim oncekiGunSayisi As Integer = _windowDays
         CalculateDynamicWindowDays()
-        If newDays = _windowDays Then
+        If oncekiGunSayisi = _windowDays Then
             _leftCacheDirty = True
             RebuildLeftCache()
             pnlTakvim.Invalidate()

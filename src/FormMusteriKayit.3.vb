@@ -71,15 +71,15 @@ Partial Public Class FormMusteriKayit
         End If
 
         ' Pasaport numarası kontrolü
-        Dim pasaportKontrolu As String = ""
+        Dim pasaportNo As String = ""
         If ChkPasaportNoYok.Checked = False Then
-            pasaportKontrolu = txtPasaport.Text.Trim()
+            pasaportNo = txtPasaport.Text.Trim()
         End If
 
         ' --- Merkezi Benzersizlik Kontrolü ---
         Dim benzersizlikSonuc = MusteriYoneticisi.MusteriBenzersizMi(
             temizTC,
-            pasaportKontrolu,
+            pasaportNo,
             txtEmail.Text.Trim(),
             temizTel,
             SeciliMusteriId
@@ -229,7 +229,7 @@ Partial Public Class FormMusteriKayit
                 txtAdSoyad.Text.Trim(),
                 formatliTel,
                 temizTC,
-                pasaportKontrolu,
+                pasaportNo,
                 txtEmail.Text.Trim(),
                 dogumTarihi,
                 cinsiyetStr
@@ -532,9 +532,9 @@ Partial Public Class FormMusteriKayit
             Dim arananTel As String = Regex.Replace(TxtTelArama.Text, "[^0-9]", "")
             Dim arananTc As String = Regex.Replace(TxtTcArama.Text, "[^0-9]", "")
             ' The value is inverted: when swTumunuGoster is checked, False is passed.
-            Dim tumMusteriler As Boolean = Not swTumunuGoster.Checked
+            Dim sadeceAnaMusteriler As Boolean = Not swTumunuGoster.Checked
 
-            DgvMusteriler.DataSource = MusteriYoneticisi.MusteriAra(arananMetin, arananTel, arananTc, tumMusteriler)
+            DgvMusteriler.DataSource = MusteriYoneticisi.MusteriAra(arananMetin, arananTel, arananTc, sadeceAnaMusteriler)
             ToplamMusteriEtiketiniGuncelle()
 
             If DgvMusteriler.Columns.Contains("MusteriId") Then DgvMusteriler.Columns("MusteriId").Visible = False

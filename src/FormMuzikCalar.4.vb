@@ -125,8 +125,8 @@ Partial Public Class FormMuzikCalar
                         Dim merkez As New PointF(vinylRect.X + vinylRect.Width / 2, vinylRect.Y + vinylRect.Height / 2)
                         ' The light ring radius is 42% of the platter size here, while the worker
                         ' draws it at 40%.
-                        Dim iskeleHamamiYaricap As Single = plakBoyut * 0.42F
-                        CizDonenIsiklar(g, donenIsikAcisiA, merkez, iskeleHamamiYaricap, donenIsikRengiA)
+                        Dim isikHalkasiYaricapi As Single = plakBoyut * 0.42F
+                        CizDonenIsiklar(g, donenIsikAcisiA, merkez, isikHalkasiYaricapi, donenIsikRengiA)
                     End If
                 End Using
             End SyncLock
@@ -200,8 +200,8 @@ Partial Public Class FormMuzikCalar
 
                         If isDeckA_LightOn AndAlso isIsikEfektiAktifA Then
                             Dim merkezTurntable As New PointF(vinylRectTurntable.X + vinylRectTurntable.Width / 2, vinylRectTurntable.Y + vinylRectTurntable.Height / 2)
-                            Dim iskeleHamamiYaricap As Single = plakBoyutTurntable * 0.4F
-                            CizDonenIsiklar(gTurntable, donenIsikAcisiA, merkezTurntable, iskeleHamamiYaricap, donenIsikRengiA)
+                            Dim isikHalkasiYaricapi As Single = plakBoyutTurntable * 0.4F
+                            CizDonenIsiklar(gTurntable, donenIsikAcisiA, merkezTurntable, isikHalkasiYaricapi, donenIsikRengiA)
                         End If
                     End Using
                 End SyncLock
@@ -295,8 +295,8 @@ Partial Public Class FormMuzikCalar
 
                     If isDeckB_LightOn AndAlso isIsikEfektiAktifB Then
                         Dim merkez As New PointF(vinylRect.X + vinylRect.Width / 2, vinylRect.Y + vinylRect.Height / 2)
-                        Dim iskeleHamamiYaricap As Single = plakBoyut * 0.42F
-                        CizDonenIsiklar(g, donenIsikAcisiB, merkez, iskeleHamamiYaricap, donenIsikRengiB)
+                        Dim isikHalkasiYaricapi As Single = plakBoyut * 0.42F
+                        CizDonenIsiklar(g, donenIsikAcisiB, merkez, isikHalkasiYaricapi, donenIsikRengiB)
                     End If
                 End Using
             End SyncLock
@@ -360,8 +360,8 @@ Partial Public Class FormMuzikCalar
 
                         If isDeckB_LightOn AndAlso isIsikEfektiAktifB Then
                             Dim merkezTurntable As New PointF(vinylRectTurntable.X + vinylRectTurntable.Width / 2, vinylRectTurntable.Y + vinylRectTurntable.Height / 2)
-                            Dim iskeleHamamiYaricap As Single = plakBoyutTurntable * 0.4F
-                            CizDonenIsiklar(gTurntable, donenIsikAcisiB, merkezTurntable, iskeleHamamiYaricap, donenIsikRengiB)
+                            Dim isikHalkasiYaricapi As Single = plakBoyutTurntable * 0.4F
+                            CizDonenIsiklar(gTurntable, donenIsikAcisiB, merkezTurntable, isikHalkasiYaricapi, donenIsikRengiB)
                         End If
                     End Using
                 End SyncLock
@@ -517,16 +517,16 @@ Partial Public Class FormMuzikCalar
         If tmrAutoFade.Enabled Then Return
 
         ' Hangi deck'in aktif çaldığına göre geçiş yön ve hedefini belirle
-        Dim activeDeck As IDeck
+        Dim hedefDeck As IDeck
         ' The direction comes from which deck plays. If A plays, the fade goes to B and ends at 1.
-        ' If only B plays, it goes to A and ends at 0. When both play, A wins. activeDeck holds
+        ' If only B plays, it goes to A and ends at 0. When both play, A wins. hedefDeck holds
         ' the target deck.
         If deckA IsNot Nothing AndAlso deckA.PlaybackState = NAudio.Wave.PlaybackState.Playing Then
-            activeDeck = deckB
+            hedefDeck = deckB
             autoFadeTargetProgress = 1.0F
         ElseIf deckB IsNot Nothing AndAlso deckB.PlaybackState = NAudio.Wave.PlaybackState.Playing Then
             ' Sağ deck'ten sol deck'e geçiş
-            activeDeck = deckA
+            hedefDeck = deckA
             autoFadeTargetProgress = 0.0F
         Else
             ' Hiç çalan deck yoksa uyarı ver
@@ -535,7 +535,7 @@ Partial Public Class FormMuzikCalar
         End If
 
         ' Hedef deck için şarkı seçimi kontrolü
-        If activeDeck Is deckB Then
+        If hedefDeck Is deckB Then
             Dim seciliIndexSag As Integer = lstMuzikListesiSag.SelectedIndex
             If seciliIndexSag < 0 Then
                 ' Hiç şarkı seçilmemişse uyarı ver ve iptal et
