@@ -68,10 +68,10 @@ Partial Public Class FormMuzikCalar
         Select Case seciliGorsellestirme
             Case GorsellestirmeTipi.DikeyBar
                 Dim bassBars = 5
-                Dim subBassBars = 8
-                ' 32 − 5 − 8 = 19 middle bars. The last 8 bars, counted by subBassBars, cover 3000
+                Dim trebleBars = 8
+                ' 32 − 5 − 8 = 19 middle bars. The last 8 bars, counted by trebleBars, cover 3000
                 ' to 12000 Hz.
-                Dim midBars = fftLength - bassBars - subBassBars
+                Dim midBars = fftLength - bassBars - trebleBars
 
                 Dim barWidth = picGorsellestirici.Width / CSng(fftLength)
                 ' 44100 / 2 / 1024 is about 21.53 Hz per bin. Assigning to Integer rounds the band
@@ -126,7 +126,7 @@ Partial Public Class FormMuzikCalar
                         Dim endFreq As Integer = trebleEndFrequency / frequencyResolution
                         ' Top bars run from bin 139 to bin 505: 139 + CInt(7 / 8 × 418) = 139 +
                         ' 366 = 505.
-                        startIndex = startFreq + CInt(t1 / CSng(subBassBars) * (endFreq - startFreq))
+                        startIndex = startFreq + CInt(t1 / CSng(trebleBars) * (endFreq - startFreq))
 
                         If startIndex < aktifFftArgs.Result.Length Then
                             magnitude = Math.Sqrt(aktifFftArgs.Result(startIndex).X * aktifFftArgs.Result(startIndex).X + aktifFftArgs.Result(startIndex).Y * aktifFftArgs.Result(startIndex).Y)
@@ -273,8 +273,8 @@ Partial Public Class FormMuzikCalar
                 Dim ballSlotWidth As Single = CSng(picGorsellestirici.Width) / fftLength
 
                 Dim bassBars = 5
-                Dim subBassBars = 8
-                Dim midBars = fftLength - bassBars - subBassBars
+                Dim trebleBars = 8
+                Dim midBars = fftLength - bassBars - trebleBars
 
                 Dim frequencyResolution = 44100.0F / 2 / 1024
                 Dim subBassEndFrequency = 200.0F
@@ -317,7 +317,7 @@ Partial Public Class FormMuzikCalar
                         Dim t1 As Integer = i - (bassBars + midBars)
                         Dim startFreq As Integer = highMidEndFrequency / frequencyResolution
                         Dim endFreq As Integer = trebleEndFrequency / frequencyResolution
-                        startIndex = startFreq + CInt(t1 / CSng(subBassBars) * (endFreq - startFreq))
+                        startIndex = startFreq + CInt(t1 / CSng(trebleBars) * (endFreq - startFreq))
 
                         If startIndex < aktifFftArgs.Result.Length Then
                             magnitude = Math.Sqrt(aktifFftArgs.Result(startIndex).X * aktifFftArgs.Result(startIndex).X + aktifFftArgs.Result(startIndex).Y * aktifFftArgs.Result(startIndex).Y)
@@ -415,10 +415,10 @@ Partial Public Class FormMuzikCalar
                 Dim vizSlotWidth As Single = CSng(picGorsellestirici.Width) / fftLength
 
                 ' With 8 bass bars and 12 top bars, 32 − 8 − 12 = 12 middle bars remain. The top
-                ' band is counted by subBassBars.
+                ' band is counted by trebleBars.
                 Dim bassBars = 8            ' Bass bölgesindeki çubuk sayısı
-                Dim subBassBars = 12        ' Tiz bölgesindeki çubuk sayısı
-                Dim midBars = fftLength - bassBars - subBassBars
+                Dim trebleBars = 12        ' Tiz bölgesindeki çubuk sayısı
+                Dim midBars = fftLength - bassBars - trebleBars
 
                 ' Frekans aralıklarını tanımla (Öncekiyle aynı)
                 Dim frequencyResolution = 44100.0F / 2 / 1024
@@ -464,7 +464,7 @@ Partial Public Class FormMuzikCalar
                         Dim startFreq As Integer = highMidEndFrequency / frequencyResolution
                         Dim endFreq As Integer = trebleEndFrequency / frequencyResolution
                         ' Top bars read bins 139 to 522: 139 + CInt(11 / 12 × 418) = 522.
-                        startIndex = startFreq + CInt(t1 / CSng(subBassBars) * (endFreq - startFreq))
+                        startIndex = startFreq + CInt(t1 / CSng(trebleBars) * (endFreq - startFreq))
                         If startIndex < aktifFftArgs.Result.Length Then magnitude = CSng(Math.Sqrt(aktifFftArgs.Result(startIndex).X * aktifFftArgs.Result(startIndex).X + aktifFftArgs.Result(startIndex).Y * aktifFftArgs.Result(startIndex).Y))
                         magnitude *= 8
                     End If
@@ -998,13 +998,13 @@ Partial Public Class FormMuzikCalar
 
                         kareEkoHeightsSag(i) += (amplitude - kareEkoHeightsSag(i)) * 0.4F
 
-                        Dim HeightOfILedData As Integer = CInt(kareEkoHeightsSag(i))
+                        Dim ActiveSquaresHeight As Integer = CInt(kareEkoHeightsSag(i))
 
                         For j As Integer = 0 To KareSayisiY - 1
                             Dim Kare As New RectangleF(i * Genislik, picGorsellestirici.Height - (j + 1) * Yukseklik, Genislik, Yukseklik)
 
                             Dim KareRengi As Color
-                            If j < HeightOfILedData Then
+                            If j < ActiveSquaresHeight Then
                                 Dim hue = 0.66 - (j / CSng(KareSayisiY)) * 0.8 ' Kırmızı -> Mavi 
                                 KareRengi = HslToRgb(hue, 1, 0.5)
                             Else
@@ -1062,13 +1062,13 @@ Partial Public Class FormMuzikCalar
                     Dim progress = CSng(barCount - i + 1) / (barCount + 1) ' Daha sağlam bir oran
                     ' progress runs from 1/7 at i = 6 to 1 at i = 0. That gives a radius from 5 +
                     ' 20/7 ≈ 7.9 to 25, and alpha from 36 to 255.
-                    Dim barRadius = 5 + (20 * progress)
+                    Dim dotDiameter = 5 + (20 * progress)
                     Dim alpha As Integer = CInt(255 * progress)
 
-                    If barRadius > 1 Then
+                    If dotDiameter > 1 Then
                         Using lightPath As New GraphicsPath()
-                            ' barRadius is passed as the ellipse's diameter.
-                            lightPath.AddEllipse(barX - barRadius / 2, barY - barRadius / 2, barRadius, barRadius)
+                            ' dotDiameter is passed as the ellipse's diameter.
+                            lightPath.AddEllipse(barX - dotDiameter / 2, barY - dotDiameter / 2, dotDiameter, dotDiameter)
                             Using pth As New PathGradientBrush(lightPath)
                                 pth.CenterColor = Color.FromArgb(alpha, donenIsikRengi)
                                 pth.SurroundColors = {Color.FromArgb(0, donenIsikRengi)}

@@ -25,16 +25,16 @@ Partial Public Class FormMuzikCalar
 
         ' A deck counts as playing only when it exists and its state is Playing. A paused or
         ' stopped deck is treated the same as a missing one.
-        Dim isDeckA3 As Boolean = Not (deckA Is Nothing OrElse deckA.PlaybackState <> NAudio.Wave.PlaybackState.Playing)
-        Dim isDeckB3 As Boolean = Not (deckB Is Nothing OrElse deckB.PlaybackState <> NAudio.Wave.PlaybackState.Playing)
+        Dim isDeckAPlaying As Boolean = Not (deckA Is Nothing OrElse deckA.PlaybackState <> NAudio.Wave.PlaybackState.Playing)
+        Dim isDeckBPlaying As Boolean = Not (deckB Is Nothing OrElse deckB.PlaybackState <> NAudio.Wave.PlaybackState.Playing)
         Dim activeFftArgs As NAudio.Extras.FftEventArgs = Nothing
-        If isDeckA3 AndAlso isDeckB3 Then
+        If isDeckAPlaying AndAlso isDeckBPlaying Then
             ' When both decks play, aktifDeck decides. If aktifDeck is neither deck, deck B's data
             ' is used.
             activeFftArgs = If(aktifDeck Is deckA, fftArgsA, fftArgsB)
-        ElseIf isDeckA3 Then
+        ElseIf isDeckAPlaying Then
             activeFftArgs = fftArgsA
-        ElseIf isDeckB3 Then
+        ElseIf isDeckBPlaying Then
             activeFftArgs = fftArgsB
         End If
 
@@ -224,11 +224,11 @@ Partial Public Class FormMuzikCalar
                 Dim bandWidth As Single = CSng(areaWidth) / barSayisi
 
                 ' Her frekans bandının boyuttan ve amplitüdden gelen yükseklik değeri
-                Dim SpragitHeights As Single() = If(isDeckA, barHeightsEqA, barHeightsEqB)
-                If SpragitHeights Is Nothing OrElse SpragitHeights.Length <> barSayisi Then
-                    ReDim SpragitHeights(barSayisi - 1)
+                Dim kureHeights As Single() = If(isDeckA, barHeightsEqA, barHeightsEqB)
+                If kureHeights Is Nothing OrElse kureHeights.Length <> barSayisi Then
+                    ReDim kureHeights(barSayisi - 1)
                     ' Sonuç dizisine geri ata
-                    If isDeckA Then barHeightsEqA = SpragitHeights Else barHeightsEqB = SpragitHeights
+                    If isDeckA Then barHeightsEqA = kureHeights Else barHeightsEqB = kureHeights
                 End If
 
                 ' Her bir küre için yüksekliği hesapla
@@ -246,19 +246,19 @@ Partial Public Class FormMuzikCalar
                     Dim barHeight As Single = areaHeight * 0.9F * Math.Min(1.0F, dataFft * 20.0F)
 
                     ' Yumuşak geçiş
-                    SpragitHeights(i) += (barHeight - SpragitHeights(i)) * 0.4F
+                    kureHeights(i) += (barHeight - kureHeights(i)) * 0.4F
 
                     ' Baloncuk pozisyonu
                     Dim barPos As Single = i * bandWidth + (bandWidth / 2)
-                    ' The ellipse is sphereRadius wide, so this value acts as the diameter. It is
+                    ' The ellipse is sphereDiameter wide, so this value acts as the diameter. It is
                     ' capped at bandWidth so neighbouring spheres do not overlap.
-                    Dim sphereRadius As Single = Math.Min(SpragitHeights(i), bandWidth)
+                    Dim sphereDiameter As Single = Math.Min(kureHeights(i), bandWidth)
 
                     ' Spheres under 2 px are skipped.
-                    If sphereRadius >= 2 Then
+                    If sphereDiameter >= 2 Then
                         ' Yuvarlak şekilli dolgu
                         Using spherePath As New Drawing2D.GraphicsPath()
-                            spherePath.AddEllipse(barPos - sphereRadius / 2, areaHeight - SpragitHeights(i) - sphereRadius / 2, sphereRadius, sphereRadius)
+                            spherePath.AddEllipse(barPos - sphereDiameter / 2, areaHeight - kureHeights(i) - sphereDiameter / 2, sphereDiameter, sphereDiameter)
 
                             Using gradient As New Drawing2D.PathGradientBrush(spherePath)
                                 gradient.CenterColor = Color.FromArgb(220, Color.LawnGreen)
@@ -406,10 +406,10 @@ Partial Public Class FormMuzikCalar
                 ' Bas vuruşlarında halkalar yayılır, merkezdeki daire bas enerjisine göre büyür.
 
                 ' 1. Ana dairenin boyutları
-                Dim KcenterX As Single = areaWidth / 2.0F
-                Dim KcenterY As Single = areaHeight / 2.0F
+                Dim centerX As Single = areaWidth / 2.0F
+                Dim centerY As Single = areaHeight / 2.0F
                 ' The main circle uses 90% of half the smaller side, so it fits both ways.
-                Dim mainCircleRadius As Single = Math.Min(KcenterX, KcenterY) * 0.9F
+                Dim mainCircleRadius As Single = Math.Min(centerX, centerY) * 0.9F
 
                 ' 2. Vurgu halkaları
                 Dim bandCount As Integer = 9
@@ -424,27 +424,27 @@ Partial Public Class FormMuzikCalar
                 Dim bassPeak As Single = If(isDeckA, bassPeakEqA, bassPeakEqB)
 
                 ' İlk bantlardaki en yüksek amplitüd
-                Dim avgAmplitude As Single = 0.0F
+                Dim maxAmplitude As Single = 0.0F
                 ' Takes the largest magnitude of bins 1 to 9, not an average.
                 For j As Integer = 1 To bandCount
                     Dim idx As Integer = j
                     If idx < fftArgs.Result.Length Then
                         Dim val As Single = Math.Sqrt(fftArgs.Result(idx).X * fftArgs.Result(idx).X +
                                                 fftArgs.Result(idx).Y * fftArgs.Result(idx).Y)
-                        If val > avgAmplitude Then avgAmplitude = val
+                        If val > maxAmplitude Then maxAmplitude = val
                     End If
                 Next
 
                 ' Tepe değeri aşıldığında yeni bir halka ekle
-                If avgAmplitude > bassPeak AndAlso avgAmplitude > bassPeakEsgigi Then
+                If maxAmplitude > bassPeak AndAlso maxAmplitude > bassPeakEsgigi Then
                     ' Mod keeps the palette index in range while renkPaletiIndex keeps counting
                     ' up.
-                    vurusHalkalari.Add(New VurusHalkasi(mainCircleRadius, renkPaleti(renkPaletiIndex Mod renkPaleti.Count), avgAmplitude))
+                    vurusHalkalari.Add(New VurusHalkasi(mainCircleRadius, renkPaleti(renkPaletiIndex Mod renkPaleti.Count), maxAmplitude))
                     renkPaletiIndex += 1
                 End If
 
                 ' Tepe değeri yavaşça düşsün
-                bassPeak = Math.Max(avgAmplitude, bassPeak - 0.05F)
+                bassPeak = Math.Max(maxAmplitude, bassPeak - 0.05F)
 
                 ' Bas bölgesinin ortalama enerjisi
                 Dim bassSum As Single = 0.0F
@@ -483,7 +483,7 @@ Partial Public Class FormMuzikCalar
                 ' 3. Ana daireyi çiz
                 If nabizRadius > 1 Then
                     Using circlePath As New Drawing2D.GraphicsPath()
-                        circlePath.AddEllipse(KcenterX - nabizRadius, KcenterY - nabizRadius, nabizRadius * 2, nabizRadius * 2)
+                        circlePath.AddEllipse(centerX - nabizRadius, centerY - nabizRadius, nabizRadius * 2, nabizRadius * 2)
                         Using circleBrush As New Drawing2D.PathGradientBrush(circlePath)
                             circleBrush.CenterColor = Color.FromArgb(150, Color.LawnGreen)
                             circleBrush.SurroundColors = {Color.FromArgb(0, Color.Black)}
@@ -512,7 +512,7 @@ Partial Public Class FormMuzikCalar
                     If lineWidth < 1 Then lineWidth = 1
                     ' Halkayı çiz.
                     Using ringPen As New Pen(Color.FromArgb(alpha, halka.Renk), lineWidth)
-                        g.DrawEllipse(ringPen, KcenterX - halka.Radius, KcenterY - halka.Radius, halka.Radius * 2, halka.Radius * 2)
+                        g.DrawEllipse(ringPen, centerX - halka.Radius, centerY - halka.Radius, halka.Radius * 2, halka.Radius * 2)
                     End Using
                 Next
 
@@ -558,13 +558,13 @@ Partial Public Class FormMuzikCalar
 
                 ' Vokal ses aralığına odaklanır; baskın banda göre renk ve arka plan değişir.
 
-                Dim kHz As Single = 21.533203 ' Her FFT indeksinin karşılık geldiği frekans
+                Dim frequencyResolution As Single = 21.533203 ' Her FFT indeksinin karşılık geldiği frekans
 
                 Dim bassAmplitude As Single = 0       ' Bas aralığındaki ortalama amplitüd
                 Dim vocalAmplitude As Single = 0      ' Vokal aralığındaki ortalama amplitüd
                 Dim trebleAmplitude As Single = 0     ' Tiz aralığındaki ortalama amplitüd
                 ' Bass frekans aralığından örnekleri topla (20-200 Hz)
-                Dim bassmax As Integer = CInt(200 / kHz)
+                Dim bassmax As Integer = CInt(200 / frequencyResolution)
                 For i As Integer = 1 To bassmax
                     If i < activeFftArgs.Result.Length Then
                         bassAmplitude += Math.Sqrt(activeFftArgs.Result(i).X * activeFftArgs.Result(i).X + activeFftArgs.Result(i).Y * activeFftArgs.Result(i).Y)
@@ -573,8 +573,8 @@ Partial Public Class FormMuzikCalar
                 If bassmax > 0 Then bassAmplitude /= bassmax
 
                 ' Vokal frekans aralığından örnekleri topla (200-3000 Hz)
-                Dim voicemin As Integer = CInt(200 / kHz)
-                Dim voicemax As Integer = CInt(3000 / kHz)
+                Dim voicemin As Integer = CInt(200 / frequencyResolution)
+                Dim voicemax As Integer = CInt(3000 / frequencyResolution)
                 For i As Integer = voicemin To voicemax
                     If i < activeFftArgs.Result.Length Then
                         vocalAmplitude += Math.Sqrt(activeFftArgs.Result(i).X * activeFftArgs.Result(i).X + activeFftArgs.Result(i).Y * activeFftArgs.Result(i).Y)
@@ -583,8 +583,8 @@ Partial Public Class FormMuzikCalar
                 If voicemax - voicemin > 0 Then vocalAmplitude /= (voicemax - voicemin)
 
                 ' Tiz frekans aralığından örnekleri topla (3000-12000 Hz)
-                Dim trebmin As Integer = CInt(3000 / kHz)
-                Dim trebmax As Integer = CInt(12000 / kHz)
+                Dim trebmin As Integer = CInt(3000 / frequencyResolution)
+                Dim trebmax As Integer = CInt(12000 / frequencyResolution)
                 For i As Integer = trebmin To trebmax
                     If i < activeFftArgs.Result.Length Then
                         trebleAmplitude += Math.Sqrt(activeFftArgs.Result(i).X * activeFftArgs.Result(i).X + activeFftArgs.Result(i).Y * activeFftArgs.Result(i).Y)
@@ -637,12 +637,12 @@ Partial Public Class FormMuzikCalar
                         Dim barX As Single = i * barWidth
                         ' Half the height above and half below the middle centers each bar
                         ' vertically.
-                        Dim barY As Single = barHeights(i) / 2  ' Yarı yükseklik
+                        Dim halfHeight As Single = barHeights(i) / 2  ' Yarı yükseklik
                         Dim centerY As Single = areaHeight / 2.0F
 
                         Using brushMain As New SolidBrush(visualColor)
                             ' barWidth - 2 leaves a 2 px gap between bars.
-                            g.FillRectangle(brushMain, barX, centerY - barY, barWidth - 2, barHeights(i))
+                            g.FillRectangle(brushMain, barX, centerY - halfHeight, barWidth - 2, barHeights(i))
                         End Using
                     End If
                 Next
@@ -673,10 +673,10 @@ Partial Public Class FormMuzikCalar
                     ' is not drawn.
                     If sampleAmount < fftArgs.Result.Length Then
                         ' FFT sonucundan gerçek değer hesapla
-                        Dim KdataFft As Single = Math.Sqrt(fftArgs.Result(sampleAmount).X * fftArgs.Result(sampleAmount).X + fftArgs.Result(sampleAmount).Y * fftArgs.Result(sampleAmount).Y)
+                        Dim dataFft As Single = Math.Sqrt(fftArgs.Result(sampleAmount).X * fftArgs.Result(sampleAmount).X + fftArgs.Result(sampleAmount).Y * fftArgs.Result(sampleAmount).Y)
 
                         ' Kare sayısını normalize et (0-kareEkoHeight arasında)
-                        Dim squaresInColumn As Single = Math.Min(1.0F, KdataFft * 15.0F) * kareEkoHeight
+                        Dim squaresInColumn As Single = Math.Min(1.0F, dataFft * 15.0F) * kareEkoHeight
 
                         ' Yumuşak geçiş için toparla
                         kareEkoHeights(i) += (squaresInColumn - kareEkoHeights(i)) * 0.4F

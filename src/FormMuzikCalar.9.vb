@@ -389,9 +389,9 @@ Partial Public Class FormMuzikCalar
         Const YILDIZ_GENISLIK As Integer = 48
         ' The star travels across the width minus its own size so it stays inside the box. E.g.
         ' width 348, progress 0.5: left edge 150, centre x 174.
-        Dim effectiveWidth As Single = (PicCrossFader.Width - YILDIZ_GENISLIK) * crossfadeProgress
+        Dim yildizX As Single = (PicCrossFader.Width - YILDIZ_GENISLIK) * crossfadeProgress
         Dim yildizY As Single = (PicCrossFader.Height - YILDIZ_GENISLIK) / 2.0F
-        Dim yildizMerkez As New PointF(effectiveWidth + (YILDIZ_GENISLIK / 2.0F), yildizY + (YILDIZ_GENISLIK / 2.0F))
+        Dim yildizMerkez As New PointF(yildizX + (YILDIZ_GENISLIK / 2.0F), yildizY + (YILDIZ_GENISLIK / 2.0F))
         CizKayanKuyrukluYildiz(g, yildizMerkez, starColor, tailColor, yildizYonu)
         ' This is updated only here, at the end of painting, so direction is measured between
         ' paints, not between value changes.

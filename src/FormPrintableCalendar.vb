@@ -130,12 +130,12 @@ Public Class FormPrintableCalendar
         Try
             ' IDENTITY_H with an embedded font is what lets Turkish characters print. If arial.ttf
             ' is missing, this throws and the catch below reports it.
-            Dim sistemFonTasarrufu As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-            Dim fontBaslik As New iTextSharp.text.Font(sistemFonTasarrufu, 16, iTextSharp.text.Font.BOLD)
-            Dim fontGenel As New iTextSharp.text.Font(sistemFonTasarrufu, 7, iTextSharp.text.Font.NORMAL)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+            Dim fontBaslik As New iTextSharp.text.Font(bf, 16, iTextSharp.text.Font.BOLD)
+            Dim fontGenel As New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.NORMAL)
             'Müşteri ismi fontu (baskı siyah olması için)
-            Dim fontMusteri As New iTextSharp.text.Font(sistemFonTasarrufu, 7, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim fontHucre As New iTextSharp.text.Font(sistemFonTasarrufu, 8, iTextSharp.text.Font.NORMAL, BaseColor.WHITE)
+            Dim fontMusteri As New iTextSharp.text.Font(bf, 7, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim fontHucre As New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.NORMAL, BaseColor.WHITE)
 
             Dim secilenTarih As Date = dtpAySecici.Value
             Dim rezervasyonlar As List(Of RezervasyonBilgisi) = RezervasyonlariGetir(secilenTarih.Year, secilenTarih.Month)
@@ -156,7 +156,7 @@ Public Class FormPrintableCalendar
                     ' The PDF's column count is taken from the grid, not from the picker. The grid
                     ' must have been filled for the same month as dtpAySecici, or the day loop
                     ' below builds dates for the wrong month.
-                    Dim gunSutunMaxGenisligi As Integer = dgvTakvim.ColumnCount
+                    Dim sutunSayisi As Integer = dgvTakvim.ColumnCount
 
                     ' There are 18 rooms per page. With 40 rooms, pages start at indexes 0, 18 and
                     ' 36, and the last page has 4 rows.
@@ -166,11 +166,11 @@ Public Class FormPrintableCalendar
 
                         ' Colours restart on every page, so one guest can get different colours on
                         ' different pages.
-                        Dim ortaDonemRenkKodlari As New Dictionary(Of Integer, BaseColor)
+                        Dim musteriRenkleri As New Dictionary(Of Integer, BaseColor)
                         Dim renkSayaci As Integer = 0
 
 
-                        Dim table As New PdfPTable(gunSutunMaxGenisligi)
+                        Dim table As New PdfPTable(sutunSayisi)
                         table.WidthPercentage = 100
                         ' If a page's table splits, the day-number header row repeats.
                         table.HeaderRows = 1
@@ -179,7 +179,7 @@ Public Class FormPrintableCalendar
                         ' These are relative widths: room 2.5, each day 1.0. For a 31-day month
                         ' the total is 33.5, so the room column gets about 7.5% of the width.
                         sutunGenislikleri.Add(2.5F)
-                        For i As Integer = 1 To gunSutunMaxGenisligi - 1
+                        For i As Integer = 1 To sutunSayisi - 1
                             sutunGenislikleri.Add(1.0F)
                         Next
                         table.SetWidths(sutunGenislikleri.ToArray())
@@ -212,13 +212,13 @@ Public Class FormPrintableCalendar
                                 If rezervasyon IsNot Nothing Then
                                     Dim isim As String = IsmiKisalt(rezervasyon.MusteriAdi)
                                     ' Renk atamasını artık orta dönem listesine göre yap
-                                    If Not ortaDonemRenkKodlari.ContainsKey(rezervasyon.MusteriId) Then
-                                        ortaDonemRenkKodlari.Add(rezervasyon.MusteriId, renkListesi(renkSayaci))
+                                    If Not musteriRenkleri.ContainsKey(rezervasyon.MusteriId) Then
+                                        musteriRenkleri.Add(rezervasyon.MusteriId, renkListesi(renkSayaci))
                                         ' The palette cycles, so after 50 guests on a page the
                                         ' colours repeat.
                                         renkSayaci = (renkSayaci + 1) Mod renkListesi.Count
                                     End If
-                                    dataCell.BackgroundColor = ortaDonemRenkKodlari(rezervasyon.MusteriId)
+                                    dataCell.BackgroundColor = musteriRenkleri(rezervasyon.MusteriId)
                                     dataCell.Phrase = New Phrase(isim, fontMusteri)
                                 Else
                                     dataCell.Phrase = New Phrase("", fontGenel)
@@ -260,7 +260,7 @@ Public Class FormPrintableCalendar
         ' DataGridView'deki renk paletine benzer bir liste kullanıyoruz
         Dim renkListesi As List(Of Color) = GetGorselRenkListesi()
         ' Keyed by MusteriId, so all of one guest's bookings in the month share a colour.
-        Dim ortaDonemRenkKodlari As New Dictionary(Of Integer, Color) ' Renk atamasını burada tutacağız
+        Dim musteriRenkleri As New Dictionary(Of Integer, Color) ' Renk atamasını burada tutacağız
         Dim renkSayaci As Integer = 0
 
         ' The grid is rebuilt from scratch on each call, because the number of day columns changes
@@ -297,15 +297,15 @@ Public Class FormPrintableCalendar
 
                 If rezervasyon IsNot Nothing Then
                     ' Renk atamasını orta dönem listesine göre yapıyoruz
-                    If Not ortaDonemRenkKodlari.ContainsKey(rezervasyon.MusteriId) Then
-                        ortaDonemRenkKodlari.Add(rezervasyon.MusteriId, renkListesi(renkSayaci))
+                    If Not musteriRenkleri.ContainsKey(rezervasyon.MusteriId) Then
+                        musteriRenkleri.Add(rezervasyon.MusteriId, renkListesi(renkSayaci))
                         ' The screen palette has 16 entries and the PDF palette has 50. They agree
                         ' only on the first 13, and the two assign colours separately, so screen
                         ' and paper colours for a guest can differ.
                         renkSayaci = (renkSayaci + 1) Mod renkListesi.Count
                     End If
                     satir.Cells(gunIndex.ToString()).Value = IsmiKisalt(rezervasyon.MusteriAdi)
-                    satir.Cells(gunIndex.ToString()).Style.BackColor = ortaDonemRenkKodlari(rezervasyon.MusteriId)
+                    satir.Cells(gunIndex.ToString()).Style.BackColor = musteriRenkleri(rezervasyon.MusteriId)
                     satir.Cells(gunIndex.ToString()).Style.ForeColor = Color.Black
                     satir.Cells(gunIndex.ToString()).Style.Font = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
                     ' The tooltip carries the full name, while the cell shows only the shortened
@@ -385,12 +385,12 @@ Public Class FormPrintableCalendar
     Private Sub OdaSablonuPdfOlarakDisaAktar(odaId As Integer, odaAdi As String, tarih As Date, doluMu As Boolean)
         Try
             ' Fontları tanımla
-            Dim sistemFonTasarrufu As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-            Dim fontStandart As New iTextSharp.text.Font(sistemFonTasarrufu, 16, iTextSharp.text.Font.BOLD)
-            Dim fontGunAdlari As New iTextSharp.text.Font(sistemFonTasarrufu, 10, iTextSharp.text.Font.BOLD, BaseColor.WHITE)
-            Dim fontTarihNo As New iTextSharp.text.Font(sistemFonTasarrufu, 9, iTextSharp.text.Font.BOLD, BaseColor.GRAY)
-            Dim fontMusteriAdi As New iTextSharp.text.Font(sistemFonTasarrufu, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-            Dim fontNotlar As New iTextSharp.text.Font(sistemFonTasarrufu, 6, iTextSharp.text.Font.ITALIC, BaseColor.DarkGray)
+            Dim bf As BaseFont = BaseFont.CreateFont(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Fonts), "arial.ttf"), BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
+            Dim fontStandart As New iTextSharp.text.Font(bf, 16, iTextSharp.text.Font.BOLD)
+            Dim fontGunAdlari As New iTextSharp.text.Font(bf, 10, iTextSharp.text.Font.BOLD, BaseColor.WHITE)
+            Dim fontTarihNo As New iTextSharp.text.Font(bf, 9, iTextSharp.text.Font.BOLD, BaseColor.GRAY)
+            Dim fontMusteriAdi As New iTextSharp.text.Font(bf, 8, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+            Dim fontNotlar As New iTextSharp.text.Font(bf, 6, iTextSharp.text.Font.ITALIC, BaseColor.DarkGray)
 
             ' When doluMu is False this stays Nothing and every day cell shows only its number.
             Dim aylikRezervasyonlar As List(Of RezervasyonBilgisi) = Nothing

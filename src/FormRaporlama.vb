@@ -539,7 +539,7 @@ Public Class FormRaporlama
                     Dim setUrunTutar As New GunaBarDataset() With {.Label = "Toplam Tutar (TL)", .YFormat = "{0:C2}"}
                     Dim setUrunAdet As New GunaBarDataset() With {.Label = "Toplam Adet", .YFormat = "{0} Adet"}
 
-                    Dim renklerKesme As New List(Of Color) From {Color.FromArgb(52, 152, 219), Color.FromArgb(46, 204, 113), Color.FromArgb(231, 76, 60), Color.FromArgb(241, 196, 15), Color.FromArgb(155, 89, 182), Color.FromArgb(52, 73, 94), Color.FromArgb(26, 188, 156), Color.FromArgb(230, 126, 34), Color.FromArgb(149, 165, 166), Color.FromArgb(211, 84, 0)}
+                    Dim renkPaleti As New List(Of Color) From {Color.FromArgb(52, 152, 219), Color.FromArgb(46, 204, 113), Color.FromArgb(231, 76, 60), Color.FromArgb(241, 196, 15), Color.FromArgb(155, 89, 182), Color.FromArgb(52, 73, 94), Color.FromArgb(26, 188, 156), Color.FromArgb(230, 126, 34), Color.FromArgb(149, 165, 166), Color.FromArgb(211, 84, 0)}
 
                     ' Sadece Top 10
                     Dim sayac As Integer = 0
@@ -554,7 +554,7 @@ Public Class FormRaporlama
                         ' With at most ten rows and ten colours the Mod never wraps; it only
                         ' matters if the Take limit is raised. Each quantity bar uses its amount
                         ' bar's colour at alpha 150.
-                        Dim renk As Color = renklerKesme(sayac Mod renklerKesme.Count)
+                        Dim renk As Color = renkPaleti(sayac Mod renkPaleti.Count)
                         setUrunTutar.FillColors.Add(renk)
                         setUrunAdet.FillColors.Add(Color.FromArgb(150, renk))
                         sayac += 1
@@ -893,8 +893,8 @@ Public Class FormRaporlama
 
             ' Başlık
             Dim raporAdi As String = If(cmbRaporTuru.SelectedItem IsNot Nothing, cmbRaporTuru.SelectedItem.ToString(), "Rapor")
-            Dim ozelAd As New Paragraph(raporAdi, baslikFont) With {.Alignment = Element.ALIGN_CENTER, .SpacingAfter = 5}
-            document.Add(ozelAd)
+            Dim baslik As New Paragraph(raporAdi, baslikFont) With {.Alignment = Element.ALIGN_CENTER, .SpacingAfter = 5}
+            document.Add(baslik)
 
             Dim altBaslik As New Paragraph($"Tarih Aralığı: {dtpBaslangic.Value:dd MMMM yyyy} - {dtpBitis.Value:dd MMMM yyyy}", altBaslikFont) With {.Alignment = Element.ALIGN_CENTER, .SpacingAfter = 20}
             document.Add(altBaslik)

@@ -280,14 +280,14 @@ Partial Public Class FormRestoran
 
         Dim anaMasaAdi As String = GetMasaCaption(FindMasaIconById(Me.kaynakMasaIdForEylem))
         ' The list holds only the added tables, never the main table.
-        Dim secilenMisafirSayisi As Integer = Me._secilenGrupMasalari.Count
+        Dim secilenMasaSayisi As Integer = Me._secilenGrupMasalari.Count
         Dim mesaj As String
 
         Select Case Me.suankiEylemModu
             Case EylemModu.MasaGruplaHedefSeciyor
                 ' With zero tables picked, the confirm creates a bill for the main table alone.
-                If secilenMisafirSayisi > 0 Then
-                    mesaj = $"'{anaMasaAdi}' masasını ana masa yapıp, seçtiğiniz diğer {secilenMisafirSayisi} masayı bu gruba bağlamak istediğinizden emin misiniz?"
+                If secilenMasaSayisi > 0 Then
+                    mesaj = $"'{anaMasaAdi}' masasını ana masa yapıp, seçtiğiniz diğer {secilenMasaSayisi} masayı bu gruba bağlamak istediğinizden emin misiniz?"
                 Else
                     mesaj = $"'{anaMasaAdi}' masası için (başka masa seçilmeden) yeni bir adisyon açmak istediğinizden emin misiniz?"
                 End If
@@ -314,7 +314,7 @@ Partial Public Class FormRestoran
 
             Case EylemModu.GrupRezervasyonHedefSeciyor
                 ' Counts the main table too. Example: 2 picked tables gives 3.
-                Dim toplamMasaSayisi As Integer = secilenMisafirSayisi + 1
+                Dim toplamMasaSayisi As Integer = secilenMasaSayisi + 1
                 mesaj = $"'{anaMasaAdi}' dahil toplam {toplamMasaSayisi} masa için grup rezervasyonu oluşturulacak. Onaylıyor musunuz?"
 
                 Dim onaySonucu As DialogResult = MesajModulu.GosterOnayMesaji(mesaj, "Grup Rezervasyon Onayı", MesajModulu.MesajTipi.Soru)
@@ -367,7 +367,7 @@ Partial Public Class FormRestoran
         Dim masaIcon = FindMasaIconById(masaId)
         If masaIcon Is Nothing Then Return
 
-        Dim nyDurum As Integer = yonetici.MasaDurumuHesapla(masaId)
+        Dim yeniDurum As Integer = yonetici.MasaDurumuHesapla(masaId)
 
         Dim pb As Guna.UI2.WinForms.Guna2PictureBox = Nothing
         For Each ctrl As Control In masaIcon.Controls
@@ -378,7 +378,7 @@ Partial Public Class FormRestoran
         Next
 
         If pb IsNot Nothing Then
-            pb.Image = MasaIkonuSec(nyDurum)
+            pb.Image = MasaIkonuSec(yeniDurum)
         End If
     End Sub
 

@@ -63,21 +63,21 @@ Partial Public Class FormRestoran
                 pbRezervasyonYok.Visible = False
                 TlpRezervasyonBilgileri.Visible = True
                 lblAdisyonToplam.Text = $"{0D.ToString("C2")}"
-                Dim rezervasyonDT As DataRow = yonetici.GelecekAktifRezervasyonGetir(masaId)
+                Dim rezervasyon As DataRow = yonetici.GelecekAktifRezervasyonGetir(masaId)
                 ' With no upcoming reservation row, the reservation table stays visible and its
                 ' labels keep their earlier text.
-                If rezervasyonDT Is Nothing Then Return
+                If rezervasyon Is Nothing Then Return
 
-                lblRezervasyonAdSoyad.Text = rezervasyonDT("AdSoyad").ToString()
-                lblRezervasyonTelefon.Text = rezervasyonDT("Telefon").ToString()
-                lblRezervasyonKisiSayisi.Text = rezervasyonDT("KisiSayisi").ToString() & " Kişi"
+                lblRezervasyonAdSoyad.Text = rezervasyon("AdSoyad").ToString()
+                lblRezervasyonTelefon.Text = rezervasyon("Telefon").ToString()
+                lblRezervasyonKisiSayisi.Text = rezervasyon("KisiSayisi").ToString() & " Kişi"
 
-                Dim baslangic = Convert.ToDateTime(rezervasyonDT("Baslangic"))
-                Dim bitis = Convert.ToDateTime(rezervasyonDT("Bitis"))
+                Dim baslangic = Convert.ToDateTime(rezervasyon("Baslangic"))
+                Dim bitis = Convert.ToDateTime(rezervasyon("Bitis"))
                 lblRezervasyonSaatAraligi.Text = $"{baslangic:dd.MM.yyyy HH:mm}"
 
 
-                Dim notu As String = rezervasyonDT("Not").ToString().Trim()
+                Dim notu As String = rezervasyon("Not").ToString().Trim()
                 If Not String.IsNullOrWhiteSpace(notu) Then
                     lblRezervasyonNotu.Text = "Not: " & notu
                     lblRezervasyonNotu.Visible = True

@@ -187,8 +187,8 @@ Partial Public Class FormRezervasyon
 
     Private Function GetMevcutOneriIdleri() As List(Of Integer)
         Dim mevcutOneriler As New List(Of Integer)
-        For Each span In flpHizliUrunler.Controls.OfType(Of Panel)()
-            Dim pb = span.Controls.OfType(Of PictureBox)().FirstOrDefault()
+        For Each pnl In flpHizliUrunler.Controls.OfType(Of Panel)()
+            Dim pb = pnl.Controls.OfType(Of PictureBox)().FirstOrDefault()
             ' The Help cursor is the only marker of a suggestion tile. Tag holds the UrunId set in
             ' UrunPaneliOlustur.
             If pb IsNot Nothing AndAlso pb.Cursor = Cursors.Help Then

@@ -935,7 +935,7 @@ Public Class FormRezervasyonEkle
             Next
 
             ' 2. Yetişkin+Çocuk toplamını say ve kapasite kontrolü yap
-            Dim toplamYatakliKapasite_anlik As Integer = anlikYetiskinSayisi + anlikCocukSayisi
+            Dim anlikYatakliKisiSayisi As Integer = anlikYetiskinSayisi + anlikCocukSayisi
             Dim yeniUyeKategorisi = musteriKategorisiAl(yeniUye)
 
             ' Babies are checked only against the crib capacity. If that capacity is 0, no baby
@@ -946,7 +946,7 @@ Public Class FormRezervasyonEkle
                     Return
                 End If
             Else ' Çocuk veya Yetişkin
-                If toplamYatakliKapasite_anlik >= _odaKapasitesi_YetiskinCocuk Then
+                If anlikYatakliKisiSayisi >= _odaKapasitesi_YetiskinCocuk Then
                     MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, $"Oda yatak kapasitesi ({_odaKapasitesi_YetiskinCocuk}) dolu. '{yeniUye.AdSoyad}' eklenemedi.")
                     Return ' Yatak kapasitesi dolduysa ekleme yapma ve çık.
                 End If

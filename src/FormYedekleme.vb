@@ -96,9 +96,9 @@ Public Class FormYedekleme
 
         ' Item order is what the stored index means, so the saved indexes must stay within 0 to 4,
         ' or -1 for none; a larger value throws when assigned to SelectedIndex.
-        Dim orn As String() = {"Her 1 Dakikada Bir", "Her Saat", "Her 4 Saatte Bir", "Her 12 Saatte Bir", "Günde Bir Kez"}
-        cmbYerelAralik.Items.AddRange(orn)
-        cmbDriveAralik.Items.AddRange(orn)
+        Dim aralikSecenekleri As String() = {"Her 1 Dakikada Bir", "Her Saat", "Her 4 Saatte Bir", "Her 12 Saatte Bir", "Günde Bir Kez"}
+        cmbYerelAralik.Items.AddRange(aralikSecenekleri)
+        cmbDriveAralik.Items.AddRange(aralikSecenekleri)
         switchOtomatikYerel.Checked = My.Settings.OtomatikYerelYedekAktif
         cmbYerelAralik.SelectedIndex = My.Settings.YerelYedekAralikIndex
         lblSonYedekleme.Text = $"Son Yerel Yedek: {My.Settings.SonYedeklemeTarihi}"
@@ -239,7 +239,7 @@ Public Class FormYedekleme
 
     Public Async Function SadeceDriveYedekYap(showSuccessMessage As Boolean) As Task
         ' Stays empty until the temp path is set, so Finally knows there is nothing to delete.
-        Dim gectiBi_sonYedekYolu As String = ""
+        Dim geciciYedekYolu As String = ""
         Try
             If driveService Is Nothing Then
                 driveService = Await GoogleDriveHelper.ConnectToDrive()
@@ -259,11 +259,11 @@ Public Class FormYedekleme
             Dim yedekAdi = $"{Path.GetFileNameWithoutExtension(DB_ADI)}_{zaman}.db"
 
             ' Geçici dosyayı işletim sisteminin geçici klasöründe oluştur.
-            gectiBi_sonYedekYolu = Path.Combine(Path.GetTempPath(), yedekAdi)
+            geciciYedekYolu = Path.Combine(Path.GetTempPath(), yedekAdi)
             ' The upload reads this temp copy, not the database file itself.
-            File.Copy(veritabaniYolu, gectiBi_sonYedekYolu, True)
+            File.Copy(veritabaniYolu, geciciYedekYolu, True)
 
-            Await GoogleDriveHelper.UploadToGoogleDrive(driveService, gectiBi_sonYedekYolu, showSuccessMessage)
+            Await GoogleDriveHelper.UploadToGoogleDrive(driveService, geciciYedekYolu, showSuccessMessage)
 
         Catch ex As Exception
             If showSuccessMessage Then
@@ -273,9 +273,9 @@ Public Class FormYedekleme
         Finally
             ' Temizlik İşlemi
             ' Geçici yedek dosyası varsa, görev ne olursa olsun silinir.
-            If Not String.IsNullOrEmpty(gectiBi_sonYedekYolu) AndAlso File.Exists(gectiBi_sonYedekYolu) Then
+            If Not String.IsNullOrEmpty(geciciYedekYolu) AndAlso File.Exists(geciciYedekYolu) Then
                 ' Runs whether the upload succeeded, failed or threw.
-                File.Delete(gectiBi_sonYedekYolu)
+                File.Delete(geciciYedekYolu)
             End If
         End Try
     End Function

@@ -28,8 +28,8 @@ Public Class FrmYukleniyorGuna2
 
         ' If the shadow cannot be attached, the window is shown without it.
         Try
-            Dim _ess = New Guna2ShadowForm()
-            _ess.SetShadowForm(Me)
+            Dim golge = New Guna2ShadowForm()
+            golge.SetShadowForm(Me)
         Catch
         End Try
 

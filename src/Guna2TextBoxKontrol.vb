@@ -256,11 +256,11 @@ Public Class Guna2TextBoxKontrol
         Dim digits = tckn.Select(Function(c) CInt(Char.GetNumericValue(c))).ToArray()
         ' Sums the 1st, 3rd, 5th, 7th and 9th digits. The next line sums the 2nd, 4th, 6th and
         ' 8th.
-        Dim ilkDokuz = digits(0) + digits(2) + digits(4) + digits(6) + digits(8)
-        Dim sonuncuDokuz = digits(1) + digits(3) + digits(5) + digits(7)
+        Dim tekHanelerToplami = digits(0) + digits(2) + digits(4) + digits(6) + digits(8)
+        Dim ciftHanelerToplami = digits(1) + digits(3) + digits(5) + digits(7)
         ' VB's Mod keeps the sign of the dividend, so adding 10 and taking Mod again keeps the
         ' result between 0 and 9. For sums of 5 and 40: 35 − 40 = −5, which becomes 5.
-        Dim ilkKontrolDigit = ((ilkDokuz * 7 - sonuncuDokuz) Mod 10 + 10) Mod 10
+        Dim ilkKontrolDigit = ((tekHanelerToplami * 7 - ciftHanelerToplami) Mod 10 + 10) Mod 10
         ' The 11th digit must equal the sum of the first ten digits modulo 10. For 10000000146:
         ' 2·7 − 0 = 14, giving 4, which matches the 10th digit; the first ten digits sum to 6,
         ' which matches the 11th.

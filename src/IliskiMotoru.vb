@@ -61,12 +61,12 @@ Public Module IliskiMotoru
         ' Iliski is a Structure, so FirstOrDefault returns a default value whose Yakinlik is
         ' Nothing when nothing matches. The IsNullOrEmpty test is what tells a found relation from
         ' no match.
-        Dim dogrudanDev = tumIliskiler.FirstOrDefault(Function(i) i.KaynakId = kaynakId AndAlso i.HedefId = hedefId)
-        If Not String.IsNullOrEmpty(dogrudanDev.Yakinlik) Then
+        Dim dogrudanIleri = tumIliskiler.FirstOrDefault(Function(i) i.KaynakId = kaynakId AndAlso i.HedefId = hedefId)
+        If Not String.IsNullOrEmpty(dogrudanIleri.Yakinlik) Then
             ' A stored generic "Kardeşi" is narrowed by the target's gender. Other stored terms
             ' are returned as they are.
             Dim hedefCinsiyet As String = If(_uyeMap.ContainsKey(hedefId), _uyeMap(hedefId).Cinsiyet, "")
-            Return YakinligiNetlestir(dogrudanDev.Yakinlik, hedefCinsiyet)
+            Return YakinligiNetlestir(dogrudanIleri.Yakinlik, hedefCinsiyet)
         End If
 
         Dim dogrudanTers = tumIliskiler.FirstOrDefault(Function(i) i.KaynakId = hedefId AndAlso i.HedefId = kaynakId)
@@ -81,8 +81,8 @@ Public Module IliskiMotoru
         ' Outgoing stored relations are tried before incoming ones, each in stored order. The
         ' first path whose rule gives a result wins, so when several paths exist, row order
         ' decides the answer.
-        For Each iliskiAzmm In tumIliskiler.Where(Function(i) i.KaynakId = kaynakId)
-            Dim aradakiUyeId As Integer = iliskiAzmm.HedefId
+        For Each gidenIliski In tumIliskiler.Where(Function(i) i.KaynakId = kaynakId)
+            Dim aradakiUyeId As Integer = gidenIliski.HedefId
             ' Backtracking: the intermediate member is marked before recursing and unmarked only
             ' when the path fails. This blocks cycles along the current path but lets a member be
             ' reused on other branches.
@@ -94,15 +94,15 @@ Public Module IliskiMotoru
                     ' The composition reads as "source to intermediate" plus "intermediate to
                     ' target". For example, "Babası" then "Erkek Kardeşi" gives "Amca". An empty
                     ' result means no rule applies, and the loop goes on to the next path.
-                    Dim cikarsanmisYakinlik As String = KuralaGoreYakinlikGetir(iliskiAzmm.Yakinlik, ara_hedef_yakinlik, hedefUyeCinsiyet)
+                    Dim cikarsanmisYakinlik As String = KuralaGoreYakinlikGetir(gidenIliski.Yakinlik, ara_hedef_yakinlik, hedefUyeCinsiyet)
                     If Not String.IsNullOrEmpty(cikarsanmisYakinlik) Then Return cikarsanmisYakinlik
                 End If
                 ziyaretEdilenler.IntersectWith(oncekiZiyaretler)
             End If
         Next
 
-        For Each iliskiAzterHedef In tumIliskiler.Where(Function(i) i.HedefId = kaynakId)
-            Dim aradakiUyeId As Integer = iliskiAzterHedef.KaynakId
+        For Each gelenIliski In tumIliskiler.Where(Function(i) i.HedefId = kaynakId)
+            Dim aradakiUyeId As Integer = gelenIliski.KaynakId
             If Not ziyaretEdilenler.Contains(aradakiUyeId) Then
                 Dim oncekiZiyaretler As New HashSet(Of Integer)(ziyaretEdilenler)
                 ziyaretEdilenler.Add(aradakiUyeId)
@@ -113,7 +113,7 @@ Public Module IliskiMotoru
                     ' An incoming relation is stored as intermediate to source. It is reversed
                     ' first, using the intermediate's gender, so it reads as source to
                     ' intermediate before being combined.
-                    cikarsanmisYakinlik = KuralaGoreYakinlikGetir(TersIliskiyiBul(iliskiAzterHedef.Yakinlik, aradakiUyeCinsiyet), ara_hedef_yakinlik, hedefUyeCinsiyet)
+                    cikarsanmisYakinlik = KuralaGoreYakinlikGetir(TersIliskiyiBul(gelenIliski.Yakinlik, aradakiUyeCinsiyet), ara_hedef_yakinlik, hedefUyeCinsiyet)
                     If Not String.IsNullOrEmpty(cikarsanmisYakinlik) Then Return cikarsanmisYakinlik
                 End If
                 ziyaretEdilenler.IntersectWith(oncekiZiyaretler)
