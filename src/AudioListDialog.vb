@@ -115,7 +115,7 @@ Public Class OdaDurumAnalizcisi
 
         Try
             Using conn = VeriTabani.BaglantiAc()
-                ' GÜNCELLEME 1: Veritabanı sorgusu, ayrılanlarının odasını hala "Dolu" göstermesini engellemek için düzeltildi.
+                ' Veritabanı sorgusu, ayrılanların odasını "Dolu" göstermez.
                 Dim sorgu As String = "SELECT R.RezId, M.AdSoyad, R.GirisTarihi, R.CikisTarihi, R.CheckInYapildi, R.Durum, R.YetiskinSayisi, R.CocukSayisi, R.BebekSayisi FROM Rezervasyonlar R INNER JOIN Musteriler M ON R.MusteriId = M.MusteriId WHERE R.OdaId = @odaId AND ( (R.Durum = @aktifDurum AND ((date(R.GirisTarihi) = date(@bugun)) OR (date(R.CikisTarihi) = date(@bugun)) OR (date(R.GirisTarihi) < date(@bugun) AND date(R.CikisTarihi) > date(@bugun)))) OR (R.Durum = @temizlikDurum) )"
 
                 Using cmd As New SQLiteCommand(sorgu, conn)
@@ -248,11 +248,11 @@ Public Class OdaDurumAnalizcisi
             sonuc.BebekSayisi = 0
         End If
 
-        ' GÜNCELLEME 2: "Hesap Kapanmamış" durumu için veritabanı kontrolü
+        ' "Hesap Kapanmamış" durumu için veritabanı kontrolü
         If sonuc.AnaDurum = Form1.OdaDurumu.Bos Then
             Try
                 Using conn = VeriTabani.BaglantiAc()
-                    ' GÜNCELLEME: Sorguya R.GirisTarihi ve kişi sayılarını seçmek için eklendi.
+                    ' Sorgu R.GirisTarihi ve kişi sayılarını da seçer.
                     Dim sorgu As String = "SELECT R.RezId, M.AdSoyad, R.CikisTarihi, R.CheckInYapildi, R.GirisTarihi, R.YetiskinSayisi, R.CocukSayisi, R.BebekSayisi FROM Rezervasyonlar R JOIN Musteriler M ON R.MusteriId = M.MusteriId WHERE R.OdaId = @odaId AND date(R.CikisTarihi) < date(@bugun) AND R.Durum = @aktifDurum ORDER BY R.CikisTarihi DESC LIMIT 1"
                     Using cmd As New SQLiteCommand(sorgu, conn)
                         cmd.Parameters.AddWithValue("@odaId", odaId)
@@ -265,14 +265,12 @@ Public Class OdaDurumAnalizcisi
                                 sonuc.RezId = CInt(reader("RezId"))
                                 sonuc.MusteriAdi = reader("AdSoyad").ToString()
                                 sonuc.CikisTarihi = CDate(reader("CikisTarihi"))
-                                ' --- YENİ EKLENEN SATIRLAR ---
                                 ' Veritabanından gelen bilgileri nesneye ata
                                 sonuc.GirisTarihi = CDate(reader("GirisTarihi"))
                                 sonuc.CheckInYapildi = Convert.ToBoolean(reader("CheckInYapildi"))
                                 sonuc.YetiskinSayisi = CInt(reader("YetiskinSayisi"))
                                 sonuc.CocukSayisi = CInt(reader("CocukSayisi"))
                                 sonuc.BebekSayisi = CInt(reader("BebekSayisi"))
-                                ' --- BİTTİ ---
                             End If
                         End Using
                     End Using

@@ -440,7 +440,7 @@ Partial Public Class Form1
     Private Function GetOdaIdForActiveMusteri(musteriId As Integer) As Integer
         Try
             Using connection As SQLiteConnection = VeriTabani.BaglantiAc()
-                ' Bu sorgu, artık Konaklayanlar tablosunu da hesaba katar.
+                ' Bu sorgu, Konaklayanlar tablosunu da hesaba katar.
                 ' 1. Ana müşteri (Rezervasyonlar.MusteriId) olarak bulunuyor mu?
                 ' 2. VEYA Eşlik eden (Konaklayanlar.MusteriId) olarak bulunuyor mu?
                 Dim sql = $"

@@ -7,7 +7,6 @@ Public Class FormAdisyon
     Private yonetici As New RestoranYoneticisi()
     Private _masaId As Integer
     Private _adisyonId As Integer = -1
-    ' Object yerine spesifik Guna2Button türü
     Private _seciliKategoriButonu As Guna2Button = Nothing
 
     ' --- FONT NESNELERİ ---

@@ -18,7 +18,7 @@ Public Class FormEfektSecimi
     Private suAnCalanEfektAdi As String = ""
     Private seciliEfektPanel As Panel = Nothing
     Private _emojiFont As Font
-    ' ADIM 18: EMOJİLERİN GÜZEL GÖRÜNMESİ İÇİN
+    ' EMOJİLERİN GÜZEL GÖRÜNMESİ İÇİN
     ''' <summary>
     ''' Form ilk yüklendiğinde çalışır, "kayıt defterini" okur.
     ''' </summary>
@@ -30,7 +30,7 @@ Public Class FormEfektSecimi
             Exit Sub
         End If
 
-        ' ADIM 18: EMOJİ FONTUNU OLUŞTUR (POZİSYON DÜZELTMESİ İÇİN)
+        ' EMOJİ FONTUNU OLUŞTUR
         ' Not: Font büyüklüğünü 9'dan 13'e çıkararak emojiyi panelde aşağı indiriyoruz.
         _emojiFont = New Font("Segoe UI Emoji", 13, FontStyle.Regular)
 
@@ -45,13 +45,13 @@ Public Class FormEfektSecimi
             EfektPaneliOlustur(efektAdi)
         Next
 
-        ' Adım 16.4: Akıllı İpuçlarını Yükle
+        ' Akıllı İpuçlarını Yükle
         ToolTipYoneticisi.Yukle("tooltips.json")
         IpuclariniYapilandir()
     End Sub
 
     ''' <summary>
-    ''' Adım 16.7: Akıllı İpuçlarını Yükler ve Uygular
+    ''' Akıllı İpuçlarını Yükler ve Uygular
     ''' </summary>
     Private Sub IpuclariniYapilandir()
         If Guna2HtmlToolTip1 Is Nothing Then
@@ -89,7 +89,7 @@ Public Class FormEfektSecimi
         chk.Width = 40
         ' The checkbox Tag is what btnTamam_Click collects into SonSecimler.
         chk.Tag = efektAdi
-        ' ADIM 16.8: Checkbox İpucunu Ayarla
+        ' Checkbox İpucunu Ayarla
         If Guna2HtmlToolTip1 IsNot Nothing Then
             Guna2HtmlToolTip1.SetToolTip(chk, "<b>Seçim</b><br/>Bu efekti panele eklemek için işaretleyin.")
         End If
@@ -105,10 +105,10 @@ Public Class FormEfektSecimi
         btnDinle.Dock = DockStyle.Right
         btnDinle.Width = 40
         btnDinle.Tag = efektAdi
-        ' ADIM 18: EMOJİ FONTUNU UYGULA
+        ' EMOJİ FONTUNU UYGULA
         btnDinle.Font = _emojiFont
         btnDinle.ForeColor = Color.RoyalBlue
-        ' ADIM 16.8: Dinle Butonu İpucunu Ayarla
+        ' Dinle Butonu İpucunu Ayarla
         If Guna2HtmlToolTip1 IsNot Nothing Then
             Guna2HtmlToolTip1.SetToolTip(btnDinle, "<b>Önizleme</b><br/>Sesi dinlemek veya durdurmak için tıklayın.")
         End If

@@ -72,7 +72,7 @@ Partial Public Class FormGunlukTakvim
                     AddHandler _ctx.Items.Add("Temizlik Yapıldı mı? (Odayı Aç)").Click, Sub(s, ev) MarkRoomAsCleanedFromCalendar(cell.RezId, odaId)
 
                     ' ─────────────────────────────────────────────────────────────
-                    '  YENİ: Temizlik Bekleyen Odada Geçmiş Detayı Gösterme
+                    '  Temizlik Bekleyen Odada Geçmiş Detayı Gösterme
                     ' ─────────────────────────────────────────────────────────────
                     _ctx.Items.Add(New ToolStripSeparator())
                     AddHandler _ctx.Items.Add("Geçmiş Rezervasyon Detayı").Click, Sub(s, ev) OpenRezervasyonDetayForm(cell.RezId, odaId)
@@ -440,9 +440,7 @@ Partial Public Class FormGunlukTakvim
 
             If ryTemizlik.TemizlikTamamlandi(rezId) Then
 
-                ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                 MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
-                ' ------------------------------------
 
                 PreloadWindow()
                 pnlTakvim.Invalidate()
@@ -514,9 +512,7 @@ Partial Public Class FormGunlukTakvim
                     ' message and no notification.
                     If cmd.ExecuteNonQuery() > 0 Then
 
-                        ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                         MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
-                        ' ------------------------------------
                         PreloadWindow()
                         pnlTakvim.Invalidate()
 
@@ -549,9 +545,7 @@ Partial Public Class FormGunlukTakvim
                     cmd.Parameters.AddWithValue("@rezId", rezId)
                     If cmd.ExecuteNonQuery() > 0 Then
 
-                        ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                         MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
-                        ' ------------------------------------
                         PreloadWindow()
                         pnlTakvim.Invalidate()
 
@@ -622,7 +616,7 @@ Partial Public Class FormGunlukTakvim
         Else
             ' 3. STANDART ÇIKIŞ (Planlanan çıkış bugün veya geçmişte ise)
             If ry.Kapat(rezId) Then
-                ' UpdateCheckOut yerine kullanılan normal kapatma metodu
+                ' Normal kapatma metodu
                 basariliMi = True
             Else
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Hata", "Check-out işlemi sırasında bir hata oluştu. Finansal kayıtlar işlenemedi.")
@@ -655,9 +649,7 @@ Partial Public Class FormGunlukTakvim
                     cmd.Parameters.AddWithValue("@rezId", rezId)
                     If cmd.ExecuteNonQuery() > 0 Then
 
-                        ' --- YENİ EKLENEN GÜVENLİK HAMLESİ ---
                         MainEventHub.Instance.OnOdaDurumuDegisti(New List(Of Integer) From {odaId})
-                        ' ------------------------------------
                         PreloadWindow()
                         pnlTakvim.Invalidate()
 

@@ -18,7 +18,6 @@ Public Class FormJandarmaRaporu
         IpuclariniYapilandir()
     End Sub
 
-    ' DESIGNER'IN BOZMUS OLABILECEGI SATIRLARI ELLE DUZELT
     Private Sub IpuclariniYapilandir()
         ' These settings are reapplied in code because the designer may overwrite them.
         If Guna2HtmlToolTip1 IsNot Nothing Then

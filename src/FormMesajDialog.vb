@@ -44,7 +44,7 @@ Public Class FormMesajDialog
         ' The message text is always black, whatever colours were set.
         Me.lblMesaj.ForeColor = Color.Black
 
-        ' Önemli düzeltme: Görünüm güncelleştirmeyi askıya al
+        ' Görünüm güncelleştirmeyi askıya al
         Me.SuspendLayout()
 
         ' Lbl mesajın yüksekliğini ayarlayın - FormMesajDialog için daha küçük değerler kullanın
@@ -55,7 +55,7 @@ Public Class FormMesajDialog
         Dim textSize As Size = TextRenderer.MeasureText(lblMesaj.Text, lblMesaj.Font, New Size(clientWidth, Integer.MaxValue), TextFormatFlags.WordBreak)
         Dim messageHeight As Integer = textSize.Height + 10 ' Daha az padding
 
-        ' Önemli düzeltme: Form boyutlarını düzgün güncelle
+        ' Form boyutlarını güncelle
         If messageHeight > Me.lblMesaj.Height Then
             ' The window only grows, never shrinks. For example, a 90-high label with text
             ' measuring 120 gives 130, so the panel and form each grow by 40.
@@ -109,7 +109,7 @@ Public Class FormMesajDialog
 
         End Select
 
-        ' Önemli düzeltme: Görünüm güncellemeyi tekrar etkinleştir
+        ' Görünüm güncellemeyi tekrar etkinleştir
         Me.ResumeLayout(True)
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class FormMusteriKayit
 #Region "Kontroller"
 #End Region
 
-#Region "Toplam Müşteri Sayısı Güncelleme (YENİ)"
+#Region "Toplam Müşteri Sayısı Güncelleme"
 
     ''' <summary>
     ''' Form üzerinde listelenen mevcut müşteri sayısını gösteren etiketi günceller.

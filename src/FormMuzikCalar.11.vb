@@ -1,6 +1,6 @@
 Imports NAudio.Wave
 Imports System.ComponentModel
-Imports System.Reflection ' Reflection kütüphanesi eklendi
+Imports System.Reflection
 
 Partial Public Class FormMuzikCalar
     Inherits Form
@@ -52,9 +52,9 @@ Partial Public Class FormMuzikCalar
 
 #End Region
 
-#Region "Plak Seçimi Düzeltmesi"
+#Region "Plak Seçimi"
 
-    ' 3. Menü Oluşturma Fonksiyonu
+    ' Menü Oluşturma Fonksiyonu
     Private Sub HazirlaPikapMenu()
         ' -- IŞIK RENKLERİ ANA MENÜSÜ --
         Dim menuIsikRenkleri As New ToolStripMenuItem("Deck A - Işık Rengi")

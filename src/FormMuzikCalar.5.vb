@@ -91,7 +91,6 @@ Partial Public Class FormMuzikCalar
             sonrakiIndex = 0 ' Listenin sonu, başa dön
         End If
 
-        ' Yeni fonksiyonumuzu çağırıyoruz
         OynatSarkiA(sonrakiIndex, 1.0F)
     End Sub
     Private Sub OynatSonrakiSarkiB(Optional manuelGecis As Boolean = False)
@@ -100,7 +99,6 @@ Partial Public Class FormMuzikCalar
         If sonrakiIndex >= muzikYollariSag.Count Then
             sonrakiIndex = 0 ' Listenin sonu, başa dön
         End If
-        ' Yeni fonksiyonumuzu çağırıyoruz
         OynatSarkiB(sonrakiIndex, 1.0F)
     End Sub
     Private Sub deckA_PlaybackStopped(sender As Object, e As NAudio.Wave.StoppedEventArgs)

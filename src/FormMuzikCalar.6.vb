@@ -33,7 +33,7 @@ Partial Public Class FormMuzikCalar
             Return
         End If
 
-        ' Görselleştirmeyi çizmek için orijinal mantığı yürüt
+        ' Görselleştirmeyi çiz
         Dim aDeckCalıyor As Boolean = (deckA IsNot Nothing AndAlso deckA.PlaybackState = PlaybackState.Playing)
         Dim bDeckCalıyor As Boolean = (deckB IsNot Nothing AndAlso deckB.PlaybackState = PlaybackState.Playing)
 
@@ -210,7 +210,7 @@ Partial Public Class FormMuzikCalar
                 End Using
 
 
-                ' --- Parlak Işınlar (Yeni Enerji Değerleriyle) ---
+                ' --- Parlak Işınlar ---
                 For i As Integer = 0 To fftLength - 1
                     ' The 1.5 power packs more beams into the low bins: beam 0 reads bin 1, beam
                     ' 35 reads bin 142 and beam 69 reads bin 392.
@@ -420,7 +420,7 @@ Partial Public Class FormMuzikCalar
                 Dim trebleBars = 12        ' Tiz bölgesindeki çubuk sayısı
                 Dim midBars = fftLength - bassBars - trebleBars
 
-                ' Frekans aralıklarını tanımla (Öncekiyle aynı)
+                ' Frekans aralıklarını tanımla
                 Dim frequencyResolution = 44100.0F / 2 / 1024
                 Dim subBassEndFrequency = 200.0F
                 Dim bassEndFrequency = 200.0F
@@ -441,7 +441,7 @@ Partial Public Class FormMuzikCalar
                     Dim magnitude As Single = 0
                     Dim startIndex As Integer = 0
 
-                    ' Frekans aralığına göre büyüklüğü bul ve büyüt (Öncekiyle aynı mantık)
+                    ' Frekans aralığına göre büyüklüğü bul ve büyüt
                     If i < bassBars Then ' Bass bölgesi
                         Dim t1 As Integer = i
                         Dim startFreq As Integer = 1
@@ -1058,8 +1058,8 @@ Partial Public Class FormMuzikCalar
                     Dim barX = centerX + maxRadius * CSng(Math.Cos(angleRad))
                     Dim barY = centerY + maxRadius * CSng(Math.Sin(angleRad))
 
-                    ' Yeni parlaklık hesaplama mantığı:
-                    Dim progress = CSng(barCount - i + 1) / (barCount + 1) ' Daha sağlam bir oran
+                    ' Parlaklık hesabı:
+                    Dim progress = CSng(barCount - i + 1) / (barCount + 1)
                     ' progress runs from 1/7 at i = 6 to 1 at i = 0. That gives a radius from 5 +
                     ' 20/7 ≈ 7.9 to 25, and alpha from 36 to 255.
                     Dim dotDiameter = 5 + (20 * progress)

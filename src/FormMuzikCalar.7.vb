@@ -4,9 +4,6 @@ Imports System.Windows.Forms
 Partial Public Class FormMuzikCalar
     Inherits System.Windows.Forms.Form
 
-    ' --- YENİ EKLENEN: Sistem Nesneleri (Refactoring) ---
-    ' Bu nesnelere iki dosyadan da erişilmesi gerektiği için tanımları buraya aldık.
-    ' Artık Global olarak bu sınıfın içinde yaşıyorlar.
     ' Equalizer için Görsel Tip Değişkenleri
     ''' <summary>
     ''' Paints deck A's preview box on every invalidate, so it must stay cheap and never assume FFT

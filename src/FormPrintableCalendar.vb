@@ -34,12 +34,10 @@ Public Class FormPrintableCalendar
         dtpAySecici.Value = DateTime.Now
         TakvimiDoldur()
 
-        ' === YENİ EKLENEN KISIM START ===
         ' ToolTip verilerini JSON'dan yükle
         ToolTipYoneticisi.Yukle("tooltips.json")
         ' Bu formdaki ipuçlarını yapılandır
         IpuclariniYapilandir()
-        ' === YENİ EKLENEN KISIM END ===
     End Sub
 
     Private Sub IpuclariniYapilandir()
@@ -76,7 +74,7 @@ Public Class FormPrintableCalendar
             Return
         End If
 
-        ' Yeni bir tane, daha basit diyalog penceresi oluşturuyoruz
+        ' Oda seçim diyaloğunu oluştur
         Using frm As New Form With {
         .Text = "Oda Takvimi Yazdır",
         .Size = New Size(350, 200),
@@ -211,7 +209,7 @@ Public Class FormPrintableCalendar
                                 Dim dataCell As New PdfPCell()
                                 If rezervasyon IsNot Nothing Then
                                     Dim isim As String = IsmiKisalt(rezervasyon.MusteriAdi)
-                                    ' Renk atamasını artık orta dönem listesine göre yap
+                                    ' Renk atamasını müşteri renk listesine göre yap
                                     If Not musteriRenkleri.ContainsKey(rezervasyon.MusteriId) Then
                                         musteriRenkleri.Add(rezervasyon.MusteriId, renkListesi(renkSayaci))
                                         ' The palette cycles, so after 50 guests on a page the
@@ -464,7 +462,6 @@ Public Class FormPrintableCalendar
                         gunNo.SpacingAfter = 2
                         dayCell.AddElement(gunNo)
 
-                        ' <<<< YENİ GÖRSEL İYİLEŞTİRME KODU BAŞLANGICI >>>>
                         If doluMu AndAlso aylikRezervasyonlar IsNot Nothing Then
                             ' The list was already filtered to this room, so only the date test
                             ' remains. Only the first matching booking is shown.
@@ -498,7 +495,6 @@ Public Class FormPrintableCalendar
                                 End If
                             End If
                         End If
-                        ' <<<< YENİ GÖRSEL İYİLEŞTİRME KODU SONU >>>>
 
                         table.AddCell(dayCell)
                     Next

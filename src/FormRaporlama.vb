@@ -7,7 +7,7 @@ Imports System.Globalization
 
 Public Class FormRaporlama
 
-    ' YENİ: Grafik yılını takip etmek için üye değişkeni
+    ' Grafik yılını takip etmek için üye değişkeni
     Private _raporYili As Integer
     ' Çalışan raporun tarih aralığı (rapor başlarken okunur)
     Private _raporBaslangic As Date
@@ -62,9 +62,9 @@ Public Class FormRaporlama
 
 #End Region
 
-#Region "Grafik Metotları - YENİ YILLIK ANALİZ"
+#Region "Grafik Metotları - Yıllık Analiz"
 
-    ' YENİ VE GÜÇLENDİRİLMİŞ YILLIK GRAFİK FONKSİYONU
+    ' YILLIK GRAFİK FONKSİYONU
     ' Bu metot hem Konaklamayı, hem Ekstra Satışı hem de Restoranı ayrı ayrı hesaplıyor
     ' ve grafiğe toplam ile geçen yılın toplamıyla birlikte yansıtıyor.
     Private Sub YillikAylikGelirGrafigi_Async(ByVal yil As Integer)
@@ -185,7 +185,7 @@ Public Class FormRaporlama
                         ChartAylikGelir.Datasets.Clear()
                         ChartAylikGelir.Title.Text = $"{yil} Yılı Detaylı Gelir Analizi ve {oncekiYil} Karşılaştırması"
 
-                        ' --- VERİ SETLERİ (LINE OLARAK GÜNCELLENDİ) ---
+                        ' --- VERİ SETLERİ ---
                         Dim setGuncelOda As New GunaLineDataset() With {.Label = $"Konaklama ({yil})", .BorderColor = Color.FromArgb(52, 152, 219), .FillColor = Color.FromArgb(50, 52, 152, 219), .BorderWidth = 2, .YFormat = "{0:C0}"}
                         Dim setGuncelSatis As New GunaLineDataset() With {.Label = $"Ekstra Satış ({yil})", .BorderColor = Color.FromArgb(243, 156, 18), .FillColor = Color.Transparent, .BorderWidth = 2, .YFormat = "{0:C0}"}
                         Dim setGuncelRestoran As New GunaLineDataset() With {.Label = $"Restoran ({yil})", .BorderColor = Color.FromArgb(231, 76, 60), .FillColor = Color.FromArgb(50, 231, 76, 60), .BorderWidth = 2, .YFormat = "{0:C0}"}
@@ -241,9 +241,9 @@ Public Class FormRaporlama
 
 #End Region
 
-#Region "Rapor Fonksiyonları - GÜÇLENDİRİLMİŞ ÇÖZÜM"
+#Region "Rapor Fonksiyonları"
 
-    ' 1. GÜNCELLENMİŞ GENEL GELİR RAPORU
+    ' 1. GENEL GELİR RAPORU
     Private Sub GenelGelirRaporuVeGrafigi_Async()
         Try
             ' Tarih aralığı sınırlarını en başta hesapla.
@@ -365,7 +365,7 @@ Public Class FormRaporlama
                             setKonaklama.DataPoints.Add(gunEtiketi, odaGun)
                             setEkstraSatis.DataPoints.Add(gunEtiketi, satisGun)
                             setRestoran.DataPoints.Add(gunEtiketi, restoranGun)
-                            setToplam.DataPoints.Add(gunEtiketi, odaGun + satisGun + restoranGun) ' Toplam çizgisi için veri eklendi
+                            setToplam.DataPoints.Add(gunEtiketi, odaGun + satisGun + restoranGun)
                         Next
 
                         ' This report clears the chart itself. When no day has data, the chart
@@ -449,7 +449,7 @@ Public Class FormRaporlama
                                 Dim rezGiris As Date = Convert.ToDateTime(reader("GirisTarihi"))
                                 Dim rezCikis As Date = Convert.ToDateTime(reader("CikisTarihi"))
 
-                                ' 1. DOLULUK HESAPLATISMA DÜZELTMESİ:
+                                ' 1. Doluluk hesabı:
                                 Dim gecerliGirisTarihi As Date = If(rezGiris > baslangicSiniri, rezGiris, baslangicSiniri)
 
                                 ' Çerçeve sonuna dahil olmak için, çıkış tarihi aralığın bir gün sonrasıyla sınırlanır.
@@ -461,7 +461,7 @@ Public Class FormRaporlama
                                     toplamDoluGun += (gecerliCikisTarihi - gecerliGirisTarihi).Days
                                 End If
 
-                                ' 2. GELİR HESAPLATISMA DÜZELTMESİ:
+                                ' 2. Gelir hesabı:
                                 ' Sadece çıkış (kapanış) tarihi, rapor aralığı içinde ise geliri sayılır (tarihler dahil).
                                 If rezCikis.Date >= baslangicSiniri AndAlso rezCikis.Date <= bitisSiniri Then
                                     toplamKonaklamaTutari += Convert.ToDecimal(reader("TahsilEdilenTutar"))
@@ -719,7 +719,7 @@ Public Class FormRaporlama
         IpuclariniYapilandir()
     End Sub
 
-    ' 2. YENİ METOT: YILLIK VERİLERİ YENİLER
+    ' YILLIK VERİLERİ YENİLER
     Private Async Sub YillikGrafigiYenile()
         ' Yıl etiketini güncelle
         Dim yil As Integer = _raporYili

@@ -22,9 +22,9 @@ Public Class FormResimSec
         {"Alkolsüz İçecekler", "icecekler-"}, {"Alkollü İçecekler", "Alkolluicecekler-"},
         {"Çerezler", "Cerezler-"}
     }
-    ' YENİ: Hangi sekmelerin yüklendiğini takip etmek için liste.
+    ' Hangi sekmelerin yüklendiğini takip etmek için liste.
     Private _loadedTabs As New List(Of TabPage)
-    ' YENİ: Silme işlemi için seçilen PictureBox'ı tutacak değişken
+    ' Silme işlemi için seçilen PictureBox'ı tutacak değişken
     Private _seciliOzelResimPb As PictureBox = Nothing
     Private Sub IpuclariniYapilandir()
         ' Bu formdaki tüm kontroller için varsayılan ipucu ayarları
@@ -35,7 +35,7 @@ Public Class FormResimSec
         End If
 
     End Sub
-    ' YENİ: TabControl'ü başlangıçta oluşturan metod
+    ' TabControl'ü başlangıçta oluşturan metod
     Private Sub SetupTabs()
         ' This removes the designer's placeholder tab, so index 0 is always the custom tab that
         ' YenileOzelResimlerSekmesi reads.
@@ -56,7 +56,7 @@ Public Class FormResimSec
             TabControl1.TabPages.Add(newTabPage)
         Next
     End Sub
-    ' Özel resimler için düzeltilmiş yol alma metodu
+    ' Özel resimler için yol alma metodu
     Private Function GetOzelResimlerYolu() As String
         ' On any failure this shows a message itself and returns Nothing, so callers only need to
         ' check for Nothing.
@@ -67,7 +67,7 @@ Public Class FormResimSec
                                           "Lütfen 'Gözat' butonunu kullanarak resimlerinizin depolanacağı bir klasör seçin.")
             Return Nothing
         End If
-        ' 2. Kural: Klasörün var olduğundan ve erişilebilir olduğundan emin olmak için yeni hata yakalama bloğu.
+        ' 2. Kural: Klasörün var olduğundan ve erişilebilir olduğundan emin olmak için hata yakalama bloğu.
         Try
             ' Diğer tüm işlemlerdeki gibi önce klasörün varlığını kontrol et ve oluşturmayı dene.
             ' .NET'in kendi mekanizması UAC ve "dosya sanallaştırma" gibi kompleks durumları yönetir.
@@ -88,7 +88,7 @@ Public Class FormResimSec
             Return Nothing
         End Try
     End Function
-    ' YENİ: Özel resimler sekmesini yükleyen ayrı bir metod
+    ' Özel resimler sekmesini yükleyen ayrı bir metod
     Private Sub LoadOzelResimler(hedefPanel As FlowLayoutPanel)
         Dim resimYolu As String = CStr(Me.Invoke(New Func(Of String)(AddressOf GetOzelResimlerYolu)))
         If resimYolu IsNot Nothing Then
@@ -131,7 +131,7 @@ Public Class FormResimSec
     End Sub
     Private Sub ResimleriYukle(prefix As String, hedefPanel As FlowLayoutPanel)
         Dim resourceSet = My.Resources.Resources.ResourceManager.GetResourceSet(System.Globalization.CultureInfo.CurrentCulture, True, True)
-        ' AŞAMA 2 KONTROLÜ: Asıl döngü öncesi kontrol.
+        ' Asıl döngü öncesi kontrol.
         If Me.IsDisposed OrElse Me.Disposing Then Return
 
         For Each entry As System.Collections.DictionaryEntry In resourceSet
@@ -249,7 +249,7 @@ Public Class FormResimSec
     Private Async Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         If TabControl1.SelectedTab Is Nothing Then Return
         Dim secilenSekme As TabPage = TabControl1.SelectedTab
-        ' YENİ: Butonların görünürlüğünü sekmeye göre ayarla
+        ' Butonların görünürlüğünü sekmeye göre ayarla
         If secilenSekme.Tag.ToString() = "OZEL_RESIMLER" Then
             BtnResimEkle.Visible = True
             BtnResimSil.Visible = True

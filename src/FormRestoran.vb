@@ -4,7 +4,7 @@ Imports Guna.UI2.WinForms
 Partial Public Class FormRestoran
     Inherits Form
 
-#Region "Bölüm 5: UI Yönetimi ve Hızlı Ürünler"
+#Region "UI Yönetimi ve Hızlı Ürünler"
     Private Sub tmrSidebar_Tick(sender As Object, e As EventArgs) Handles tmrSidebar.Tick
         If pnlSol IsNot Nothing AndAlso tmrSidebar IsNot Nothing Then
             If isSidebarExpanded Then

@@ -262,7 +262,7 @@ Partial Public Class FormRezervasyon
                 lblKonaklayanKisiDurumu.Text = "---"
         End Select
 
-        ' Renklendirme işlemi merkezi bir fonksiyona devredildi
+        ' Renklendirme SetLabelAppearanceByStatus'ta yapılır
         SetLabelAppearanceByStatus(lblOdaDurumu)
     End Sub
     Private Sub tmrKonaklamaGuncelle_Tick(sender As Object, e As EventArgs) Handles tmrKonaklamaGuncelle.Tick
@@ -349,7 +349,6 @@ Partial Public Class FormRezervasyon
             _ctxHizliUrun.Items.Add(itemKaldır)
         End If
     End Sub
-    '29 temmuz 2025
     Private Sub CtxHizliUrun_Kaldir_Click(sender As Object, e As EventArgs)
         ' Both the picture and its panel carry this menu, so SourceControl can be either. A child
         ' of the panel is resolved through its parent.
@@ -403,7 +402,6 @@ Partial Public Class FormRezervasyon
     End Sub
 
 
-    '29 temmuz  2025
 
     Private Sub HizliUrunResim_Click(sender As Object, e As EventArgs)
         Dim pic = DirectCast(sender, PictureBox)

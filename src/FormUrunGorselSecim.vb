@@ -1,4 +1,4 @@
-Imports System.IO ' MemoryStream için eklendi
+Imports System.IO
 
 Public Class FormUrunGorselSecim
 

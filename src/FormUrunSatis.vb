@@ -328,7 +328,7 @@ Public Class FormUrunSatis
                 satir.Cells("Adet").Value = guncellenmisAdet
                 satir.Cells("ToplamTutar").Value = yeniToplamTutar
                 ' Sums the grid cells just edited, because the bound table has not been reloaded.
-                GenelToplamiYenidenHesapla() ' Bu yeni bir yardımcı metot
+                GenelToplamiYenidenHesapla()
                 RaiseEvent SatislarGuncellendi()
             Catch ex As Exception
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Adet güncellenirken bir hata oluştu: " & ex.Message)

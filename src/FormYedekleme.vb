@@ -40,7 +40,7 @@ Public Class FormYedekleme
         End Using
     End Sub
 
-    ' "Şimdi Yedekle" butonu artık her zaman YEREL yedekleme yapacak.
+    ' "Şimdi Yedekle" butonu her zaman yerel yedek alır.
     Private Sub btnYedekle_Click(sender As Object, e As EventArgs) Handles btnYedekle.Click
         Dim aktifYedekYolu As String = AyarlarHelper.GetAktifYerelYedekYolu()
         ' Runs on a thread-pool thread and the click returns at once; SadeceYerelYedekYap catches

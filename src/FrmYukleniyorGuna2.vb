@@ -11,7 +11,6 @@ Public Class FrmYukleniyorGuna2
     ''' </summary>
     Private _allowClose As Boolean = False
 
-    ' Varsayılan mesaj artık daha uygun
     Public Sub New(Optional ByVal mesaj As String = "Genel Takvim hazırlanıyor…")
         InitializeComponent()
         FormBorderStyle = Windows.Forms.FormBorderStyle.None
