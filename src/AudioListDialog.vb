@@ -122,10 +122,8 @@ Public Class OdaDurumAnalizcisi
                     cmd.Parameters.AddWithValue("@odaId", odaId)
                     ' SQLite date() compares text, so today is passed as yyyy-MM-dd.
                     cmd.Parameters.AddWithValue("@bugun", bugun.ToString("yyyy-MM-dd"))
-                    ' Statuses are bound as raw integers, so they must stay in step with the
-                    ' RezervasyonDurumu values the filters below compare against.
-                    cmd.Parameters.AddWithValue("@aktifDurum", 0)
-                    cmd.Parameters.AddWithValue("@temizlikDurum", 4)
+                    cmd.Parameters.AddWithValue("@aktifDurum", CInt(RezervasyonDurumu.Aktif))
+                    cmd.Parameters.AddWithValue("@temizlikDurum", CInt(RezervasyonDurumu.TemizlikBekleniyor))
 
                     Using reader = cmd.ExecuteReader()
                         While reader.Read()
@@ -257,7 +255,7 @@ Public Class OdaDurumAnalizcisi
                     Using cmd As New SQLiteCommand(sorgu, conn)
                         cmd.Parameters.AddWithValue("@odaId", odaId)
                         cmd.Parameters.AddWithValue("@bugun", bugun.ToString("yyyy-MM-dd"))
-                        cmd.Parameters.AddWithValue("@aktifDurum", 0)
+                        cmd.Parameters.AddWithValue("@aktifDurum", CInt(RezervasyonDurumu.Aktif))
 
                         Using reader = cmd.ExecuteReader()
                             If reader.Read() Then

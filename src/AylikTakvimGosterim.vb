@@ -956,7 +956,7 @@ Public Class AylikTakvimGosterim
                 If konaklamaSuresi < 1 Then konaklamaSuresi = 1
                 Dim yeniGirisTarihi As Date = _baslangicTarihi.AddDays(hit.ColumnIndex - 1)
                 Dim yeniCikisTarihi As Date = yeniGirisTarihi.AddDays(konaklamaSuresi)
-                If yeniOdaId = eskiOdaId AndAlso yeniGirisTarihi = CDate(rezDetay.GirisTarihi).Date Then Exit Sub
+                If yeniOdaId = eskiOdaId AndAlso yeniGirisTarihi = rezDetay.GirisTarihi.Date Then Exit Sub
 
                 If rezervasyonYoneticisi.CakismaVarMi(yeniOdaId, yeniGirisTarihi, yeniCikisTarihi, rezId) Then
                     ' Aynı rezId + oda/tarih için uyarıyı sadece BİR kez göster.

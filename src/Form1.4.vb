@@ -295,7 +295,7 @@ Partial Public Class Form1
             If meta IsNot Nothing Then
 
                 'BOŞ ODA
-                If meta.Durum = 0 Then
+                If meta.Durum = OdaDurumu.Bos Then
                     ' Bakimda and RezervasyonKapandi have no hover image; only the cursor changes
                     ' for them.
                     butonButunu.Image = My.Resources.BosOda_Hover
@@ -366,7 +366,7 @@ Partial Public Class Form1
             If meta IsNot Nothing Then
 
                 'BOŞ ODA
-                If meta.Durum = 0 Then
+                If meta.Durum = OdaDurumu.Bos Then
                     SetButtonAppearanceByStatus(butonButunu, meta)
 
                 End If
@@ -488,26 +488,22 @@ Partial Public Class Form1
     End Sub
 
     Private Sub imgGiderler_Click(sender As Object, e As EventArgs) Handles imgGiderler.Click
-        Dim frmGider As New FormGiderler
-        GosterVeyaDegistirAracFormu(frmGider)
+        GosterVeyaDegistirAracFormu(New FormGiderler())
 
     End Sub
 
     Private Sub ImgGorselDokum_Click(sender As Object, e As EventArgs) Handles ImgGorselDokum.Click
-        Dim frmCal As New FormPrintableCalendar
-        GosterVeyaDegistirAracFormu(frmCal)
+        GosterVeyaDegistirAracFormu(New FormPrintableCalendar())
 
     End Sub
 
     Private Sub ImgYedekleme_Click(sender As Object, e As EventArgs) Handles ImgYedekleme.Click
-        Dim frmYedek As New FormYedekleme
-        GosterVeyaDegistirAracFormu(frmYedek)
+        GosterVeyaDegistirAracFormu(New FormYedekleme())
 
     End Sub
 
     Private Sub ImgGeriYukle_Click(sender As Object, e As EventArgs) Handles ImgGeriYukle.Click
-        Dim frmGeriYukel As New FormGeriYukleme
-        GosterVeyaDegistirAracFormu(frmGeriYukel)
+        GosterVeyaDegistirAracFormu(New FormGeriYukleme())
 
     End Sub
 
@@ -672,15 +668,13 @@ Partial Public Class Form1
 
     Private Sub ImageButtonResteurant_Click(sender As Object, e As EventArgs) Handles ImageButtonResteurant.Click
 
-        Dim frm As New FormRestoran
-        GosterVeyaDegistirAracFormu(frm)
+        GosterVeyaDegistirAracFormu(New FormRestoran())
 
 
     End Sub
 
     Private Sub btnAyarlar_Click(sender As Object, e As EventArgs) Handles btnAyarlar.Click
-        Dim frm As New FormAyarlar
-        GosterVeyaDegistirAracFormu(frm)
+        GosterVeyaDegistirAracFormu(New FormAyarlar())
 
     End Sub
 

@@ -404,7 +404,7 @@ Public Class FormAileUyesiEkle
             If MusteriYoneticisi.AileUyesiEkle(_anaMusteriId, txtAdSoyad.Text.Trim(),
                 telefon, tc, pasaport, txtEmail.Text.Trim(),
                 dTarihiParam, cinsiyet, CType(cmbYakinlikTipi.SelectedValue, Integer),
-                CStr(cmbYakinlikTipi.Text)) Then
+                cmbYakinlikTipi.Text) Then
                 MainEventHub.Instance.OnMusteriDegisti(_anaMusteriId)
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
@@ -429,7 +429,7 @@ Public Class FormAileUyesiEkle
             If MusteriYoneticisi.AileUyesiGuncelle(_anaMusteriId, _duzenlenenMusteriId, txtAdSoyad.Text.Trim(),
                 telefon, tc, pasaport, txtEmail.Text.Trim(),
                 dTarihiParam, cinsiyet, CType(cmbYakinlikTipi.SelectedValue, Integer),
-                CStr(cmbYakinlikTipi.Text)) Then
+                cmbYakinlikTipi.Text) Then
                 MainEventHub.Instance.OnMusteriDegisti(_anaMusteriId)
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.KayitGuncellendi, "Güncelleme işlemi başarıyla tamamlandı.")
                 Me.DialogResult = DialogResult.OK

@@ -131,7 +131,7 @@ Partial Public Class FormGunlukTakvim
             Return
         End If
         ' 60 px sütun genişliği olduğu için
-        Dim wFirst As Integer = CInt(Math.Ceiling(w / 60.0))
+        Dim wFirst As Integer = CInt(Math.Ceiling(w / HucreGenislik))
         ' minimum 31 gün, wFirst daha büyükse onu kullan
         _windowDays = Math.Max(31, wFirst)
     End Sub

@@ -327,14 +327,14 @@ Partial Public Class FormGunlukTakvim
         Dim panelWidth = pnlTakvim.ClientSize.Width
         Dim panelHeight = pnlTakvim.ClientSize.Height
 
-        ' The divisors 60 and 45 act as column width and row height in pixels. For example,
+        ' The divisors are the column width (60) and row height (45) in pixels. For example,
         ' GridOriginX = -130 and panelWidth = 500 give day indices from floor(130/60) = 2 to
         ' ceil(630/60) - 1 = 10.
-        Dim startGunIdx As Integer = Math.Max(0, CInt(Math.Floor((-GridOriginX()) / 60.0)))
-        Dim endGunIdx As Integer = Math.Min(_windowDays - 1, CInt(Math.Ceiling((panelWidth - GridOriginX()) / 60.0) - 1))
+        Dim startGunIdx As Integer = Math.Max(0, CInt(Math.Floor((-GridOriginX()) / HucreGenislik)))
+        Dim endGunIdx As Integer = Math.Min(_windowDays - 1, CInt(Math.Ceiling((panelWidth - GridOriginX()) / HucreGenislik) - 1))
 
-        Dim startSatirIdx As Integer = Math.Max(0, CInt(Math.Floor((-GridOriginY()) / 45.0)))
-        Dim endSatirIdx As Integer = Math.Min(_odaList.Count - 1, CInt(Math.Ceiling((panelHeight - GridOriginY()) / 45.0) - 1))
+        Dim startSatirIdx As Integer = Math.Max(0, CInt(Math.Floor((-GridOriginY()) / HucreYukseklik)))
+        Dim endSatirIdx As Integer = Math.Min(_odaList.Count - 1, CInt(Math.Ceiling((panelHeight - GridOriginY()) / HucreYukseklik) - 1))
 
         ' Nothing is visible, for example when the window is empty or the grid is scrolled out of
         ' view.

@@ -77,8 +77,8 @@ Partial Public Class FormGunlukTakvim
                 Using komut As New SQLiteCommand(sql, baglanti)
                     komut.Parameters.AddWithValue("@p0", qStart.ToString("yyyy-MM-dd"))
                     komut.Parameters.AddWithValue("@p1", qEnd.ToString("yyyy-MM-dd"))
-                    komut.Parameters.AddWithValue("@iptalDurumu", 2)
-                    komut.Parameters.AddWithValue("@islemTamamlandiDurumu", 3)
+                    komut.Parameters.AddWithValue("@iptalDurumu", CInt(RezervasyonDurumu.IptalEdildi))
+                    komut.Parameters.AddWithValue("@islemTamamlandiDurumu", CInt(RezervasyonDurumu.IslemTamamlandi))
 
                     Using okuyucu As SQLiteDataReader = komut.ExecuteReader()
                         Dim checkInMeta As New Dictionary(Of Integer, Dictionary(Of DateTime, List(Of Integer)))()
@@ -227,7 +227,7 @@ Partial Public Class FormGunlukTakvim
                 Using komut As New SQLiteCommand(gecmisKonaklamaSql, baglanti)
                     komut.Parameters.AddWithValue("@p0", qStart.ToString("yyyy-MM-dd"))
                     komut.Parameters.AddWithValue("@p1", qEnd.ToString("yyyy-MM-dd"))
-                    komut.Parameters.AddWithValue("@islemTamamlandiDurumu", 3)
+                    komut.Parameters.AddWithValue("@islemTamamlandiDurumu", CInt(RezervasyonDurumu.IslemTamamlandi))
 
                     Using okuyucu As SQLiteDataReader = komut.ExecuteReader()
                         While okuyucu.Read()

@@ -645,7 +645,7 @@ Partial Public Class FormGunlukTakvim
         Try
             Using cn = VeriTabani.BaglantiAc()
                 Using cmd As New SQLiteCommand(sql, cn)
-                    cmd.Parameters.AddWithValue("@iptalDurumu", 2)
+                    cmd.Parameters.AddWithValue("@iptalDurumu", CInt(RezervasyonDurumu.IptalEdildi))
                     cmd.Parameters.AddWithValue("@rezId", rezId)
                     If cmd.ExecuteNonQuery() > 0 Then
 

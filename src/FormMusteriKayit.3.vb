@@ -523,7 +523,6 @@ Partial Public Class FormMusteriKayit
     End Sub
 
     Private Sub ListeyiYenile(Optional yenidenSecilecekId As Integer = -1, Optional otoSecimYap As Boolean = True)
-        Dim idToSelect As Integer = yenidenSecilecekId
         ' Set before rebinding so SelectionChanged events raised by it are ignored. Finally resets
         ' the flag even if the search throws.
         _veriYukleniyor = True
@@ -557,9 +556,9 @@ Partial Public Class FormMusteriKayit
             Dim secildi As Boolean = False
 
             ' Yeniden Seçilecek ID (Kayıt güncelleme/ekleme sonrası genellikle buraya girecek)
-            If idToSelect > 0 Then
+            If yenidenSecilecekId > 0 Then
                 For Each row As DataGridViewRow In DgvMusteriler.Rows
-                    If row.Cells("MusteriId").Value IsNot Nothing AndAlso Convert.ToInt32(row.Cells("MusteriId").Value) = idToSelect Then
+                    If row.Cells("MusteriId").Value IsNot Nothing AndAlso Convert.ToInt32(row.Cells("MusteriId").Value) = yenidenSecilecekId Then
                         row.Selected = True
                         DgvMusteriler.CurrentCell = row.Cells("AdSoyad")
                         secildi = True

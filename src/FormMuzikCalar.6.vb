@@ -137,7 +137,7 @@ Partial Public Class FormMuzikCalar
 
                     ' With the gains 55, 20 and 8, any magnitude at or above 1/gain fills the full
                     ' height. For example, a bass bin of 0.02 gives 1.1, which is clamped to 1.
-                    Dim barHeightRaw = CSng(Math.Min(1.0F, magnitude))
+                    Dim barHeightRaw = Math.Min(1.0F, magnitude)
                     Dim desiredHeight As Single = picGorsellestirici.Height * barHeightRaw
 
 

@@ -62,7 +62,7 @@ Partial Public Class FormRestoran
             Case 2 'Rezerve
                 pbRezervasyonYok.Visible = False
                 TlpRezervasyonBilgileri.Visible = True
-                lblAdisyonToplam.Text = $"{0D.ToString("C2")}"
+                lblAdisyonToplam.Text = 0D.ToString("C2")
                 Dim rezervasyon As DataRow = yonetici.GelecekAktifRezervasyonGetir(masaId)
                 ' With no upcoming reservation row, the reservation table stays visible and its
                 ' labels keep their earlier text.
@@ -104,7 +104,7 @@ Partial Public Class FormRestoran
                         aktifAdisyonToplami += CDec(row("Tutar"))
                     End If
                 Next
-                lblAdisyonToplam.Text = $"{aktifAdisyonToplami.ToString("C2")}"
+                lblAdisyonToplam.Text = aktifAdisyonToplami.ToString("C2")
 
             Case Else
                 lblAdisyonToplam.Text = "₺0.00"

@@ -513,11 +513,10 @@ Partial Public Class FormRestoran
         If isDragging Then
             isDragging = False
             If draggedCtrl IsNot Nothing AndAlso draggedCtrl.Location <> dragStartLocation Then
-                Const gridSize As Integer = 25
                 ' Snaps to a 25 px grid. Example: Left 137 gives 137 / 25 = 5.48, which rounds to
                 ' 5, so the table moves to 125.
-                Dim newX As Integer = CInt((Math.Round(draggedCtrl.Left / gridSize)) * gridSize)
-                Dim newY As Integer = CInt((Math.Round(draggedCtrl.Top / gridSize)) * gridSize)
+                Dim newX As Integer = CInt((Math.Round(draggedCtrl.Left / IzgaraBoyutu)) * IzgaraBoyutu)
+                Dim newY As Integer = CInt((Math.Round(draggedCtrl.Top / IzgaraBoyutu)) * IzgaraBoyutu)
                 draggedCtrl.Location = New Point(newX, newY)
                 ' The snapped position is applied on screen first and stored only for a positive
                 ' id.

@@ -458,8 +458,8 @@ Partial Public Class FormRezervasyon
 
         ' Tag carries the UrunId that the click, remove and convert handlers read back with CInt.
         Dim pic As New PictureBox() With {
-            .Width = 44,
-            .Height = 44,
+            .Width = IMG_W,
+            .Height = IMG_H,
             .SizeMode = PictureBoxSizeMode.Zoom,
             .Tag = urunId,
             .BorderStyle = BorderStyle.None

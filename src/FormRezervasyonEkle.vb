@@ -455,19 +455,19 @@ Public Class FormRezervasyonEkle
             ' UI kontrollerini doldur
             dtpGiris.Value = dto.GirisTarihi
             dtpCikis.Value = dto.CikisTarihi
-            Dim yetiskinSayisi As Decimal = Convert.ToDecimal(dto.YetiskinSayisi)
+            Dim yetiskinSayisi As Decimal = dto.YetiskinSayisi
             ' Maximum is raised only when the stored count is above the capacity limit already
             ' set, so a booking saved under a larger room capacity can still be shown. This is why
             ' Load sets the capacity limits before this method runs.
             If yetiskinSayisi > nudYetiskin.Maximum Then nudYetiskin.Maximum = yetiskinSayisi
             nudYetiskin.Value = yetiskinSayisi
 
-            Dim cocukSayisi As Decimal = Convert.ToDecimal(dto.CocukSayisi)
+            Dim cocukSayisi As Decimal = dto.CocukSayisi
             If cocukSayisi > nudCocuk.Maximum Then nudCocuk.Maximum = cocukSayisi
             nudCocuk.Value = cocukSayisi
 
 
-            Dim bebekSayisi As Decimal = Convert.ToDecimal(dto.BebekSayisi)
+            Dim bebekSayisi As Decimal = dto.BebekSayisi
             If bebekSayisi > nudBebek.Maximum Then nudBebek.Maximum = bebekSayisi
             nudBebek.Value = bebekSayisi
 
