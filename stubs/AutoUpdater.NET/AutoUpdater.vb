@@ -1,4 +1,4 @@
-' Stand-in for the AutoUpdater.NET library, written from this project's uses (Form1.2.vb).
+' Stand-in for the AutoUpdater.NET library, written from this project's uses (Form1.YasamDongusu.vb).
 ' The update server cannot be reached here, so this is a plain stand-in: Start makes no
 ' network call and shows nothing; it only keeps the values it was given.
 Namespace AutoUpdaterDotNET

@@ -2,7 +2,7 @@
 Partial Public Class FormRestoran
     Inherits System.Windows.Forms.Form
 
-    ' Dispose and components are in FormRestoran.4.vb.
+    ' Dispose and components are in FormRestoran.MasaTiklamaVeEylemModu.vb.
 
     Public Sub New()
         InitializeComponent()
