@@ -71,12 +71,12 @@ Public Module IliskiMotoru
 
         Dim dogrudanTers = tumIliskiler.FirstOrDefault(Function(i) i.KaynakId = hedefId AndAlso i.HedefId = kaynakId)
         If Not String.IsNullOrEmpty(dogrudanTers.Yakinlik) Then
-            Dim kaynakCinsiyet As String = If(_uyeMap.ContainsKey(hedefId), _uyeMap(hedefId).Cinsiyet, "")
-            Return TersIliskiyiBul(dogrudanTers.Yakinlik, kaynakCinsiyet)
+            Dim hedefCinsiyet As String = If(_uyeMap.ContainsKey(hedefId), _uyeMap(hedefId).Cinsiyet, "")
+            Return TersIliskiyiBul(dogrudanTers.Yakinlik, hedefCinsiyet)
         End If
 
         Dim yeniDerinlik As Integer = derinlik - 1
-        Dim hedefUyeCinsiyet As String = If(_uyeMap.ContainsKey(kaynakId), _uyeMap(kaynakId).Cinsiyet, "")
+        Dim kaynakCinsiyet As String = If(_uyeMap.ContainsKey(kaynakId), _uyeMap(kaynakId).Cinsiyet, "")
 
         ' Outgoing stored relations are tried before incoming ones, each in stored order. The
         ' first path whose rule gives a result wins, so when several paths exist, row order
@@ -94,7 +94,7 @@ Public Module IliskiMotoru
                     ' The composition reads as "source to intermediate" plus "intermediate to
                     ' target". For example, "Babası" then "Erkek Kardeşi" gives "Amca". An empty
                     ' result means no rule applies, and the loop goes on to the next path.
-                    Dim cikarsanmisYakinlik As String = KuralaGoreYakinlikGetir(gidenIliski.Yakinlik, ara_hedef_yakinlik, hedefUyeCinsiyet)
+                    Dim cikarsanmisYakinlik As String = KuralaGoreYakinlikGetir(gidenIliski.Yakinlik, ara_hedef_yakinlik, kaynakCinsiyet)
                     If Not String.IsNullOrEmpty(cikarsanmisYakinlik) Then Return cikarsanmisYakinlik
                 End If
                 ziyaretEdilenler.IntersectWith(oncekiZiyaretler)
@@ -113,7 +113,7 @@ Public Module IliskiMotoru
                     ' An incoming relation is stored as intermediate to source. It is reversed
                     ' first, using the intermediate's gender, so it reads as source to
                     ' intermediate before being combined.
-                    cikarsanmisYakinlik = KuralaGoreYakinlikGetir(TersIliskiyiBul(gelenIliski.Yakinlik, aradakiUyeCinsiyet), ara_hedef_yakinlik, hedefUyeCinsiyet)
+                    cikarsanmisYakinlik = KuralaGoreYakinlikGetir(TersIliskiyiBul(gelenIliski.Yakinlik, aradakiUyeCinsiyet), ara_hedef_yakinlik, kaynakCinsiyet)
                     If Not String.IsNullOrEmpty(cikarsanmisYakinlik) Then Return cikarsanmisYakinlik
                 End If
                 ziyaretEdilenler.IntersectWith(oncekiZiyaretler)
