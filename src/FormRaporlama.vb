@@ -232,14 +232,22 @@ Public Class FormRaporlama
         Catch ex As Exception
             ' The error message also goes through Invoke because this method runs off the UI
             ' thread.
-            Try
-                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Yıllık analiz grafiği oluşturulurken hata: {ex.Message}")))
-            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
-            End Try
+            HataMesajiGoster($"Yıllık analiz grafiği oluşturulurken hata: {ex.Message}")
         End Try
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Shows a report worker's error on the UI thread. A form closed while the worker ran has
+    ''' nothing to show it on, so the message is dropped instead of failing a second time.
+    ''' </summary>
+    Private Sub HataMesajiGoster(mesaj As String)
+        Try
+            Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, mesaj)))
+        Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
+        End Try
+    End Sub
 
 #Region "Rapor Fonksiyonları"
 
@@ -381,10 +389,7 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Try
-                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Genel gelir raporu hatası: {ex.Message}")))
-            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
-            End Try
+            HataMesajiGoster($"Genel gelir raporu hatası: {ex.Message}")
         End Try
     End Sub
 
@@ -497,10 +502,7 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Try
-                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Oda gelir raporu hatası: {ex.Message}")))
-            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
-            End Try
+            HataMesajiGoster($"Oda gelir raporu hatası: {ex.Message}")
         End Try
     End Sub
 
@@ -569,10 +571,7 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Try
-                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"En çok satılan ürünler raporu hatası: {ex.Message}")))
-            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
-            End Try
+            HataMesajiGoster($"En çok satılan ürünler raporu hatası: {ex.Message}")
         End Try
     End Sub
 
@@ -628,10 +627,7 @@ Public Class FormRaporlama
                 End Sub))
 
         Catch ex As Exception
-            Try
-                Me.Invoke(New Action(Sub() MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, $"Müşteri harcama raporu hatası: {ex.Message}")))
-            Catch When Me.IsDisposed OrElse Not Me.IsHandleCreated
-            End Try
+            HataMesajiGoster($"Müşteri harcama raporu hatası: {ex.Message}")
         End Try
     End Sub
 
