@@ -321,20 +321,8 @@ Public Class FormResimSec
         ' This relies on SetupTabs always adding the custom tab first.
         Dim ozelSekme As TabPage = TabControl1.TabPages(0) ' İlk sekmenin Özel Resimler olduğunu varsayıyoruz
         If ozelSekme IsNot Nothing Then
-            ProgressBar1.Visible = True
-            TabControl1.Enabled = False
-            BtnResimEkle.Enabled = False
-            BtnResimYoluSec.Enabled = False
-            Try
-                Dim panel = DirectCast(ozelSekme.Controls(0), FlowLayoutPanel)
-                PaneliTemizle(panel)
-                Await Task.Run(Sub() LoadOzelResimler(panel))
-            Finally
-                ProgressBar1.Visible = False
-                TabControl1.Enabled = True
-                BtnResimEkle.Enabled = True
-                BtnResimYoluSec.Enabled = True
-            End Try
+            ' The custom tab reloads on every call, with the same locking as a tab visit.
+            Await SekmeResimleriniYukle(ozelSekme)
             ' Reloading creates new boxes, so the old selection reference no longer points to a
             ' shown picture.
             _seciliOzelResimPb = Nothing
