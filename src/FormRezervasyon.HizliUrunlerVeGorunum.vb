@@ -185,6 +185,26 @@ Partial Public Class FormRezervasyon
     End Sub
     'HIZLI SATIS ÜRÜNLERİ
 
+    ''' <summary>
+    ''' Disposes the quick-product tiles with their pictures and empties the strip. Removing a
+    ''' control does not dispose it, and disposing a PictureBox leaves its image undisposed.
+    ''' </summary>
+    Private Sub HizliUrunKutulariniTemizle()
+        For Each ctrl As Control In flpHizliUrunler.Controls.Cast(Of Control)().ToList()
+            If TypeOf ctrl Is Panel Then
+                For Each innerCtrl As Control In ctrl.Controls.Cast(Of Control)().ToList()
+                    If TypeOf innerCtrl Is PictureBox Then
+                        Dim pb As PictureBox = CType(innerCtrl, PictureBox)
+                        If pb.Image IsNot Nothing Then pb.Image.Dispose()
+                        pb.Dispose()
+                    End If
+                Next
+            End If
+            ctrl.Dispose()
+        Next
+        flpHizliUrunler.Controls.Clear()
+    End Sub
+
     Private Function GetMevcutOneriIdleri() As List(Of Integer)
         Dim mevcutOneriler As New List(Of Integer)
         For Each pnl In flpHizliUrunler.Controls.OfType(Of Panel)()
@@ -284,14 +304,7 @@ Partial Public Class FormRezervasyon
         flpHizliUrunler.Height = 172
 
         flpHizliUrunler.SuspendLayout()
-        For Each eskiPnl In flpHizliUrunler.Controls.OfType(Of Panel)().ToList()
-            Dim eskiResimler = eskiPnl.Controls.OfType(Of PictureBox)().Select(Function(pb) pb.Image).ToList()
-            eskiPnl.Dispose()
-            For Each eskiResim In eskiResimler
-                eskiResim?.Dispose()
-            Next
-        Next
-        flpHizliUrunler.Controls.Clear()
+        HizliUrunKutulariniTemizle()
 
         Dim tumUrunler = HizliUrunYoneticisi.GetirHizliUrunListesi()
         If tumUrunler Is Nothing Then

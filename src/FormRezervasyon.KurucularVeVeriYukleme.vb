@@ -125,7 +125,7 @@ Partial Public Class FormRezervasyon
             _aktifRezervasyonDto = Nothing
             pbKonaklamaSuresi.Text = "Konaklama Aktif Değil"
             pbKonaklamaSuresi.Value = 0
-            flpHizliUrunler.Controls.Clear()
+            HizliUrunKutulariniTemizle()
             dgvSatislar.DataSource = Nothing
             FinansalOzetiTemizle()
             MusteriDurumunuKontrolEt(0)
