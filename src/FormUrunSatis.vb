@@ -499,7 +499,7 @@ Public Class FormUrunSatis
         If urunId <= 0 Then
             ' Restores the shared placeholder image and the -1 Tag, so saving is refused until a
             ' product is picked.
-            UrunResminiAyarla(defaultProductImage)
+            ResimYardimci.ResmiDegistir(picUrunResmi, defaultProductImage, defaultProductImage)
             picUrunResmi.Tag = -1
             lblSeciliUrunAdi.Text = "Ürün Seçilmedi"
             lblFiyat.Text = "₺0.00"
@@ -540,13 +540,9 @@ Public Class FormUrunSatis
                 ' Resim Yükleme
                 If Not IsDBNull(dr("Resim")) Then
                     Dim bytes As Byte() = dr("Resim")
-                    Using ms As New IO.MemoryStream(bytes)
-                        Using img As Image = Image.FromStream(ms)
-                            UrunResminiAyarla(New Bitmap(img))
-                        End Using
-                    End Using
+                    ResimYardimci.ResmiDegistir(picUrunResmi, ResimYardimci.ByteArraydenResimYap(bytes), defaultProductImage)
                 Else
-                    UrunResminiAyarla(defaultProductImage)
+                    ResimYardimci.ResmiDegistir(picUrunResmi, defaultProductImage, defaultProductImage)
                 End If
 
                 ' Toplam fiyatı hesapla
@@ -563,14 +559,6 @@ Public Class FormUrunSatis
             Exit Sub
         End Try
 
-    End Sub
-
-    Private Sub UrunResminiAyarla(yeniResim As Image)
-        Dim eskiResim As Image = picUrunResmi.Image
-        picUrunResmi.Image = yeniResim
-        If eskiResim IsNot Nothing AndAlso eskiResim IsNot defaultProductImage AndAlso eskiResim IsNot yeniResim Then
-            eskiResim.Dispose()
-        End If
     End Sub
 
     Private Sub BtnYeniKayit_Click(sender As Object, e As EventArgs) Handles BtnYeniKayit.Click

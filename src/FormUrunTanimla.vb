@@ -359,12 +359,12 @@ Public Class FormUrunTanimla
         cmbKategori.Text = Convert.ToString(seciliSatir.Cells("KategoriAdi").Value)
 
         ' Resmi yükle
-        SetPictureImage(PicResimSol, defaultImage)
+        ResimYardimci.ResmiDegistir(PicResimSol, defaultImage, defaultImage)
         ' The placeholder set just above stays when the read fails or returns no bytes.
         Try
             Dim resimVeri As Byte() = yonetici.UrunResminiGetir(GuncellenecekUrunId)
             If resimVeri IsNot Nothing AndAlso resimVeri.Length > 0 Then
-                SetPictureImage(PicResimSol, ResimYardimci.ByteArraydenResimYap(resimVeri))
+                ResimYardimci.ResmiDegistir(PicResimSol, ResimYardimci.ByteArraydenResimYap(resimVeri), defaultImage)
             End If
         Catch ex As Exception
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Hata, "Resim yüklenemedi: " & ex.Message)
@@ -821,15 +821,6 @@ Public Class FormUrunTanimla
 
     Private Sub TxtYeniKategori_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtYeniKategori.KeyPress
         GirdiYardimcisi.ValidateInput(sender, e, GirdiYardimcisi.InputType.HarfSayiBosluk)
-    End Sub
-
-    ''' Yardımcı metot, bir PictureBox'ın resmini,
-    ''' VARSAYILAN OLMAYANLARI dispose ederek günceller.
-    Private Sub SetPictureImage(pb As PictureBox, newImg As Image)
-        If pb.Image IsNot Nothing AndAlso pb.Image IsNot defaultImage Then
-            pb.Image.Dispose()
-        End If
-        pb.Image = newImg
     End Sub
 
     ''' <summary>

@@ -40,6 +40,18 @@ Public Class ResimYardimci
     End Function
 
     ''' <summary>
+    ''' Puts a new image in the box and disposes the one it replaces, unless that is the shared
+    ''' placeholder, which stays in use, or the new image itself.
+    ''' </summary>
+    Public Shared Sub ResmiDegistir(pb As PictureBox, yeniResim As Image, yerTutucuResim As Image)
+        Dim eskiResim As Image = pb.Image
+        pb.Image = yeniResim
+        If eskiResim IsNot Nothing AndAlso eskiResim IsNot yerTutucuResim AndAlso eskiResim IsNot yeniResim Then
+            eskiResim.Dispose()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Kullanıcının bir resim dosyası seçmesini sağlar.
     ''' </summary>
     ''' <param name="secilenDosyaYolu">Seçilen resmin tam yolu.</param>
