@@ -1149,7 +1149,6 @@ Public Class RestoranYoneticisi
                     Dim tabloAdisyon As New DataTable("Adisyon")
                     adapterAdisyon.Fill(tabloAdisyon)
                     sonuc.Tables.Add(tabloAdisyon)
-                    adapterAdisyon.SelectCommand.Dispose()
                 End Using
 
                 ' 2. Adisyon Kalemlerini Getir (Ürünler, Adetler, Fiyatlar, Not)
@@ -1165,7 +1164,6 @@ Public Class RestoranYoneticisi
                     Dim tabloDetaylar As New DataTable("Detaylar")
                     adapterDetaylar.Fill(tabloDetaylar)
                     sonuc.Tables.Add(tabloDetaylar)
-                    adapterDetaylar.SelectCommand.Dispose()
                 End Using
 
             End Using
