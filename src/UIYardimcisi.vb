@@ -2,6 +2,9 @@ Imports System.Drawing
 
 Public Module UIYardimcisi
 
+    ' One font for every call: the labels only point at it, so no font is made per call.
+    Private ReadOnly buyukFont As New Font("Segoe UI", 16, FontStyle.Regular)
+
     ' --- FİNANSAL ÖZET GÜNCELLEME ---
     Public Sub GuncelleFinansEtiketleri(rezId As Integer, lblOda As Label, lblKapora As Label, lblSatis As Label, lblGenel As Label)
         Dim raporlamaYoneticisi As New RaporlamaYoneticisi() ' Raporlama yöneticisini kullanarak detayları çekiyoruz
@@ -20,11 +23,6 @@ Public Module UIYardimcisi
 
         End If
         ' Yazı tipi boyutu büyütme
-        Dim buyukFont As Font = lblOda.Font
-        If Not (buyukFont.Name = "Segoe UI" AndAlso buyukFont.Size = 16 AndAlso buyukFont.Style = FontStyle.Regular AndAlso buyukFont.Unit = GraphicsUnit.Point) Then
-            buyukFont = New Font("Segoe UI", 16, FontStyle.Regular)
-        End If
-
         lblOda.Font = buyukFont
         lblKapora.Font = buyukFont
         lblSatis.Font = buyukFont
