@@ -83,7 +83,7 @@ Public Class FormHizliUrunSec
         clbUrunler.BeginUpdate()
         clbUrunler.Items.Clear()
         _gosterilenUrunler = gosterilecekUrunler.ToList()
-        For Each urun In gosterilecekUrunler
+        For Each urun In _gosterilenUrunler
             Dim isSelected = _seciliUrunIdleri.Contains(urun.Id)
             clbUrunler.Items.Add(urun.Ad, isSelected)
         Next
@@ -108,7 +108,6 @@ Public Class FormHizliUrunSec
             End If
         End If
         If e.Index >= 0 AndAlso e.Index < clbUrunler.Items.Count Then
-            Dim tiklananUrunAdi = clbUrunler.Items(e.Index).ToString()
             ' Items hold only names, so the product is taken from the displayed list at the same
             ' index; products sharing a name each keep their own ID.
             Dim bulunanUrun = _gosterilenUrunler(e.Index)
