@@ -8,7 +8,6 @@ Public Class FormUrunGorselSecim
     ''' </summary>
     Public Property SecilenUrunId As Integer = -1
     Private UrunListesi As List(Of UrunVerisi)
-    Private ReadOnly UrunResimleri As New List(Of Image)()
 
     Public Sub New(gosterilecekUrunler As List(Of UrunVerisi))
         InitializeComponent()
@@ -60,13 +59,9 @@ Public Class FormUrunGorselSecim
             If urun.Resim IsNot Nothing AndAlso urun.Resim.Length > 0 Then
                 ' Bytes that are not a readable image make FromStream throw; that tile is left
                 ' without a picture and the remaining tiles still load.
+                ' The copy does not need the stream kept open; the form's Dispose releases it.
                 Try
-                    Using ms As New MemoryStream(urun.Resim)
-                        Using geciciResim As Image = Image.FromStream(ms)
-                            picResim.Image = New Bitmap(geciciResim)
-                        End Using
-                    End Using
-                    UrunResimleri.Add(picResim.Image)
+                    picResim.Image = ResimYardimci.ByteArraydenResimYap(urun.Resim)
                 Catch ex As Exception
                 End Try
             End If
@@ -99,13 +94,6 @@ Public Class FormUrunGorselSecim
             Me.DialogResult = DialogResult.OK ' Seçim yapıldı, formu kapat
             Me.Close()
         End If
-    End Sub
-
-    Private Sub FormUrunGorselSecim_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        For Each resim As Image In UrunResimleri
-            resim.Dispose()
-        Next
-        UrunResimleri.Clear()
     End Sub
 End Class
 Public Class UrunVerisi
