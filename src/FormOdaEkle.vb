@@ -125,7 +125,7 @@ Public Class FormOdaEkle
             Exit Sub
         End If
 
-        If cmbOdaTipi.SelectedIndex = -1 Then
+        If cmbOdaTipi.SelectedIndex <= 0 Then
             MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Doldur, "Lütfen oda tipi listesinden bir seçim yapınız.")
             Exit Sub
         End If

@@ -177,9 +177,9 @@ Public Class Guna2TextBoxKontrol
                                                         digitIndex += 1
                                                     End If
                                                 Next
-                                                ' With no digit before the caret, the default
-                                                ' Backspace runs unchanged.
-                                                If digitIndex > 0 AndAlso digitIndex <= digits.Length Then
+                                                ' With no digit but the fixed leading 0 before the
+                                                ' caret, the default Backspace runs unchanged.
+                                                If digitIndex > 1 AndAlso digitIndex <= digits.Length Then
                                                     digits = digits.Remove(digitIndex - 1, 1)
                                                     textBox.Text = FormatTelefonSadeceSifir(digits)
                                                     Dim newCursorPos As Integer = 0

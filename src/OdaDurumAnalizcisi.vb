@@ -144,9 +144,9 @@ Public Class OdaDurumAnalizcisi
             End Using
         Catch ex As Exception
             Console.WriteLine("OdaDurumAnalizcisi Veritabanı Hatası: " & ex.Message)
-            ' Any query or conversion error, including a null date in CDate, ends here. The room
-            ' then shows as empty and the open-account check is skipped.
-            Return New OdaDurumDetaylari With {.AnaDurum = Form1.OdaDurumu.Bos}
+            ' Any query or conversion error, including a null date in CDate, ends here. Nothing
+            ' tells the callers that the room's status is unknown, so it is not shown as empty.
+            Return Nothing
         End Try
 
         ' --- ANA DURUM İŞ MANTIĞI ---

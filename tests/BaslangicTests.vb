@@ -42,6 +42,10 @@ Public Class BaslangicTests
         Assert.Equal(Form1.OdaDurumu.Dolu, kalan.AnaDurum)
         Assert.Equal("Ece Kalan", kalan.MusteriAdi)
         Assert.Equal(Form1.OdaDurumu.HesapKapanmamis, analizci.AnalizEt(5, Date.Today).AnaDurum)
+
+        ' A row that cannot be read leaves the card as it was, rather than showing the room as empty.
+        TestOrtami.Calistir("UPDATE Rezervasyonlar SET CikisTarihi=NULL WHERE OdaId=1")
+        Assert.Null(analizci.AnalizEt(1, Date.Today))
     End Sub
 
     <Fact>

@@ -24,6 +24,15 @@ Public Class MusteriOdaUrunTests
 
         Assert.True(MusteriYoneticisi.Sil(ayse).Basarili)
         Assert.Equal(0, MusteriYoneticisi.MusteriAra("", "", "10987654321", False).Rows.Count)
+
+        ' Backspace right after the phone mask's fixed leading 0 keeps every area-code digit.
+        Using kutu As New Guna.UI2.WinForms.Guna2TextBox()
+            Guna2TextBoxKontrol.KontroluCalistir(kutu, KontrolTipleriGuna.TelefonMaske)
+            kutu.Text = "0 (555) 123 4567"
+            kutu.SelectionStart = 1
+            TestOrtami.Tetikle(kutu, "OnKeyDown", New KeyEventArgs(Keys.Back))
+            Assert.Equal("0 (555) 123 4567", kutu.Text)
+        End Using
     End Sub
 
     <Fact>
@@ -85,6 +94,15 @@ Public Class MusteriOdaUrunTests
         End Using
         Assert.NotNull(OdaYoneticisi.GetById(odaId))
         Assert.False(OdaYoneticisi.ExistsNumara("102"))
+
+        ' A room type left on the "-- Oda Tipi Seçiniz --" entry is asked for; no room is stored.
+        Using yanit As New MesajYanitlayici(), frm As New FormOdaEkle()
+            frm.Show()
+            frm.txtOdaNumarasi.Text = "103"
+            frm.txtOdaAdi.Text = "Vadi"
+            frm.btnKaydet.PerformClick()
+            Assert.False(OdaYoneticisi.ExistsNumara("103"))
+        End Using
     End Sub
 
     <Fact>
