@@ -152,8 +152,6 @@ Public Class FormOdaEkle
             If existing Is Nothing Then Exit Sub
 
             Dim existingTipId As Integer = existing.TipId
-            ' The placeholder -1 is compared as 0 against the stored type.
-            Dim newTipId As Integer = If(OdaTipi = -1, 0, OdaTipi)
             ' A null stored floor counts as empty, so an empty floor box does not look like a
             ' change.
             Dim existingKat As String = If(existing.Kat, "")
@@ -161,7 +159,7 @@ Public Class FormOdaEkle
             ' When nothing has changed, stop here: no write happens and no event is raised.
             If OdaNumarasi = existing.OdaNumarasi AndAlso
                OdaAdi = existing.OdaAdi AndAlso
-               newTipId = existingTipId AndAlso
+               OdaTipi = existingTipId AndAlso
                KatBilgisi = existingKat Then
 
                 MesajModulu.GosterMesaj(MesajModulu.MesajTipi.Uyari, "Herhangi bir değişiklik yapmadınız!")
